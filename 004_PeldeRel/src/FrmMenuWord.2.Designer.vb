@@ -1,0 +1,62 @@
+Partial Class FrmMenuWord
+    Inherits System.Windows.Forms.Form
+
+
+    Friend WithEvents PnlAttesa As System.Windows.Forms.Panel
+    Friend WithEvents lblAttesaDett As System.Windows.Forms.Label
+    Friend WithEvents lblAttesaCaricamento As System.Windows.Forms.Label
+    Friend WithEvents PnlComandiRight As System.Windows.Forms.Panel
+    Friend WithEvents CmdRimuoviFirma As System.Windows.Forms.Button
+    Friend WithEvents CmdFirma As System.Windows.Forms.Button
+    Friend WithEvents CmdCreaPDF As System.Windows.Forms.Button
+    Friend WithEvents CmdProtocolla As System.Windows.Forms.Button
+    Friend WithEvents CmdSalva As System.Windows.Forms.Button
+    Friend WithEvents CmdStampa As System.Windows.Forms.Button
+    Friend WithEvents CmdAnteprima As System.Windows.Forms.Button
+    Friend WithEvents PnlPulsantiVenere As System.Windows.Forms.Panel
+    Friend WithEvents CmdStampaCopia As System.Windows.Forms.Button
+    Friend WithEvents CmdStampaOriginale As System.Windows.Forms.Button
+    Friend WithEvents CmdInsGlossario As System.Windows.Forms.Button
+    Friend WithEvents CmdCercaTesti As System.Windows.Forms.Button
+    Friend WithEvents CmdChiudi As System.Windows.Forms.Button
+    Friend WithEvents CmdProprieta As System.Windows.Forms.Button
+    Friend WithEvents CmdNuovoAllegato As System.Windows.Forms.Button
+    Friend WithEvents PnlFile As System.Windows.Forms.GroupBox
+    Friend WithEvents LstFile As System.Windows.Forms.ListView
+    Friend WithEvents OptFineredazione As System.Windows.Forms.RadioButton
+    Friend WithEvents OptRedazione As System.Windows.Forms.RadioButton
+    Friend WithEvents PnlFineRedaz As System.Windows.Forms.GroupBox
+    Friend WithEvents ImgOkEMail As System.Windows.Forms.PictureBox
+    Friend WithEvents ImgOKArchivia As System.Windows.Forms.PictureBox
+    Friend WithEvents ImgOkStampa As System.Windows.Forms.PictureBox
+    Friend WithEvents CmdEMail As System.Windows.Forms.Button
+    Friend WithEvents CmdArchivia As System.Windows.Forms.Button
+    Friend WithEvents CmdStampa2 As System.Windows.Forms.Button
+    Friend WithEvents CmdAggiornaTesti As System.Windows.Forms.Button
+    Friend WithEvents ImgOKAggiorna As System.Windows.Forms.PictureBox
+    Friend WithEvents StatusBar1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents PnlComandiUP As System.Windows.Forms.Panel
+    Friend WithEvents PBCaricamento As System.Windows.Forms.ProgressBar
+    Friend WithEvents CmdChiudiDocAperto As System.Windows.Forms.Button
+    Friend WithEvents CkComandiRight As System.Windows.Forms.CheckBox
+    Friend WithEvents CmdDocCorrelati As System.Windows.Forms.Button
+    Friend WithEvents CmdDocProcesso As System.Windows.Forms.Button
+    Friend WithEvents CmdDocFasDig As System.Windows.Forms.Button
+    Friend WithEvents PnlDettagli As System.Windows.Forms.Panel
+    Friend WithEvents LblTipoTesto As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents CmdConfermaDettagli As System.Windows.Forms.Button
+    Friend WithEvents TxtNomeFile As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDescrizioneFile As System.Windows.Forms.TextBox
+    Friend WithEvents CmbProgrFile As System.Windows.Forms.ComboBox
+    Friend WithEvents LblDimensioniFile As System.Windows.Forms.Label
+    Friend WithEvents LblPathFile As System.Windows.Forms.Label
+    Friend WithEvents LblInfoPercorso As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents LblNomeFileInfo As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PnlWord As System.Windows.Forms.Panel
+    Friend WithEvents PnlExcel As System.Windows.Forms.Panel
+End Class
