@@ -16,7 +16,6 @@ Partial Module ModPeldeRel
 
 
     ' WINDOWS NT AND WINDOWS XP,2000, AND LATER
-    Private Declare Function InternetGetConnectedState Lib "wininet" (ByRef dwFlags As Long, ByVal dwReserved As Long) As Long
 
     'variabili private
 
@@ -103,7 +102,7 @@ Partial Module ModPeldeRel
             'se ha eliminato il file o non era presente, lo ricerchiamo sul sito
             If (IO.File.Exists(PathSiClient & "\verPeldeRel.txt") = False) AndAlso (IsNetConnectOnline() = True) Then
                 MyPassaggio = "Download File di informazioni"
-                ScaricaHTTP("http://servizi.example/pub/update/pelderel/verPeldeRel.txt", PathSiClient & "\verPeldeRel.txt")
+                ScaricaHTTP(System.Configuration.ConfigurationSettings.AppSettings("UrlVerPeldeRel"), PathSiClient & "\verPeldeRel.txt")
 
                 If IO.File.Exists(PathSiClient & "\verPeldeRel.txt") = False Then
                     MyPassaggio = "Scrittura File di informazioni Vuoto"

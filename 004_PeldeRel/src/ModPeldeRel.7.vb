@@ -56,7 +56,7 @@ Partial Module ModPeldeRel
     ''' read.
     ''' </summary>
     Public Function DSS_FirmaFile(ByVal MioNomeFileIn As String, ByVal MioNomeFileOut As String, ByVal Criptare As Boolean, _
-                                  ByVal TextStato, Optional ByVal pFirmaMassiva As Boolean = False, _
+                                  ByVal TextStato As Object, Optional ByVal pFirmaMassiva As Boolean = False, _
                                   Optional ByRef pSmartCard_CodicePin As String = "", Optional ByRef pSmartCard_Nominativo As String = "", _
                                   Optional ByVal pIndicaRifTemporale As Boolean = False, Optional ByRef pSmartCard_CodFiscale As String = "", _
                                   Optional ByRef pSmartCard_Errore As String = "", Optional ByRef pSmartCard_CertNome As String = "", _
@@ -499,7 +499,7 @@ EndOfSub:
                         For i = 0 To MioSoggetto.Length - 1
 
                             If Mid(Trim(UCase(MioSoggetto(i))), 1, 3) = "CN=" Then
-                                MioFirmatario = Trim(Replace(MioSoggetto(i), "CN=", "", , , vbText))
+                                MioFirmatario = Trim(Replace(MioSoggetto(i), "CN=", "", , , CompareMethod.Text))
                             ElseIf Mid(Trim(UCase(MioSoggetto(i))), 1, 13) = "SERIALNUMBER=" Then
                                 ' The length test keeps the Mid start at 1 or above. The start
                                 ' comes from the untrimmed length, so an element that follows ", "

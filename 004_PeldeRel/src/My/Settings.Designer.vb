@@ -52,6 +52,150 @@ Namespace My
                 Return CType(Me("PeldeRel_WebServiceAnanke_WebService"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceCallisto.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceCallisto_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceCallisto_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceEgisto.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceEgisto_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceEgisto_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceEsatur.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceEsatur_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceEsatur_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceGeosis.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceGeosis_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceGeosis_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceGiove.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceGiove_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceGiove_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceIo.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceIo_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceIo_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceOlimpo.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceOlimpo_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceOlimpo_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServicePiranha.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServicePiranha_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServicePiranha_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceSaturnNoti.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceSaturnNoti_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceSaturnNoti_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceSaturnPubbl.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceSaturnPubbl_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceSaturnPubbl_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceSelene.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceSelene_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceSelene_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceSequoia.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceSequoia_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceSequoia_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceSesamo.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceSesamo_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceSesamo_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceTombal.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceTombal_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceTombal_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceUrano.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceUrano_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceUrano_WebService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/web_services/WebServiceVenere.asmx")>  _
+        Public ReadOnly Property PeldeRel_WebServiceVenere_WebService() As String
+            Get
+                Return CType(Me("PeldeRel_WebServiceVenere_WebService"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

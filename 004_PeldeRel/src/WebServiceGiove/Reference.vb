@@ -51,8 +51,6 @@ Namespace WebServiceGiove
         '''<remarks/>
         Public Event GartevexConnecting_4Completed As GartevexConnecting_4CompletedEventHandler
         
-        '''<remarks/>
-        Public Property AuthenticationValue() As Authentication
         
         '''<remarks/>
         Public Overloads Sub ImpostaDataPubblicazioneOrdinativoDaSaturnAsync(ByVal DirEnteGiove As String, ByVal AnnoGestione As Long, ByVal IDOrdinativo As Long, ByVal DataPubblicazione As String, ByVal userState As Object)

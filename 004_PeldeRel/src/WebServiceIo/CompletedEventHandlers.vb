@@ -1,0 +1,17 @@
+' Completion delegates of the WebServiceIo proxy's events (and, where the folder lacks them, its
+' EventArgs/Authentication classes, in the shape of the sibling proxies).
+Namespace WebServiceIo
+
+    Public Delegate Sub DownloadFileSuAmbienteLavoroTempCompletedEventHandler(ByVal sender As Object, ByVal e As DownloadFileSuAmbienteLavoroTempCompletedEventArgs)
+    Public Delegate Sub DownloadFileSuAmbienteLetturaTempCompletedEventHandler(ByVal sender As Object, ByVal e As DownloadFileSuAmbienteLetturaTempCompletedEventArgs)
+    Public Delegate Sub UploadFileSuAmbienteProtettoCompletedEventHandler(ByVal sender As Object, ByVal e As UploadFileSuAmbienteProtettoCompletedEventArgs)
+    Public Delegate Sub ImpostaStatoClientAvviato_INICompletedEventHandler(ByVal sender As Object, ByVal e As ImpostaStatoClientAvviato_INICompletedEventArgs)
+    Public Delegate Sub GetDocFileListCompletedEventHandler(ByVal sender As Object, ByVal e As GetDocFileListCompletedEventArgs)
+    Public Delegate Sub RichiamaAltraVideataPopNewTabCompletedEventHandler(ByVal sender As Object, ByVal e As RichiamaAltraVideataPopNewTabCompletedEventArgs)
+    Public Delegate Sub GartevexConnectingCompletedEventHandler(ByVal sender As Object, ByVal e As GartevexConnectingCompletedEventArgs)
+    Public Delegate Sub GartevexConnecting_1CompletedEventHandler(ByVal sender As Object, ByVal e As GartevexConnecting_1CompletedEventArgs)
+    Public Delegate Sub GartevexConnecting_2CompletedEventHandler(ByVal sender As Object, ByVal e As GartevexConnecting_2CompletedEventArgs)
+    Public Delegate Sub GartevexConnecting_3CompletedEventHandler(ByVal sender As Object, ByVal e As GartevexConnecting_3CompletedEventArgs)
+    Public Delegate Sub GartevexConnecting_4CompletedEventHandler(ByVal sender As Object, ByVal e As GartevexConnecting_4CompletedEventArgs)
+
+End Namespace
