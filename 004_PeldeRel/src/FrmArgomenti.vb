@@ -105,7 +105,7 @@ Public Class FrmArgomenti
                 StrXML = CryptStringa(StrXML)
                 StrXML = Strings.Mid(StrXML, 2)
 
-                DocumentoCrypt = Result.GartevexConnecting_2(StrXML)
+                DocumentoCrypt = Result.GartevexConnecting_2(StrXML, Nothing)
             Catch ex As Exception
                 Dim dRif As Date = Now
                 If DateDiff("d", dRif.Date, "01/03/2022") >= 0 Then

@@ -143,7 +143,7 @@ Public Class FrmElencoTesti
                 ContStr = CryptStringa(ContStr)
                 ' The first character of the encrypted string is dropped before it is sent.
                 ContStr = Mid(ContStr, 2)
-                Risultato = Esito.GartevexConnecting_2(ContStr)
+                Risultato = Esito.GartevexConnecting_2(ContStr, Nothing)
             Catch ex As Exception
                 ' If the encrypted call throws, the direct download runs only when this check
                 ' passes. Otherwise Risultato stays Nothing and the not-found branch below handles

@@ -119,7 +119,7 @@ Partial Public Class FrmMenuWord
                         ' The first character of the encrypted text is dropped, and only the rest
                         ' is sent to GartevexConnecting.
                         StrInput = Microsoft.VisualBasic.Mid(StrInput, 2)
-                        TestoRisp = MioOggWebServ.GartevexConnecting(StrInput)
+                        TestoRisp = MioOggWebServ.GartevexConnecting(StrInput, Nothing)
                     Catch ex As Exception
                         If DateDiff("d", Now.Date, "01/03/2022") >= 0 Then
                             TestoRisp = MioOggWebServ.InsertNewDoc(IDSessionLogin, 0, NomeFileDaPercorso(MioPathFile, False), "A", 0, Trim(CodEnte), Trim(CodAmbiente), Val(IDDocumento))

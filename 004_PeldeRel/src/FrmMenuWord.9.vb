@@ -24,9 +24,9 @@ Partial Public Class FrmMenuWord
                                 ' TipoTesto 2 uses the A4 civil-registry printer. Every other
                                 ' value uses the other printer and also runs
                                 ' ControlloTestoAtto_Sesamo.
-                                SetDefaultPrinter("STAMPANTE ATTI A4 STATO CIVILE")
+                                GestioneStampante.SetDefaultPrinter("STAMPANTE ATTI A4 STATO CIVILE")
                             Case Else
-                                SetDefaultPrinter("STAMPANTE ATTI STATO CIVILE")
+                                GestioneStampante.SetDefaultPrinter("STAMPANTE ATTI STATO CIVILE")
 
                                 Call ControlloTestoAtto_Sesamo()
                         End Select

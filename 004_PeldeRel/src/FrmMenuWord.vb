@@ -58,7 +58,7 @@ Partial Public Class FrmMenuWord
     Friend WithEvents Label12 As System.Windows.Forms.Label
 
     'VARIABILI DI SESSIONE
-    Public IDFormWord As Long
+    Public IDFormWord As Integer
 
     ''' <summary>
     ''' This is separate from TipoOfficeForm, which is text. Setting one never updates the other, so

@@ -934,7 +934,7 @@ EsciForm:
                 If SmartCard_MemorizzaPin = True Then
                     'Se sono passati piu' di 10 minuti dall'ultima firma, richiedo il Pin
                     If Trim(SmartCard_LastOraFirma) <> "" Then
-                        If DateDiff(DateInterval.Minute, SmartCard_LastOraFirma, Now) > 10 Then
+                        If DateDiff(DateInterval.Minute, CDate(SmartCard_LastOraFirma), Now) > 10 Then
                             SmartCard_LastCodicePin = ""
                             SmartCard_LastNominativo = ""
                             SmartCard_LastCodFiscale = ""
