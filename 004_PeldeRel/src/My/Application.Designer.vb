@@ -20,5 +20,21 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.PeldeRel.FrmInfo
         End Sub
+
+        ' Mono's Windows Forms fires a Timer only once the main form of the message loop has
+        ' loaded, and the tray form is never shown, so its listener timer would never tick. The
+        ' form is therefore started here and the loop runs on a context of its own, which ends
+        ' when the form closes (as the main form's loop would).
+        Protected Overrides Sub OnRun()
+            If Me.MainForm Is Nothing Then Me.OnCreateMainForm()
+            Dim Contesto As New Global.System.Windows.Forms.ApplicationContext()
+            Dim Chiuso As Boolean = False
+            AddHandler Me.MainForm.FormClosed, Sub()
+                                                   Chiuso = True
+                                                   Contesto.ExitThread()
+                                               End Sub
+            Me.MainForm.Visible = True
+            If Not Chiuso Then Global.System.Windows.Forms.Application.Run(Contesto)
+        End Sub
     End Class
 End Namespace
