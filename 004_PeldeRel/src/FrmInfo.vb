@@ -240,8 +240,10 @@ Public Class FrmInfo
             Dim Address As System.Net.IPAddress = System.Net.IPAddress.Parse("127.0.0.1")
             Ritorno = "Creazione TcpListener: IP 127.0.0.1; Porta " & PortaNum
             Server = New System.Net.Sockets.TcpListener(Address, PortaNum)
-            ' An exclusive bind makes a second instance fail here instead of sharing the port.
-            Server.ExclusiveAddressUse = True
+            ' An exclusive bind makes a second instance fail here instead of sharing the port. Off
+            ' Windows a second bind fails anyway, and an exclusive socket could not be bound again
+            ' by the restart after each request while the closed connection waits (TIME_WAIT).
+            Server.ExclusiveAddressUse = (Environment.OSVersion.Platform = PlatformID.Win32NT)
             Ritorno = "Avvio TcpListener: IP 127.0.0.1; Porta " & PortaNum
             Server.Start()
             TmrAttesa.Start()
