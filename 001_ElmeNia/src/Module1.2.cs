@@ -1,4 +1,7 @@
 using System.Runtime.InteropServices;
+using DiMaTekPdf;
+
+namespace ElmeNia;
 
 internal partial class Module1
 {
@@ -8,14 +11,14 @@ internal partial class Module1
         std.gl._Node* head = (std.gl._Node*)*(int*)((nint)self + 20);
         // The first real node is taken before the head is relinked to itself, so the walk below
         // still reaches every node. Meanwhile the list already reads as empty with a count of 0.
-        std.gl._Node* node = (std.gl._Node*)*(int*)ebk(head);
-        *(int*)ebk(head) = (int)head;
-        *(int*)ebl(head) = (int)head;
+        std.gl._Node* node = (std.gl._Node*)*(int*)GlNodeLeft(head);
+        *(int*)GlNodeLeft(head) = (int)head;
+        *(int*)GlNodeParent(head) = (int)head;
         *(int*)((nint)self + 24) = 0;
         while (node != head) {
             // The successor is read before the node is destroyed and freed, because the node's
             // memory is gone afterwards.
-            std.gl._Node* next = (std.gl._Node*)*(int*)ebk(node);
+            std.gl._Node* next = (std.gl._Node*)*(int*)GlNodeLeft(node);
             DestroyFieldNode((std.gu*)((nint)self + 8), node);
             DeallocateFieldNode((std.gu*)((nint)self + 8), node, 1U);
             node = next;
@@ -61,12 +64,12 @@ internal partial class Module1
     internal static unsafe void ClearBodyList(std.gc* self)
     {
         std.gm._Node* head = (std.gm._Node*)*(int*)((nint)self + 20);
-        std.gm._Node* node = (std.gm._Node*)*(int*)ebb(head);
-        *(int*)ebb(head) = (int)head;
+        std.gm._Node* node = (std.gm._Node*)*(int*)GmNodeLeft(head);
+        *(int*)GmNodeLeft(head) = (int)head;
         *(int*)GetBodyNodePrev(head) = (int)head;
         *(int*)((nint)self + 24) = 0;
         while (node != head) {
-            std.gm._Node* next = (std.gm._Node*)*(int*)ebb(node);
+            std.gm._Node* next = (std.gm._Node*)*(int*)GmNodeLeft(node);
             DestroyBodyNode((std.gw*)((nint)self + 8), node);
             DeallocateBodyNode((std.gw*)((nint)self + 8), node, 1U);
             node = next;
@@ -195,7 +198,7 @@ internal partial class Module1
     internal static unsafe void DestructFieldNode(std.gl._Node* node)
     {
         // The CMimeField sits 8 bytes into the node, after the two links.
-        dzm((CMimeField*)((nint)node + 8));
+        MimeFieldDestruct((CMimeField*)((nint)node + 8));
     }
 
     internal static unsafe int dmtGetLastPdfError(int fDisplayErrorInfo, sbyte* szLastErrorDesc)
@@ -663,7 +666,7 @@ internal partial class Module1
             result = null;
         }
         else {
-            dzw(codec, (sbyte*)Data, DataDim, false);
+            InitMimeCodeBase(codec, (sbyte*)Data, DataDim, false);
             size = dzx(codec);
             // When the decoded size is 0, the function returns null instead of allocating an empty
             // buffer.
@@ -711,7 +714,7 @@ internal partial class Module1
     internal static unsafe std.fz.gb* FieldListBegin(std.fz* self, std.fz.gb* result)
     {
         std.gl._Node* head = (std.gl._Node*)*(int*)((nint)self + 20);
-        InitFieldIterator(result, (std.gl._Node*)*(int*)ebk(head), self);
+        InitFieldIterator(result, (std.gl._Node*)*(int*)GlNodeLeft(head), self);
         return result;
     }
 
@@ -743,7 +746,7 @@ internal partial class Module1
         if (!HasContainer((std._Iterator_base_aux*)self)) {
             _invalid_parameter_noinfo();
         }
-        if (*(int*)((nint)self + 4) == *(int*)((nint)edf((std._Iterator_base_aux*)self) + 20)) {
+        if (*(int*)((nint)self + 4) == *(int*)((nint)GetAuxContainer((std._Aux_cont*)*(int*)self) + 20)) {
             _invalid_parameter_noinfo();
         }
         CMimeField* field = GetNodeField((std.gl._Node*)*(int*)((nint)self + 4));
@@ -760,7 +763,7 @@ internal partial class Module1
     internal static unsafe std.gc.ge* BodyListBegin(std.gc* self, std.gc.ge* result)
     {
         std.gm._Node* head = (std.gm._Node*)*(int*)((nint)self + 20);
-        InitBodyIterator(result, (std.gm._Node*)*(int*)ebb(head), self);
+        InitBodyIterator(result, (std.gm._Node*)*(int*)GmNodeLeft(head), self);
         return result;
     }
 
@@ -775,7 +778,7 @@ internal partial class Module1
         if (!HasContainer((std._Iterator_base_aux*)self)) {
             _invalid_parameter_noinfo();
         }
-        if (*(int*)((nint)self + 4) == *(int*)((nint)edf((std._Iterator_base_aux*)self) + 20)) {
+        if (*(int*)((nint)self + 4) == *(int*)((nint)GetAuxContainer((std._Aux_cont*)*(int*)self) + 20)) {
             _invalid_parameter_noinfo();
         }
         CMimeBody** body = GetNodeBody((std.gm._Node*)*(int*)((nint)self + 4));
@@ -815,7 +818,7 @@ internal partial class Module1
 
     internal static unsafe std.gr* InitIteratorBase(std.gr* self)
     {
-        dzi((std._Iterator_base_aux*)self);
+        InitIteratorBaseAux((std._Iterator_base_aux*)self);
         return self;
     }
 
@@ -871,10 +874,10 @@ internal partial class Module1
         if (!HasContainer((std._Iterator_base_aux*)self)) {
             _invalid_parameter_noinfo();
         }
-        if (*(int*)((nint)self + 4) == *(int*)((nint)edf((std._Iterator_base_aux*)self) + 20)) {
+        if (*(int*)((nint)self + 4) == *(int*)((nint)GetAuxContainer((std._Aux_cont*)*(int*)self) + 20)) {
             _invalid_parameter_noinfo();
         }
-        *(int*)((nint)self + 4) = *(int*)ebk((std.gl._Node*)*(int*)((nint)self + 4));
+        *(int*)((nint)self + 4) = *(int*)GlNodeLeft((std.gl._Node*)*(int*)((nint)self + 4));
         std.fz.ga* result = self;
         return result;
     }
@@ -910,10 +913,10 @@ internal partial class Module1
         if (!HasContainer((std._Iterator_base_aux*)self)) {
             _invalid_parameter_noinfo();
         }
-        if (*(int*)((nint)self + 4) == *(int*)((nint)edf((std._Iterator_base_aux*)self) + 20)) {
+        if (*(int*)((nint)self + 4) == *(int*)((nint)GetAuxContainer((std._Aux_cont*)*(int*)self) + 20)) {
             _invalid_parameter_noinfo();
         }
-        *(int*)((nint)self + 4) = *(int*)ebb((std.gm._Node*)*(int*)((nint)self + 4));
+        *(int*)((nint)self + 4) = *(int*)GmNodeLeft((std.gm._Node*)*(int*)((nint)self + 4));
         std.gc.gd* result = self;
         return result;
     }
@@ -951,7 +954,7 @@ internal partial class Module1
 
     internal static unsafe std.gc.gd* InitBodyIteratorAt(std.gc.gd* self, std.gm._Node* _Pnode, std.gc* _Plist)
     {
-        ebi((std.gq*)self);
+        InitIteratorGq((std.gq*)self);
         *(int*)((nint)self + 4) = (int)_Pnode;
         if (_Plist == null) {
             _invalid_parameter_noinfo();

@@ -3,6 +3,8 @@ using System.Runtime.InteropServices;
 using System.Xml;
 using System.Security.Cryptography.Xml;
 
+namespace ElmeNia;
+
 internal unsafe partial class Module1
 {
     internal static void CopyDateTimeFirstBlob(DATE_TIME* dateTime, INFO_DER_BLOB* @out, byte** nextData)
@@ -328,11 +330,6 @@ internal unsafe partial class Module1
             if (killed != 0)
                 break;
         }
-    }
-    internal static long MakeGmTime(tm* _Tm)
-    {
-        long time = _mkgmtime64(_Tm);
-        return time;
     }
     internal static int dmtGetLastXmlError(int fDisplayErrorInfo,
         sbyte* szLastErrorDesc)
@@ -763,16 +760,6 @@ internal unsafe partial class Module1
         fields[8] = 0;
         fields[9] = 0;
     }
-    internal static tm* GmTime(long* _Time)
-    {
-        tm* result = _gmtime64(_Time);
-        return result;
-    }
-    internal static tm* LocalTime(long* _Time)
-    {
-        tm* result = _localtime64(_Time);
-        return result;
-    }
     internal static long MakeTime(tm* _Tm)
     {
         long result = _mktime64(_Tm);
@@ -826,9 +813,9 @@ internal unsafe partial class Module1
         // The extra 4 covers ": " after the name and CRLF after the value, matching what
         // MimeFieldStore writes.
         uint length = ewj((std.cc*)field) + 4;
-        codec = emk(edo(field));
+        codec = emk(GetFieldName(field));
         FieldCodeSetCharset(codec, evf((std.cc*)((byte*)field + 56)));
-        dzw((CMimeCodeBase*)codec, evf((std.cc*)((byte*)field + 28)), ewj((std.cc*)((byte*)field + 28)), true);
+        InitMimeCodeBase((CMimeCodeBase*)codec, evf((std.cc*)((byte*)field + 28)), ewj((std.cc*)((byte*)field + 28)), true);
         length += dzx((CMimeCodeBase*)codec);
         if (codec != null)
             FieldCodeDelete(codec, 1);
@@ -860,9 +847,9 @@ internal unsafe partial class Module1
             pszData++;
             *pszData = 32;
             pszData++;
-            codec = emk(edo(field));
+            codec = emk(GetFieldName(field));
             FieldCodeSetCharset(codec, evf((std.cc*)((byte*)field + 56)));
-            dzw((CMimeCodeBase*)codec, evf((std.cc*)((byte*)field + 28)), ewj((std.cc*)((byte*)field + 28)), true);
+            InitMimeCodeBase((CMimeCodeBase*)codec, evf((std.cc*)((byte*)field + 28)), ewj((std.cc*)((byte*)field + 28)), true);
             encoded = dzy((CMimeCodeBase*)codec, (byte*)pszData, nMaxSize - headerLength);
             if (codec != null)
                 FieldCodeDelete(codec, 1);
@@ -922,7 +909,7 @@ internal unsafe partial class Module1
     }
     internal static void MimeHeaderClear(CMimeHeader* header)
     {
-        ebm((std.fz*)((byte*)header + 4));
+        ClearFieldList((std.fz*)((byte*)header + 4));
     }
     internal static uint MimeBodyGetText(CMimeBody* body, sbyte* pbText, uint nMaxSize)
     {
@@ -947,17 +934,17 @@ internal unsafe partial class Module1
     }
     internal static std.fz.ga* ListBegin(std.fz* list, std.fz.ga* iterator)
     {
-        eek(iterator, *(int*)ebk(*(int*)((byte*)list + 20)), list);
+        InitFieldIteratorAt(iterator, (std.gl._Node*)*(int*)GlNodeLeft((std.gl._Node*)*(int*)((byte*)list + 20)), list);
         return iterator;
     }
     internal static std.fz.ga* ListEnd(std.fz* list, std.fz.ga* iterator)
     {
-        eek(iterator, *(int*)((byte*)list + 20), list);
+        InitFieldIteratorAt(iterator, (std.gl._Node*)*(int*)((byte*)list + 20), list);
         return iterator;
     }
     internal static std.fz.gb* ListIteratorConstruct(std.fz.gb* iterator)
     {
-        eek((std.fz.ga*)iterator);
+        ResetFieldIterator((std.fz.ga*)iterator);
         return iterator;
     }
 }

@@ -1,6 +1,8 @@
 using System;
 using System.Runtime.InteropServices;
 
+namespace ElmeNia;
+
 internal partial class Module1
 {
     internal static unsafe sbyte* strchr(sbyte* _Str, int _Ch)

@@ -225,11 +225,6 @@ namespace ElmeNia
 
         // **************************************************************
 
-        internal unsafe static Int64 MakeGmTime(tm* _Tm)
-        {
-            return ((Int64)(_mkgmtime64(_Tm)));
-        }
-
         internal unsafe static byte* EncodeSetOf(uint dwBufferLength, uint* dwTypeBufferLen)
         {
             uint m = dwBufferLength;
@@ -296,7 +291,7 @@ namespace ElmeNia
             {
                 *dwTypeBufferLen = 2;
                 type_buff = (byte*)dmtAlloc(*dwTypeBufferLen);
-                *(sbyte*)type_buff = (sbyte)unchecked((byte)0xa0);
+                *(sbyte*)type_buff = unchecked((sbyte)0xa0);
                 *(sbyte*)(type_buff + 1) = (sbyte)dwBufferLength;
             }
             else
@@ -316,7 +311,7 @@ namespace ElmeNia
                 };
                 *dwTypeBufferLen = (uint)(NumberOfLenBytes + 2);
                 type_buff = (byte*)dmtAlloc(*dwTypeBufferLen);
-                *(sbyte*)(type_buff + 0) = (sbyte)unchecked((byte)0xa0);
+                *(sbyte*)(type_buff + 0) = unchecked((sbyte)0xa0);
                 *(sbyte*)(type_buff + 1) = (sbyte)(NumberOfLenBytes | 0x80);
                 {
                     sbyte bigByte;
@@ -462,7 +457,7 @@ namespace ElmeNia
             {
                 *dwTypeBufferLen = 2;
                 type_buff = (byte*)dmtAlloc(*dwTypeBufferLen);
-                *(sbyte*)type_buff = (sbyte)unchecked((byte)0xA4);
+                *(sbyte*)type_buff = unchecked((sbyte)0xA4);
                 *(sbyte*)(type_buff + 1) = (sbyte)dwBufferLength;
             }
             else
@@ -482,7 +477,7 @@ namespace ElmeNia
                 };
                 *dwTypeBufferLen = (uint)(NumberOfLenBytes + 2);
                 type_buff = (byte*)dmtAlloc(*dwTypeBufferLen);
-                *(sbyte*)(type_buff + 0) = (sbyte)unchecked((byte)0xA4);
+                *(sbyte*)(type_buff + 0) = unchecked((sbyte)0xA4);
                 *(sbyte*)(type_buff + 1) = (sbyte)(NumberOfLenBytes | 0x80);
                 {
                     sbyte bigByte;
@@ -641,12 +636,12 @@ namespace ElmeNia
         {
             if (gpDimatekTimestamp != null)
             {
-                dza(gpDimatekTimestamp);
+                dyw(gpDimatekTimestamp);
                 dmtFree((void*)gpDimatekTimestamp);
                 gpDimatekTimestamp = null;
             };
             gpDimatekTimestamp = (DIMATEK_TIMESTAMP*)dmtAlloc(32);
-            dyz(gpDimatekTimestamp);
+            dyv(gpDimatekTimestamp);
             return 0;
         }
 
@@ -945,7 +940,7 @@ namespace ElmeNia
             { evn(*(int*)c); };
             *(int*)c = 0;
             *(int*)((byte*)c + 4) = 0;
-            egw((CSTDSTRING*)((byte*)c + 8), Boundary);
+            StdStringAssign((CSTDSTRING*)((byte*)c + 8), Boundary);
         }
 
         internal unsafe static sbyte* GetMimeBodyPartBuffer(CMIMEBODYPART* c, uint* BufferDim)
@@ -999,10 +994,10 @@ namespace ElmeNia
 
         internal unsafe static void DestroyTreeFz(std.fz* c)
         {
-            ebm(c);
-            ebs((std.gv*)((byte*)c + 12), GlNodeLeft(*(std.gl._Node**)((byte*)c + 20)));
-            ebs((std.gv*)((byte*)c + 12), GlNodeParent(*(std.gl._Node**)((byte*)c + 20)));
-            ebp((std.gu*)((byte*)c + 8), *(std.gl._Node**)((byte*)c + 20), 1 /* TRUE */);
+            ClearFieldList(c);
+            DestroyFieldNodePtr((std.gv*)((byte*)c + 12), GlNodeLeft(*(std.gl._Node**)((byte*)c + 20)));
+            DestroyFieldNodePtr((std.gv*)((byte*)c + 12), GlNodeParent(*(std.gl._Node**)((byte*)c + 20)));
+            DeallocateFieldNode((std.gu*)((byte*)c + 8), *(std.gl._Node**)((byte*)c + 20), 1 /* TRUE */);
             *(std.gl._Node**)((byte*)c + 20) = null;
         }
 
@@ -1024,11 +1019,11 @@ namespace ElmeNia
 
         internal unsafe static void DestroyTreeGc(std.gc* c)
         {
-            ebu(c);
+            ClearBodyList(c);
 
-            ebz((std.gx*)((byte*)c + 12), GmNodeLeft(*(std.gm._Node**)((byte*)c + 20)));
-            ebz((std.gx*)((byte*)c + 12), ebt(*(std.gm._Node**)((byte*)c + 20)));
-            ebw((std.gw*)((byte*)c + 8), *(std.gm._Node**)((byte*)c + 20), 1 /* TRUE */);
+            DestroyBodyNodePtr((std.gx*)((byte*)c + 12), GmNodeLeft(*(std.gm._Node**)((byte*)c + 20)));
+            DestroyBodyNodePtr((std.gx*)((byte*)c + 12), GetBodyNodePrev(*(std.gm._Node**)((byte*)c + 20)));
+            DeallocateBodyNode((std.gw*)((byte*)c + 8), *(std.gm._Node**)((byte*)c + 20), 1 /* TRUE */);
             *(std.gm._Node**)((byte*)c + 20) = null;
         }
 

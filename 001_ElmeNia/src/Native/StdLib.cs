@@ -1,0 +1,127 @@
+using System.Collections.Generic;
+using System.IO;
+using System.Runtime.InteropServices;
+
+namespace ElmeNia
+{
+    // std::string, the file streams and the ATL smart pointers the library calls.
+    internal unsafe partial class Module1
+    {
+        private static readonly sbyte* s_empty = (sbyte*)Marshal.StringToHGlobalAnsi("");
+
+        // std.cc (28 bytes): 4 heap buffer, 20 size, 24 capacity.
+        internal static sbyte* evf(std.cc* s)
+        {
+            sbyte* p = *(sbyte**)((byte*)s + 4);
+            if (p == null) return s_empty;
+            return p;
+        }
+
+        internal static sbyte* ewd(std.cc* s) { return evf(s); }
+        internal static uint ewj(std.cc* s) { return *(uint*)((byte*)s + 20); }
+        internal static sbyte* ewi(std.cc* s, uint index) { return evf(s) + index; }
+
+        internal static void ewf(std.cc* s, sbyte* text, uint count)
+        {
+            sbyte* p = (sbyte*)@new(count + 1);
+            memcpy(p, text, count);
+            eve(s);
+            *(sbyte**)((byte*)s + 4) = p;
+            *(uint*)((byte*)s + 20) = count;
+            *(uint*)((byte*)s + 24) = count;
+        }
+
+        internal static void ewc(std.cc* s, sbyte* text) { ewf(s, text, strlen(text)); }
+        internal static void ewc(std.cc* s, std.cc* other) { ewf(s, evf(other), ewj(other)); }
+
+        internal static void eve(std.cc* s)
+        {
+            free(*(sbyte**)((byte*)s + 4));
+            *(sbyte**)((byte*)s + 4) = null;
+            *(uint*)((byte*)s + 20) = 0;
+            *(uint*)((byte*)s + 24) = 0;
+        }
+
+        internal static void ewg(std.cc* s) { eve(s); }
+
+        // find(ch, offset): the index, or npos.
+        internal static uint ewo(std.cc* s, int ch, uint offset)
+        {
+            for (uint i = offset; i < ewj(s); i++)
+                if (evf(s)[i] == (sbyte)ch) return i;
+            return *dwm;
+        }
+
+        // File streams: the slot at 0 holds the number of an open file in this table.
+        private static readonly Dictionary<int, FileStream> s_files = new Dictionary<int, FileStream>();
+
+        private static FileStream StreamOf(int* slot)
+        {
+            FileStream file;
+            return slot != null && s_files.TryGetValue(*slot, out file) ? file : null;
+        }
+
+        internal static bool evk(std.ce* s) { return StreamOf((int*)s) != null; }
+        internal static bool evz(std.cl* s) { return StreamOf((int*)s) != null; }
+
+        internal static void evg(std.cd* s, sbyte* buffer, int count)
+        {
+            byte[] data = new byte[count];
+            int read = StreamOf((int*)s).Read(data, 0, count);
+            Marshal.Copy(data, 0, (System.IntPtr)buffer, read);
+        }
+
+        internal static void evw(std.cl* s, sbyte* buffer, int count)
+        {
+            byte[] data = new byte[count];
+            Marshal.Copy((System.IntPtr)buffer, data, 0, count);
+            StreamOf((int*)s).Write(data, 0, count);
+        }
+
+        internal static void evx(std.cl* s) { StreamOf((int*)s).Flush(); }
+
+        internal static void ewb(std.cl* s)
+        {
+            StreamOf((int*)s).Dispose();
+            s_files.Remove(*(int*)s);
+        }
+
+        // List bases: the container base holds nothing of its own.
+        internal static void eaz(std.gn* c) { DestroyContainerBaseAux((std._Container_base_aux*)c); }
+        internal static void ebf(std.go* c) { DestroyContainerBaseAux((std._Container_base_aux*)c); }
+
+        // ATL CComPtr: the interface pointer at 0, reference counted.
+        private static void ReleasePtr(int* slot)
+        {
+            if (*slot != 0) Marshal.Release((System.IntPtr)(*slot));
+        }
+
+        internal static void dxl(ATL.cf* c) { ReleasePtr((int*)c); }
+        internal static void dxr(ATL.cj* c) { ReleasePtr((int*)c); }
+        internal static void dyl(ATL.cg* c) { ReleasePtr((int*)c); }
+        internal static void eeu(ATL.hj* c) { ReleasePtr((int*)c); }
+
+        internal static ATL.cg* dym(ATL.cg* c, int lp)
+        {
+            *(int*)c = lp;
+            if (lp != 0) Marshal.AddRef((System.IntPtr)lp);
+            return c;
+        }
+
+        internal static ATL.cj* dxx(ATL.cj* c, int lp)
+        {
+            *(int*)c = lp;
+            if (lp != 0) Marshal.AddRef((System.IntPtr)lp);
+            return c;
+        }
+
+        // AtlComPtrAssign.
+        internal static IUnknown* dws(IUnknown** pp, IUnknown* lp)
+        {
+            if (lp != null) Marshal.AddRef((System.IntPtr)lp);
+            if (*pp != null) Marshal.Release((System.IntPtr)(*pp));
+            *pp = lp;
+            return lp;
+        }
+    }
+}
