@@ -82,14 +82,8 @@ Public Class GartevexElmenia
     ''' </summary>
     Public Function Elmenia_VerificaPIN(pSmartCard_CodicePin As String, TextStato As Object) As String
         Dim mNome As String = CertNome, mSerial As String = CertSerialNumber
-        Dim mRis As Integer = ElmeNiaEntry.SearchCertOnCard(NomeCSPDLL, mNome, mSerial)
-        Dim mErrore As String = ""
-        If mRis <= 0 Then
-            mErrore = Elmenia_Messaggio(mRis)
-        ElseIf Len(pSmartCard_CodicePin) < 4 Or Len(pSmartCard_CodicePin) > 8 Then
-            mErrore = "ERROR - PIN LENGTH OUT OF RANGE"
-        End If
-        If TextStato IsNot Nothing Then TextStato.Text = IIf(mErrore = "", "PIN Corretto", mErrore)
+        Dim mErrore As String = ErroreCarta(ElmeNiaEntry.SearchCertOnCard(NomeCSPDLL, mNome, mSerial), pSmartCard_CodicePin)
+        If TextStato IsNot Nothing Then TextStato.Text = IIf(mErrore = "", "Verifica PIN eseguita", mErrore)
         Return IIf(mErrore = "", "1|", "0|" & mErrore)
     End Function
 
@@ -111,15 +105,18 @@ Public Class GartevexElmenia
         End Select
     End Function
 
+    ' "" when the card search found the certificate and the PIN has a length the card takes (4 to
+    ' 8), else the message.
+    Private Function ErroreCarta(ByVal pRisRicerca As Integer, ByVal pSmartCard_CodicePin As String) As String
+        If pRisRicerca <= 0 Then Return Elmenia_Messaggio(pRisRicerca)
+        If Len(pSmartCard_CodicePin) < 4 Or Len(pSmartCard_CodicePin) > 8 Then Return "ERROR - PIN LENGTH OUT OF RANGE"
+        Return ""
+    End Function
+
     ' After the card search: the certificate the card's CSP registered in the user's store signs
     ' the file as .p7m through GartevexDSS.
     Private Function FirmaCertificatoTrovato(ByVal pRisRicerca As Integer, ByVal pSerial As String, MioNomeFileIn As String, MioNomeFileOut As String, TextStato As Object, pSmartCard_CodicePin As String) As String
-        Dim mErrore As String = ""
-        If pRisRicerca <= 0 Then
-            mErrore = Elmenia_Messaggio(pRisRicerca)
-        ElseIf Len(pSmartCard_CodicePin) < 4 Or Len(pSmartCard_CodicePin) > 8 Then
-            mErrore = "ERROR - PIN LENGTH OUT OF RANGE"
-        End If
+        Dim mErrore As String = ErroreCarta(pRisRicerca, pSmartCard_CodicePin)
         If mErrore <> "" Then
             If TextStato IsNot Nothing Then TextStato.Text = mErrore
             Return "|0|" & mErrore

@@ -112,12 +112,16 @@ Public Class FirmaRemotaTests
     Public Sub New(servizio As ServizioFirmaRemota)
     End Sub
 
+    Private Shared Function Documento() As String
+        Dim doc As String = Path.Combine(Certs.NewFolder(), "doc.txt")
+        File.WriteAllText(doc, "prova")
+        Return doc
+    End Function
+
     ' J7 with the OTP, and J8: a session is opened, signs without OTP, and is closed.
     <Fact>
     Public Sub J7_J8_SignWithOtpAndInASession()
-        Dim d As String = Certs.NewFolder()
-        Dim doc As String = Path.Combine(d, "doc.txt")
-        File.WriteAllText(doc, "prova")
+        Dim doc As String = Documento()
         Dim fr As New GartevexFirmaRemota()
         Assert.Equal(doc & ".p7m|1|", fr.FirmaRemota_FirmaFile(doc, doc & ".p7m", Utente, Password, Otp, "", "", True))
         Dim cms As New CmsSignedData(File.ReadAllBytes(doc & ".p7m"))
@@ -133,9 +137,7 @@ Public Class FirmaRemotaTests
     ' The service's refusals: 0003 wrong user or password, 0004 wrong OTP.
     <Fact>
     Public Sub ServiceRefusalsGiveTheirMessages()
-        Dim d As String = Certs.NewFolder()
-        Dim doc As String = Path.Combine(d, "doc.txt")
-        File.WriteAllText(doc, "prova")
+        Dim doc As String = Documento()
         Dim fr As New GartevexFirmaRemota()
         Assert.Equal("|0|Nome utente o Password di firma remota errati", fr.FirmaRemota_FirmaFile(doc, doc & ".p7m", Utente, "sbagliata", Otp, "", "", True))
         Assert.Equal("|0|Codice OTP non valido", fr.FirmaRemota_FirmaFile(doc, doc & ".p7m", Utente, Password, "999999", "", "", True))
