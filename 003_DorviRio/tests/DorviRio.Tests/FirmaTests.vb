@@ -89,7 +89,7 @@ Public Class ServizioFirmaRemota
         mServer = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ArubaSign.exe") & """") With {.UseShellExecute = False})
         For i As Integer = 1 To 100
             Try
-                Using t As New Net.Sockets.TcpClient("127.0.0.1", 8092)
+                Using t As New System.Net.Sockets.TcpClient("127.0.0.1", 8092)
                 End Using
                 Exit For
             Catch ex As Exception
