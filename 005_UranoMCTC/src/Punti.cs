@@ -17,7 +17,7 @@ namespace UranoMCTC
         {
             try
             {
-                var request = (FtpWebRequest)WebRequest.Create("ftp://ftp.dtt/PUNTI-I");
+                var request = (FtpWebRequest)WebRequest.Create(Properties.Settings.Default.FtpHost + "/PUNTI-I");
                 request.Credentials = new NetworkCredential(dati.Username, dati.Password);
                 request.Method = WebRequestMethods.Ftp.UploadFile;
 
@@ -50,7 +50,7 @@ namespace UranoMCTC
         {
             try
             {
-                var downloadRequest = (FtpWebRequest)WebRequest.Create("ftp://ftp.dtt/PUNTI-O");
+                var downloadRequest = (FtpWebRequest)WebRequest.Create(Properties.Settings.Default.FtpHost + "/PUNTI-O");
                 downloadRequest.Credentials = new NetworkCredential(dati.Username, dati.Password);
                 downloadRequest.Method = WebRequestMethods.Ftp.DownloadFile;
 
