@@ -78,10 +78,10 @@ def tabella(corpo, cancella, inserisci):
 
 
 def carica_punti_o(corpo, _, __):
-    testo = base64.b64decode(corpo["FilePuntiO"]).decode("utf-8")
-    with open(percorso("PUNTI-O.txt"), "w", encoding="utf-8") as f:
-        f.write(testo)
-    return risposta(200, len(testo.splitlines()))
+    dati = base64.b64decode(corpo["FilePuntiO"])
+    with open(percorso("PUNTI-O.txt"), "wb") as f:
+        f.write(dati)
+    return risposta(200, len(dati.splitlines()))
 
 
 def carica_pdf(corpo, _, __):
