@@ -28,10 +28,7 @@ namespace UranoMCTC.Tests
             Attendi(PortaFtp);
             Attendi(PortaApi);
             File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UranoMCTC.exe.config"),
-                "<configuration><configSections><sectionGroup name=\"applicationSettings\" type=\"System.Configuration.ApplicationSettingsGroup, System\">" +
-                "<section name=\"UranoMCTC.Properties.Settings\" type=\"System.Configuration.ClientSettingsSection, System\" /></sectionGroup></configSections>" +
-                "<applicationSettings><UranoMCTC.Properties.Settings><setting name=\"FtpHost\" serializeAs=\"String\"><value>ftp://127.0.0.1:" + PortaFtp +
-                "</value></setting></UranoMCTC.Properties.Settings></applicationSettings></configuration>");
+                File.ReadAllText(Path.Combine(radice, "005_UranoMCTC/src/App.config")).Replace("ftp://ftp.dtt", "ftp://127.0.0.1:" + PortaFtp));
         }
 
         public static Process Avvia(string programma, string argomenti) =>
