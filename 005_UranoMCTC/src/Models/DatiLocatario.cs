@@ -112,7 +112,7 @@ namespace UranoMCTC.Models
 
                             if (datiProprietario.Item != null)
                             {
-                                if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaFisicaType")
+                                if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaFisicaVeicoloLocatoType")
                                 {
                                     PersonaFisicaVeicoloLocatoType datapersonafisica = (PersonaFisicaVeicoloLocatoType)datiProprietario.Item;
 
@@ -178,13 +178,13 @@ namespace UranoMCTC.Models
                                         CodISTATNascita = "";
                                     }
 
-                                    // Residence items are read by position: index 0 is the Italian
-                                    // town, 2 the province and 1 the foreign place, so the order
-                                    // of Items must match these indexes.
+                                    // Residence items are read by position, in the order the service
+                                    // sends them: the province at 0 and the town at 1, or the foreign
+                                    // place alone at 0.
                                     if (datapersonafisica.ItemsElementName.Contains(ItemsChoiceType.comuneResidenza))
                                     {
-                                        ComuneResidenza = datapersonafisica.Items[0].ToString();
-                                        ProvinciaResidenza = datapersonafisica.Items[2].ToString();
+                                        ComuneResidenza = datapersonafisica.Items[1].ToString();
+                                        ProvinciaResidenza = datapersonafisica.Items[0].ToString();
 
                                         StatoResidenza = "";
                                         CapResidenza = "";
@@ -193,7 +193,7 @@ namespace UranoMCTC.Models
                                     }
                                     else if (datapersonafisica.ItemsElementName.Contains(ItemsChoiceType.datiResidenzaEstera))
                                     {
-                                        LuogoEsteroOutputType residenzaEstero = (LuogoEsteroOutputType)datapersonafisica.Items[1];
+                                        LuogoEsteroOutputType residenzaEstero = (LuogoEsteroOutputType)datapersonafisica.Items[0];
 
                                         LocalitaEsteraResidenza = residenzaEstero.localitaEstera;
                                         StatoResidenza = residenzaEstero.codiceInternazionaleEstero;
@@ -203,7 +203,7 @@ namespace UranoMCTC.Models
                                     // ran.
                                     IndirizzoResidenza = datapersonafisica.indirizzoResidenza;
                                 }
-                                else if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaGiuridicaType")
+                                else if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaGiuridicaVeicoloLocatoType")
                                 {
                                     PersonaGiuridicaVeicoloLocatoType datapersonaGiuridica = (PersonaGiuridicaVeicoloLocatoType)datiProprietario.Item;
 

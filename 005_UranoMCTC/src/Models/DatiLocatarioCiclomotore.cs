@@ -108,7 +108,7 @@ namespace UranoMCTC.Models
 
                             if (datiProprietario.Item != null)
                             {
-                                if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaFisicaType")
+                                if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaFisicaVeicoloLocatoType")
                                 {
                                     PersonaFisicaVeicoloLocatoType datapersonafisica = (PersonaFisicaVeicoloLocatoType)datiProprietario.Item;
 
@@ -176,13 +176,13 @@ namespace UranoMCTC.Models
                                         CodISTATNascita = "";
                                     }
 
-                                    // Items is read by fixed index: 0 for the town, 2 for the
-                                    // province, 1 for the foreign residence, matching the order of
-                                    // the choice elements.
+                                    // Items is read by fixed index, in the order the service sends
+                                    // them: 0 for the province, 1 for the town, or 0 for the foreign
+                                    // residence.
                                     if (datapersonafisica.ItemsElementName.Contains(ItemsChoiceType.comuneResidenza))
                                     {
-                                        ComuneResidenza = datapersonafisica.Items[0].ToString();
-                                        ProvinciaResidenza = datapersonafisica.Items[2].ToString();
+                                        ComuneResidenza = datapersonafisica.Items[1].ToString();
+                                        ProvinciaResidenza = datapersonafisica.Items[0].ToString();
 
                                         StatoResidenza = "";
                                         CapResidenza = "";
@@ -191,7 +191,7 @@ namespace UranoMCTC.Models
                                     }
                                     else if (datapersonafisica.ItemsElementName.Contains(ItemsChoiceType.datiResidenzaEstera))
                                     {
-                                        LuogoEsteroOutputType residenzaEstero = (LuogoEsteroOutputType)datapersonafisica.Items[1];
+                                        LuogoEsteroOutputType residenzaEstero = (LuogoEsteroOutputType)datapersonafisica.Items[0];
 
                                         LocalitaEsteraResidenza = residenzaEstero.localitaEstera;
                                         StatoResidenza = residenzaEstero.codiceInternazionaleEstero;
@@ -199,7 +199,7 @@ namespace UranoMCTC.Models
 
                                     IndirizzoResidenza = datapersonafisica.indirizzoResidenza;
                                 }
-                                else if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaGiuridicaType")
+                                else if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaGiuridicaVeicoloLocatoType")
                                 {
                                     PersonaGiuridicaVeicoloLocatoType datapersonaGiuridica = (PersonaGiuridicaVeicoloLocatoType)datiProprietario.Item;
 

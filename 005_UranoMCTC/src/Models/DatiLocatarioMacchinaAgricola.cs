@@ -173,7 +173,7 @@ namespace UranoMCTC.Models
                                     #region Persona fisica
                                     // The holder is either a natural person or a legal entity; any
                                     // other type leaves every field empty.
-                                    if (NomeNodo(proprietario.Item.ToString()) == "PersonaFisicaType")
+                                    if (NomeNodo(proprietario.Item.ToString()) == "PersonaFisicaVeicoloLocatoType")
                                     {
                                         dettaglioMacchinaAgricolaLocatarioClient.PersonaFisicaVeicoloLocatoType personaFisica =
                                             (dettaglioMacchinaAgricolaLocatarioClient.PersonaFisicaVeicoloLocatoType)
@@ -253,10 +253,10 @@ namespace UranoMCTC.Models
                                         if (personaFisica.ItemsElementName.Contains(dettaglioMacchinaAgricolaLocatarioClient
                                             .ItemsChoiceType.comuneResidenza))
                                         {
-                                            // Position matters here: Items[0] is taken as the
-                                            // municipality and Items[2] as the province.
-                                            ComuneResidenza = personaFisica.Items[0].ToString();
-                                            ProvinciaResidenza = personaFisica.Items[2].ToString();
+                                            // Position matters here: Items[1] is taken as the
+                                            // municipality and Items[0] as the province.
+                                            ComuneResidenza = personaFisica.Items[1].ToString();
+                                            ProvinciaResidenza = personaFisica.Items[0].ToString();
                                             StatoResidenza = "";
                                             CapResidenza = "";
                                             CodiceCatastaleResidenza = "";
@@ -266,7 +266,7 @@ namespace UranoMCTC.Models
                                         {
                                             dettaglioMacchinaAgricolaLocatarioClient.LuogoEsteroOutputType esteroOutputType =
                                                 (dettaglioMacchinaAgricolaLocatarioClient.LuogoEsteroOutputType)
-                                                personaFisica.Items[1];
+                                                personaFisica.Items[0];
 
                                             LocalitaEsteraResidenza = esteroOutputType.localitaEstera;
                                             StatoResidenza = esteroOutputType.codiceInternazionaleEstero;
@@ -276,7 +276,7 @@ namespace UranoMCTC.Models
                                     }
                                     #endregion
                                     #region Persona giuridica
-                                    else if (NomeNodo(proprietario.Item.ToString()) == "PersonaGiuridicaType")
+                                    else if (NomeNodo(proprietario.Item.ToString()) == "PersonaGiuridicaVeicoloLocatoType")
                                     {
                                         dettaglioMacchinaAgricolaLocatarioClient.PersonaGiuridicaVeicoloLocatoType
                                             personaGiuridica =

@@ -164,7 +164,7 @@ namespace UranoMCTC.Models
                                 if (proprietario.Item != null)
                                 {
                                     #region Persona fisica
-                                    if (NomeNodo(proprietario.Item.ToString()) == "PersonaFisicaType")
+                                    if (NomeNodo(proprietario.Item.ToString()) == "PersonaFisicaVeicoloLocatoType")
                                     {
                                         dettaglioMacchinaOperatriceLocatarioClient.PersonaFisicaVeicoloLocatoType personaFisica =
                                             (dettaglioMacchinaOperatriceLocatarioClient.PersonaFisicaVeicoloLocatoType)
@@ -238,13 +238,13 @@ namespace UranoMCTC.Models
                                         }
 
                                         // The residence is an XML choice told apart by
-                                        // ItemsElementName; Items[0] and Items[2] are then read by
+                                        // ItemsElementName; Items[1] and Items[0] are then read by
                                         // position as municipality and province.
                                         if (personaFisica.ItemsElementName.Contains(dettaglioMacchinaOperatriceLocatarioClient
                                             .ItemsChoiceType.comuneResidenza))
                                         {
-                                            ComuneResidenza = personaFisica.Items[0].ToString();
-                                            ProvinciaResidenza = personaFisica.Items[2].ToString();
+                                            ComuneResidenza = personaFisica.Items[1].ToString();
+                                            ProvinciaResidenza = personaFisica.Items[0].ToString();
                                             StatoResidenza = "";
                                             CapResidenza = "";
                                             CodiceCatastaleResidenza = "";
@@ -254,7 +254,7 @@ namespace UranoMCTC.Models
                                         {
                                             dettaglioMacchinaOperatriceLocatarioClient.LuogoEsteroOutputType esteroOutputType =
                                                 (dettaglioMacchinaOperatriceLocatarioClient.LuogoEsteroOutputType)
-                                                personaFisica.Items[1];
+                                                personaFisica.Items[0];
 
                                             LocalitaEsteraResidenza = esteroOutputType.localitaEstera;
                                             StatoResidenza = esteroOutputType.codiceInternazionaleEstero;
@@ -264,7 +264,7 @@ namespace UranoMCTC.Models
                                     }
                                     #endregion
                                     #region Persona giuridica
-                                    else if (NomeNodo(proprietario.Item.ToString()) == "PersonaGiuridicaType")
+                                    else if (NomeNodo(proprietario.Item.ToString()) == "PersonaGiuridicaVeicoloLocatoType")
                                     {
                                         dettaglioMacchinaOperatriceLocatarioClient.PersonaGiuridicaVeicoloLocatoType
                                             personaGiuridica =

@@ -107,8 +107,8 @@ namespace UranoMCTC.Models
                                 {
                                     // The string compared is the class name, not the XML element
                                     // name; this branch runs only if the runtime class is called
-                                    // PersonaFisicaType.
-                                    if (NomeNodo(dpvlt.Item.ToString()) == "PersonaFisicaType")
+                                    // PersonaFisicaVeicoloLocatoType.
+                                    if (NomeNodo(dpvlt.Item.ToString()) == "PersonaFisicaVeicoloLocatoType")
                                     {
                                         PersonaFisicaVeicoloLocatoType plt = ((PersonaFisicaVeicoloLocatoType)dpvlt.Item);
 
@@ -174,10 +174,10 @@ namespace UranoMCTC.Models
                                         if (plt.ItemsElementName.Contains(ItemsChoiceType.comuneResidenza))
                                         {
                                             // Relies on fixed positions: the municipality at
-                                            // Items[0] and the province at Items[2], whatever
+                                            // Items[1] and the province at Items[0], whatever
                                             // order ItemsElementName lists.
-                                            ComuneResidenza = plt.Items[0].ToString();
-                                            ProvinciaResidenza = plt.Items[2].ToString();
+                                            ComuneResidenza = plt.Items[1].ToString();
+                                            ProvinciaResidenza = plt.Items[0].ToString();
                                             StatoResidenza = "";
                                             CapResidenza = "";
                                             CodiceCatastaleResidenza = "";
@@ -185,15 +185,15 @@ namespace UranoMCTC.Models
                                         else if (plt.ItemsElementName.Contains(ItemsChoiceType.datiResidenzaEstera))
                                         {
                                             // Assumes the foreign-residence element is at
-                                            // Items[1]; a different layout makes the cast throw.
-                                            LuogoEsteroOutputType leo = (LuogoEsteroOutputType)plt.Items[1];
+                                            // Items[0]; a different layout makes the cast throw.
+                                            LuogoEsteroOutputType leo = (LuogoEsteroOutputType)plt.Items[0];
                                             LocalitaEsteraResidenza = leo.localitaEstera;
                                             StatoResidenza = leo.codiceInternazionaleEstero;
                                         }
 
                                         IndirizzoResidenza = plt.indirizzoResidenza;
                                     }
-                                    else if (NomeNodo(dpvlt.Item.ToString()) == "PersonaGiuridicaType")
+                                    else if (NomeNodo(dpvlt.Item.ToString()) == "PersonaGiuridicaVeicoloLocatoType")
                                     {
                                         PersonaGiuridicaVeicoloLocatoType pgvlt = ((PersonaGiuridicaVeicoloLocatoType)dpvlt.Item);
 

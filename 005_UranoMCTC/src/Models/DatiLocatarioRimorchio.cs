@@ -101,7 +101,7 @@ namespace UranoMCTC.Models
 
                                 if (dpvlt.Item != null)
                                 {
-                                    if (NomeNodo(dpvlt.Item.ToString()) == "PersonaFisicaType")
+                                    if (NomeNodo(dpvlt.Item.ToString()) == "PersonaFisicaVeicoloLocatoType")
                                     {
                                         PersonaFisicaVeicoloLocatoType plt = ((PersonaFisicaVeicoloLocatoType)dpvlt.Item);
 
@@ -164,26 +164,26 @@ namespace UranoMCTC.Models
 
                                         if (plt.ItemsElementName.Contains(ItemsChoiceType.comuneResidenza))
                                         {
-                                            // Reads by index: the municipality at Items[0] and the
-                                            // province at Items[2].
-                                            ComuneResidenza = plt.Items[0].ToString();
-                                            ProvinciaResidenza = plt.Items[2].ToString();
+                                            // Reads by index: the municipality at Items[1] and the
+                                            // province at Items[0].
+                                            ComuneResidenza = plt.Items[1].ToString();
+                                            ProvinciaResidenza = plt.Items[0].ToString();
                                             StatoResidenza = "";
                                             CapResidenza = "";
                                             CodiceCatastaleResidenza = "";
                                         }
                                         else if (plt.ItemsElementName.Contains(ItemsChoiceType.datiResidenzaEstera))
                                         {
-                                            // Expects the foreign-residence data at Items[1];
+                                            // Expects the foreign-residence data at Items[0];
                                             // anything else there makes the cast fail.
-                                            LuogoEsteroOutputType leo = (LuogoEsteroOutputType)plt.Items[1];
+                                            LuogoEsteroOutputType leo = (LuogoEsteroOutputType)plt.Items[0];
                                             LocalitaEsteraResidenza = leo.localitaEstera;
                                             StatoResidenza = leo.codiceInternazionaleEstero;
                                         }
 
                                         IndirizzoResidenza = plt.indirizzoResidenza;
                                     }
-                                    else if (NomeNodo(dpvlt.Item.ToString()) == "PersonaGiuridicaType")
+                                    else if (NomeNodo(dpvlt.Item.ToString()) == "PersonaGiuridicaVeicoloLocatoType")
                                     {
                                         PersonaGiuridicaVeicoloLocatoType pgvlt = ((PersonaGiuridicaVeicoloLocatoType)dpvlt.Item);
 

@@ -30,9 +30,9 @@ namespace UranoMCTC.Models
         protected override void OnWriteHeaderContents(System.Xml.XmlDictionaryWriter writer, System.ServiceModel.Channels.MessageVersion messageVersion)
         {
             writer.WriteStartElement("wsse", "UsernameToken", Namespace);
-            writer.WriteAttributeString("xmlns:wsu", "http://docs.oasis-open.org/wss/2004/01/oasis-200401-wss-wssecurity-utility-1.0.xsd");
+            writer.WriteAttributeString("xmlns", "wsu", null, "http://docs.oasis-open.org/wss/2004/01/oasis-200401-wss-wssecurity-utility-1.0.xsd");
             // The token Id is a fixed string, so every message carries the same value.
-            writer.WriteAttributeString("wsu:Id", "XWSSGID-1253605895203984534550");
+            writer.WriteAttributeString("wsu", "Id", "http://docs.oasis-open.org/wss/2004/01/oasis-200401-wss-wssecurity-utility-1.0.xsd", "XWSSGID-1253605895203984534550");
             
             writer.WriteStartElement("wsse", "Username", Namespace);
             writer.WriteValue(userName);

@@ -1,0 +1,188 @@
+// Client of the registry's INFOWS service for car lessees (dettaglioAutoveicoloLocato):
+// the types and members the Models use, serialized with XmlSerializer (namespace http://www.dtt.it/xsd/INFOWS).
+namespace UranoMCTC.dettaglioAutoveicoloLocatarioClient
+{
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class ErrorType
+    {
+        [System.Xml.Serialization.XmlElementAttribute("codiceErrore", Order=0)]
+        public string[] codiceErrore { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute("descrizioneErrore", Order=1)]
+        public string[] descrizioneErrore { get; set; }
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class LoginType
+    {
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class LuogoItalianoOutputType
+    {
+        [System.Xml.Serialization.XmlElementAttribute(Order=0)]
+        public string siglaProvincia { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute(Order=1)]
+        public string descrizioneComune { get; set; }
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class LuogoEsteroOutputType
+    {
+        [System.Xml.Serialization.XmlElementAttribute(Order=0)]
+        public string localitaEstera { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute(Order=1)]
+        public string codiceInternazionaleEstero { get; set; }
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class LuogoOutputType
+    {
+        [System.Xml.Serialization.XmlElementAttribute("luogoEstero", typeof(LuogoEsteroOutputType), Order=0)]
+        [System.Xml.Serialization.XmlElementAttribute("luogoItaliano", typeof(LuogoItalianoOutputType), Order=0)]
+        public object Item { get; set; }
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class AnagraficaType
+    {
+        [System.Xml.Serialization.XmlElementAttribute(Order=0)]
+        public string nome { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute(Order=1)]
+        public string cognome { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute("annoNascita", typeof(string), DataType="gYear", Order=2)]
+        [System.Xml.Serialization.XmlElementAttribute("dataNascita", typeof(System.DateTime), DataType="date", Order=2)]
+        public object Item { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute(Order=3)]
+        public string codiceFiscale { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute(Order=4)]
+        public LuogoOutputType luogoNascita { get; set; }
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(IncludeInSchema=false, Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public enum ItemsChoiceType
+    {
+        comuneResidenza,
+        datiResidenzaEstera,
+        provinciaResidenza,
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class PersonaFisicaVeicoloLocatoType
+    {
+        [System.Xml.Serialization.XmlElementAttribute(Order=0)]
+        public AnagraficaType anagrafica { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute("comuneResidenza", typeof(string), Order=1)]
+        [System.Xml.Serialization.XmlElementAttribute("datiResidenzaEstera", typeof(LuogoEsteroOutputType), Order=1)]
+        [System.Xml.Serialization.XmlElementAttribute("provinciaResidenza", typeof(string), Order=1)]
+        [System.Xml.Serialization.XmlChoiceIdentifierAttribute("ItemsElementName")]
+        public object[] Items { get; set; }
+        [System.Xml.Serialization.XmlIgnoreAttribute()]
+        public ItemsChoiceType[] ItemsElementName { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute(Order=3)]
+        public string indirizzoResidenza { get; set; }
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class PersonaGiuridicaVeicoloLocatoType
+    {
+        [System.Xml.Serialization.XmlElementAttribute(Order=0)]
+        public string denominazionePersonaGiuridica { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute(Order=1)]
+        public string codiceFiscalePartitaIVA { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute("sedeEstera", typeof(LuogoEsteroOutputType), Order=2)]
+        [System.Xml.Serialization.XmlElementAttribute("sedeItaliana", typeof(LuogoItalianoOutputType), Order=2)]
+        public object Item { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute(Order=3)]
+        public string indirizzo { get; set; }
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class DatiProprietarioVeicoloLocatoType
+    {
+        [System.Xml.Serialization.XmlElementAttribute("personaFisica", typeof(PersonaFisicaVeicoloLocatoType), Order=0)]
+        [System.Xml.Serialization.XmlElementAttribute("personaGiuridica", typeof(PersonaGiuridicaVeicoloLocatoType), Order=0)]
+        public object Item { get; set; }
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class ListaLocatariType
+    {
+        [System.Xml.Serialization.XmlElementAttribute("locatario", Order=0)]
+        public RecordLocatarioType[] locatari { get; set; }
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class RecordLocatarioType
+    {
+        [System.Xml.Serialization.XmlElementAttribute("datiLocatario", Order=0)]
+        public DatiProprietarioVeicoloLocatoType locatari { get; set; }
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class DatiAssicurazioneType
+    {
+    }
+
+    [System.SerializableAttribute()]
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://www.dtt.it/xsd/INFOWS")]
+    public partial class DettaglioAutoveicoloLocatoType
+    {
+        [System.Xml.Serialization.XmlElementAttribute(Order=0)]
+        public LoginType login { get; set; }
+        [System.Xml.Serialization.XmlElementAttribute(Order=1)]
+        public DettaglioAutoveicoloLocatoInputType dettaglioAutoveicoloLocatoInput { get; set; }
+    }
+
+    [System.ServiceModel.ServiceContractAttribute(Namespace="http://www.dtt.it/xsd/INFOWS", ConfigurationName="dettaglioAutoveicoloLocatarioClient.dettaglioAutoveicoloLocatoPortType")]
+    public interface dettaglioAutoveicoloLocatoPortType
+    {
+        [System.ServiceModel.OperationContractAttribute(Action="dettaglioAutoveicoloLocato", ReplyAction="*")]
+        [System.ServiceModel.XmlSerializerFormatAttribute(SupportFaults=true)]
+        dettaglioAutoveicoloLocatoResponse dettaglioAutoveicoloLocato(dettaglioAutoveicoloLocatoRequest request);
+    }
+
+    [System.ServiceModel.MessageContractAttribute(IsWrapped=false)]
+    public partial class dettaglioAutoveicoloLocatoRequest
+    {
+        [System.ServiceModel.MessageBodyMemberAttribute(Name="dettaglioAutoveicoloLocatoRequest", Namespace="http://www.dtt.it/xsd/INFOWS", Order=0)]
+        public DettaglioAutoveicoloLocatoType Body;
+    }
+
+    [System.ServiceModel.MessageContractAttribute(IsWrapped=false)]
+    public partial class dettaglioAutoveicoloLocatoResponse
+    {
+        [System.ServiceModel.MessageBodyMemberAttribute(Name="dettaglioAutoveicoloLocatoResponse", Namespace="http://www.dtt.it/xsd/INFOWS", Order=0)]
+        public DettaglioAutoveicoloLocatoResponseType Body;
+    }
+
+    /// <summary>Client of the dettaglioAutoveicoloLocato operation; its endpoint is read from app.config by contract name.</summary>
+    public partial class dettaglioAutoveicoloLocatoClient : System.ServiceModel.ClientBase<dettaglioAutoveicoloLocatoPortType>, dettaglioAutoveicoloLocatoPortType
+    {
+        public dettaglioAutoveicoloLocatoClient()
+        {
+        }
+
+        dettaglioAutoveicoloLocatoResponse dettaglioAutoveicoloLocatoPortType.dettaglioAutoveicoloLocato(dettaglioAutoveicoloLocatoRequest request)
+        {
+            return base.Channel.dettaglioAutoveicoloLocato(request);
+        }
+
+        public DettaglioAutoveicoloLocatoResponseType dettaglioAutoveicoloLocato(DettaglioAutoveicoloLocatoType request)
+        {
+            return ((dettaglioAutoveicoloLocatoPortType)this).dettaglioAutoveicoloLocato(new dettaglioAutoveicoloLocatoRequest { Body = request }).Body;
+        }
+    }
+}
