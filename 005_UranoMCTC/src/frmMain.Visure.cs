@@ -1,7 +1,5 @@
 using Newtonsoft.Json.Linq;
 using System;
-using System.IO;
-using System.Windows.Forms;
 using UranoMCTC.Models;
 using UranoMCTC.Service;
 
@@ -11,8 +9,8 @@ namespace UranoMCTC
     {
         /// <summary>
         /// The payload holds "TARGA;TIPOVEICOLO" records separated by "|". Each plate is looked up
-        /// and sent to the Web API (VISURE), or its owner's PDF is written to PDF_VISURE and sent
-        /// (VISUREPDF); a plate with an error is logged and the next one goes on.
+        /// and sent to the Web API (VISURE), or its owner's PDF (which the look-up writes to
+        /// PDF_VISURE) is sent (VISUREPDF); a plate with an error is logged and the next one goes on.
         /// </summary>
         partial void RichiestaVisure(string payload, bool pdf)
         {
@@ -37,10 +35,7 @@ namespace UranoMCTC
                     HttpResponseCustom risposta;
                     if (pdf)
                     {
-                        var nomeFile = richiesta.Targa + "_" + Guid.NewGuid() + ".pdf";
-                        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "PDF_VISURE"));
-                        File.WriteAllBytes(Path.Combine(Application.StartupPath, "PDF_VISURE", nomeFile), Convert.FromBase64String(infoVisura.PDF_Base64));
-                        risposta = new ReportService(urlWebApi, tokenWebApi).CaricaFileVisuraPDF(new JObject { ["Targa"] = richiesta.Targa, ["NomeFile"] = nomeFile, ["PDF_Base64"] = infoVisura.PDF_Base64 });
+                        risposta = new ReportService(urlWebApi, tokenWebApi).CaricaFileVisuraPDF(new JObject { ["Targa"] = richiesta.Targa, ["PDF_Base64"] = infoVisura.PDF_Base64 });
                     }
                     else
                     {

@@ -3,7 +3,7 @@
 staging table, PUNTI-O file, vehicle look-ups and their PDFs. It answers HttpResponseCustom JSON on
 127.0.0.1, accepts only the Bearer tokens its login issued, and keeps what it receives in a folder:
 ricevuti.jsonl (every call), TabellaTemporanea.json, PUNTI-O.txt, Visure.json, ComuniAnagrafica.json
-and PDF/<file>.
+and PDF/<plate>.pdf.
 
   python3 uranowebapi.py --dati DIR [--porta 8093] [--utente NOME:PASSWORD] [--versione yyyyMMdd]
 
@@ -89,7 +89,7 @@ def carica_pdf(corpo, _, __):
     if not pdf.startswith(b"%PDF"):
         return risposta(400, errore="Il file non è un PDF")
     os.makedirs(percorso("PDF"), exist_ok=True)
-    with open(os.path.join(percorso("PDF"), os.path.basename(corpo["NomeFile"])), "wb") as f:
+    with open(os.path.join(percorso("PDF"), os.path.basename(corpo["Targa"]) + ".pdf"), "wb") as f:
         f.write(pdf)
     return risposta(200, True)
 
