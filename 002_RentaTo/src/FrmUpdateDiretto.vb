@@ -189,7 +189,7 @@ Errore:
 
                 LstAggiornamenti.Items(Indice).Selected = True
                 ElencoFile(Rec, 0) = LstAggiornamenti.Items(Indice).Text
-                ElencoFile(Rec, 1) = "http://servizi.example/pub/update/" & UpdateDirettoProcedura & "/" & LstAggiornamenti.Items(Indice).Text
+                ElencoFile(Rec, 1) = My.Settings.IndirizzoUpdate & UpdateDirettoProcedura & "/" & LstAggiornamenti.Items(Indice).Text
                 ElencoFile(Rec, 1) = ElencoFile(Rec, 1).Replace("\", "/")
 
                 ElencoFile(Rec, 2) = ""
@@ -220,7 +220,7 @@ Errore:
 
             LblStato.Text = "Download in Corso.."
             LblDestinazione.Text = "GartevexUpdateDiretto\" & MieInfoFile
-            StatusBar1.Items("stato").Text = "Download in corso.."
+            StatusBar1.Items("Stato").Text = "Download in corso.."
             Cursor = Cursors.WaitCursor
             Application.DoEvents()
             If Not Directory.Exists(CartellaSuperiore(PathEXE & "\GartevexUpdateDiretto\" & MieInfoFile)) Then
@@ -245,7 +245,7 @@ Errore:
             PnlDettagli.Text = "Dettagli Aggiornamento Talvazo: " & MieInfoFile
 
 
-            StatusBar1.Items("stato").Text = "Copia in corso.."
+            StatusBar1.Items("Stato").Text = "Copia in corso.."
             Application.DoEvents()
 
             If File.Exists(PathEXE & "\GartevexUpdateDiretto\" & MieInfoFile) Then
@@ -274,17 +274,17 @@ Errore:
 
         Next Indice
 
-        StatusBar1.Items("stato").Text = ""
+        StatusBar1.Items("Stato").Text = ""
         LblStato.Text = ""
         LblDestinazione.Text = ""
 
         Me.Text = "Talvazo Aggiornamenti"
         Cursor = Cursors.Default
-        StatusBar1.Items("stato").Text = "Riapertura in corso..."
+        StatusBar1.Items("Stato").Text = "Riapertura in corso..."
         If File.Exists(UpdateDirettoProcPath & "\" & UpdateDirettoProcedura & ".exe") Then
             System.Diagnostics.Process.Start(UpdateDirettoProcPath & "\" & UpdateDirettoProcedura & ".exe")
         End If
-        StatusBar1.Items("stato").Text = "Chiusura in corso..."
+        StatusBar1.Items("Stato").Text = "Chiusura in corso..."
         Me.Close()
         Exit Sub
 
@@ -369,7 +369,7 @@ Errore:
 
     Private Sub ImpostaNuovoConfig(ByVal pNomeFile As String)
         On Error GoTo Errore
-        StatusBar1.Items("stato").Text = "Controllo App.Config.."
+        StatusBar1.Items("Stato").Text = "Controllo App.Config.."
         Application.DoEvents()
         If File.Exists(UpdateDirettoProcPath & "\PeldeRel.exe.config") Then
             Dim MyOldConfig As XmlDocument
@@ -416,7 +416,7 @@ Errore:
                             Valore = ""
                             If Nodo_App_Settings IsNot Nothing Then
                                 For i = 0 To Nodo_App_Settings.ChildNodes.Count - 1
-                                    StatusBar1.Items("stato").Text = "Impostazione Valore '" & Nodo_App_Settings.ChildNodes(i).Attributes("key").InnerText & "'"
+                                    StatusBar1.Items("Stato").Text = "Impostazione Valore '" & Nodo_App_Settings.ChildNodes(i).Attributes("key").InnerText & "'"
                                     Application.DoEvents()
                                     Valore = ""
                                     Valore = Nodo_App_Settings.ChildNodes(i).Attributes("value").InnerText
@@ -457,7 +457,7 @@ Errore:
                 End If
             Next
 
-            StatusBar1.Items("stato").Text = "Salvataggio Nuovo config"
+            StatusBar1.Items("Stato").Text = "Salvataggio Nuovo config"
             Application.DoEvents()
             MyNewConfig.Save(PathEXE & "\GartevexUpdateDiretto\" & pNomeFile)
         End If

@@ -172,6 +172,7 @@ errori:
             wrl.Close()
             wrl = Nothing
             If TerminalServer Then
+                PCeUtenteInRete()
                 PercorsoSiClient = MioIniPath & "\SICLIENT"
             End If
             CreazioneSiclient()

@@ -43,5 +43,30 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://servizi.example/pub/update/")>  _
+        Public ReadOnly Property IndirizzoUpdate() As String
+            Get
+                Return CType(Me("IndirizzoUpdate"),String)
+            End Get
+        End Property
     End Class
+End Namespace
+
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.RentaTo.My.MySettings
+            Get
+                Return Global.RentaTo.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
