@@ -282,7 +282,7 @@ Errore:
         Cursor = Cursors.Default
         StatusBar1.Items("Stato").Text = "Riapertura in corso..."
         If File.Exists(UpdateDirettoProcPath & "\" & UpdateDirettoProcedura & ".exe") Then
-            System.Diagnostics.Process.Start(UpdateDirettoProcPath & "\" & UpdateDirettoProcedura & ".exe")
+            System.Diagnostics.Process.Start(Path.Combine(UpdateDirettoProcPath, UpdateDirettoProcedura & ".exe"))
         End If
         StatusBar1.Items("Stato").Text = "Chiusura in corso..."
         Me.Close()

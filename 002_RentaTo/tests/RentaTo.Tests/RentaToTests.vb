@@ -115,6 +115,7 @@ Public Class Lavori
             Threading.Thread.Sleep(200)
         End While
         Assert.True(File.Exists(avviato), "PeldeRel.exe was not started")
+        Assert.Equal(inst, File.ReadAllText(avviato).TrimEnd("/"c))
     End Sub
 
     <Fact>
@@ -138,14 +139,16 @@ Public Class Lavori
         l.Stop()
     End Function
 
-    ' A small managed program <nome>.exe whose only work is to write the file segno.
+    ' A small managed program <nome>.exe that writes the folder it runs from (where its DLLs are
+    ' looked for) into the file segno.
     Private Shared Sub ProgrammaCheScrive(cartella As String, nome As String, segno As String)
         Dim ab = AppDomain.CurrentDomain.DefineDynamicAssembly(New AssemblyName(nome), AssemblyBuilderAccess.Save, cartella)
         Dim tb = ab.DefineDynamicModule(nome, nome & ".exe").DefineType("Programma")
         Dim m = tb.DefineMethod("Main", MethodAttributes.Public Or MethodAttributes.Static, GetType(Void), Type.EmptyTypes)
         Dim il = m.GetILGenerator()
         il.Emit(OpCodes.Ldstr, segno)
-        il.Emit(OpCodes.Ldstr, "avviato")
+        il.Emit(OpCodes.Call, GetType(AppDomain).GetProperty("CurrentDomain").GetGetMethod())
+        il.Emit(OpCodes.Callvirt, GetType(AppDomain).GetProperty("BaseDirectory").GetGetMethod())
         il.Emit(OpCodes.Call, GetType(File).GetMethod("WriteAllText", {GetType(String), GetType(String)}))
         il.Emit(OpCodes.Ret)
         tb.CreateType()
