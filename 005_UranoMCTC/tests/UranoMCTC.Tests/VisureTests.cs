@@ -114,7 +114,7 @@ namespace UranoMCTC.Tests
             var pdf = Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PDF_VISURE"), "AB12345_*.pdf");
             Assert.NotEmpty(pdf);
             Assert.StartsWith("%PDF", File.ReadAllText(pdf[0]));
-            Assert.NotEmpty(Directory.GetFiles(Path.Combine(s.Api, "PDF"), "AB12345_*.pdf"));
+            Assert.Equal(File.ReadAllBytes(pdf[0]), File.ReadAllBytes(Path.Combine(s.Api, "PDF", "AB12345.pdf")));
         }
 
         [Fact]
