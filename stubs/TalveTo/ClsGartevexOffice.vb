@@ -151,7 +151,7 @@ Namespace TalveTo
         ''' <summary>Closes the active document: Salva saves it first, EffettuaDomanda asks as Word does when it has changes.</summary>
         Public Function wrd_CloseDocument(ByRef SalvareModifiche As GartevexTipoSalvataggio) As Boolean
             If mWordDoc Is Nothing Then Return True
-            If Not ChiediESalva(SalvareModifiche, mWordDoc.Name, mWordDoc.Saved, mWordDoc.ReadOnly, AddressOf mWordDoc.Save) Then Return False
+            If Not ChiediESalva(SalvareModifiche, mWordDoc) Then Return False
             RemoveHandler mWordDoc.Changed, AddressOf AggiornaVista
             mWordApp.ListaDocumenti.Remove(mWordDoc)
             mWordDoc = mWordApp.ListaDocumenti.LastOrDefault()
@@ -160,15 +160,15 @@ Namespace TalveTo
             Return True
         End Function
 
-        Private Function ChiediESalva(ByVal Modo As GartevexTipoSalvataggio, ByVal Nome As String, ByVal Salvato As Boolean, ByVal SolaLettura As Boolean, ByVal Salva As Action) As Boolean
-            If Salvato OrElse SolaLettura OrElse Modo = GartevexTipoSalvataggio.NonSalvare Then Return True
+        Private Shared Function ChiediESalva(ByVal Modo As GartevexTipoSalvataggio, ByVal Documento As DocumentoFile) As Boolean
+            If Documento.Saved OrElse Documento.ReadOnly OrElse Modo = GartevexTipoSalvataggio.NonSalvare Then Return True
             If Modo = GartevexTipoSalvataggio.EffettuaDomanda Then
-                Select Case MsgBox("Salvare le modifiche a " & Nome & "?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
+                Select Case MsgBox("Salvare le modifiche a " & Documento.Name & "?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
                     Case MsgBoxResult.No : Return True
                     Case MsgBoxResult.Cancel : Return False
                 End Select
             End If
-            Salva()
+            Documento.Save()
             Return True
         End Function
 
@@ -208,16 +208,21 @@ Namespace TalveTo
             mVista.Text = If(mWordDoc Is Nothing, "", mWordDoc.TestoVisibile(True).Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf))
         End Sub
 
-        ''' <summary>Saves the active document, under AltroNomeFile when one is given (then it is the document's name).</summary>
         Public Function wrd_SaveDocument(Optional ByRef AltroNomeFile As String = "", Optional ByRef wrdSaveFormat As Short = 0) As Boolean
-            If mWordDoc Is Nothing Then Return False
+            Return SalvaDocumento(mWordDoc, AltroNomeFile)
+        End Function
+
+        ''' <summary>Saves the document, under AltroNomeFile when one is given (then it is the document's
+        ''' name); a read-only one only under another name.</summary>
+        Private Shared Function SalvaDocumento(ByVal Documento As DocumentoFile, ByVal AltroNomeFile As String) As Boolean
+            If Documento Is Nothing Then Return False
             Try
                 If Trim(AltroNomeFile) <> "" Then
-                    mWordDoc.SaveAs(AltroNomeFile)
-                ElseIf mWordDoc.ReadOnly Then
+                    Documento.SaveAs(AltroNomeFile)
+                ElseIf Documento.ReadOnly Then
                     Return False
                 Else
-                    mWordDoc.Save()
+                    Documento.Save()
                 End If
                 Return True
             Catch ex As IOException
@@ -407,7 +412,7 @@ Namespace TalveTo
 
         Public Function xls_CloseDocument(ByRef SalvareModifiche As GartevexTipoSalvataggio) As Boolean
             If mExcelDoc Is Nothing Then Return True
-            If Not ChiediESalva(SalvareModifiche, mExcelDoc.Name, mExcelDoc.Saved, mExcelDoc.ReadOnly, AddressOf mExcelDoc.Save) Then Return False
+            If Not ChiediESalva(SalvareModifiche, mExcelDoc) Then Return False
             mExcelApp.ListaCartelle.Remove(mExcelDoc)
             mExcelDoc = mExcelApp.ListaCartelle.LastOrDefault()
             mExcelApp.Attiva = mExcelDoc
@@ -424,21 +429,7 @@ Namespace TalveTo
         End Function
 
         Public Function xls_SaveDocument(Optional ByRef AltroNomeFile As String = "") As Boolean
-            If mExcelDoc Is Nothing Then Return False
-            Try
-                If Trim(AltroNomeFile) <> "" Then
-                    mExcelDoc.SaveAs(AltroNomeFile)
-                ElseIf mExcelDoc.ReadOnly Then
-                    Return False
-                Else
-                    mExcelDoc.Save()
-                End If
-                Return True
-            Catch ex As IOException
-                Return False
-            Catch ex As UnauthorizedAccessException
-                Return False
-            End Try
+            Return SalvaDocumento(mExcelDoc, AltroNomeFile)
         End Function
 
         ''' <summary>The workbook's bytes are not read: an open workbook counts as its one sheet.</summary>

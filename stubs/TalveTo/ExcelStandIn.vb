@@ -27,11 +27,10 @@ Namespace OfficeStandIn
     End Class
 
     Public Class ExcelWorkbook
+        Inherits DocumentoFile
+
         Private mContenuto() As Byte
 
-        Public Property FullName As String
-        Public Property [ReadOnly] As Boolean
-        Public Property Saved As Boolean = True
         Public ReadOnly Property Parent As ExcelApplication
 
         Friend Sub New(ByVal pParent As ExcelApplication, ByVal Percorso As String, ByVal SolaLettura As Boolean)
@@ -41,24 +40,13 @@ Namespace OfficeStandIn
             mContenuto = File.ReadAllBytes(Percorso)
         End Sub
 
-        Public ReadOnly Property Name As String
-            Get
-                Return Path.GetFileName(FullName.Replace("\"c, "/"c))
-            End Get
-        End Property
-
         Public Sub Activate()
             Parent.Attiva = Me
         End Sub
 
-        Public Sub Save()
+        Public Overrides Sub Save()
             File.WriteAllBytes(FullName, mContenuto)
             Saved = True
-        End Sub
-
-        Public Sub SaveAs(ByVal FileName As String)
-            FullName = FileName
-            Save()
         End Sub
     End Class
 

@@ -80,6 +80,8 @@ Namespace OfficeStandIn
     End Class
 
     Public Class WordDocument
+        Inherits DocumentoFile
+
         Private Shared ReadOnly RegCampo As New Regex(ChrW(19) & "(?<codice>[^" & ChrW(19) & ChrW(20) & ChrW(21) & "]*)" & ChrW(20) & "(?<valore>[^" & ChrW(19) & ChrW(21) & "]*)" & ChrW(21))
 
         Private mTesto As String = ""
@@ -87,9 +89,6 @@ Namespace OfficeStandIn
         Friend Anchor As Integer
         Friend Active As Integer
 
-        Public Property FullName As String
-        Public Property [ReadOnly] As Boolean
-        Public Property Saved As Boolean = True
         Public Property TrackRevisions As Boolean
         Public Property PrintRevisions As Boolean
         Public Property ShowRevisions As Boolean = True
@@ -117,26 +116,15 @@ Namespace OfficeStandIn
             End Try
         End Sub
 
-        Public ReadOnly Property Name As String
-            Get
-                Return Path.GetFileName(FullName.Replace("\"c, "/"c))
-            End Get
-        End Property
-
         Public ReadOnly Property Content As String
             Get
                 Return mTesto
             End Get
         End Property
 
-        Public Sub Save()
+        Public Overrides Sub Save()
             File.WriteAllBytes(FullName, mCodifica.GetBytes(mTesto))
             Saved = True
-        End Sub
-
-        Public Sub SaveAs(ByVal FileName As String)
-            FullName = FileName
-            Save()
         End Sub
 
         Public Sub ClosePrintPreview()
@@ -383,7 +371,7 @@ Namespace OfficeStandIn
                 Return Documento.Content.Substring(Start, [End] - Start)
             End Get
             Set(ByVal value As String)
-                Documento.Sostituisci(Start, [End], value)
+                Documento.Sostituisci(Start, [End], value, False)
                 _End = Start + value.Length
             End Set
         End Property
