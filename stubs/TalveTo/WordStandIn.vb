@@ -130,6 +130,14 @@ Namespace OfficeStandIn
         Public Sub ClosePrintPreview()
         End Sub
 
+        ''' <summary>One paragraph for each line, its line feed (the paragraph mark) included.</summary>
+        Public ReadOnly Property Paragraphs As WordCollection
+            Get
+                Dim Numero As Integer = Math.Max(1, mTesto.TrimEnd(vbLf(0)).Split(vbLf(0)).Length)
+                Return New WordCollection(Enumerable.Range(1, Numero).Select(Function(n) CObj(New WordParagraph(Me, n))).ToArray())
+            End Get
+        End Property
+
         Public ReadOnly Property FormFields(ByVal Index As Object) As WordFormField
             Get
                 Dim Campi As List(Of Match) = CampiModulo()
@@ -314,6 +322,28 @@ Namespace OfficeStandIn
         Public ReadOnly Property Width As Single = 481.9F
     End Class
 
+    ''' <summary>Finds its line anew on each use, so that it follows changes made before it.</summary>
+    Public Class WordParagraph
+        Private ReadOnly Documento As WordDocument
+        Private ReadOnly Numero As Integer
+
+        Friend Sub New(ByVal pDocumento As WordDocument, ByVal pNumero As Integer)
+            Documento = pDocumento
+            Numero = pNumero
+        End Sub
+
+        Public ReadOnly Property Range As WordRange
+            Get
+                Dim Inizio As Integer = 0
+                For n As Integer = 2 To Numero
+                    Inizio = Documento.FineRiga(Inizio) + 1
+                Next
+                Dim Fine As Integer = Math.Min(Documento.Content.Length, Documento.FineRiga(Inizio) + 1)
+                Return New WordRange(Documento, Inizio, Fine)
+            End Get
+        End Property
+    End Class
+
     Public Class WordFormField
         Private ReadOnly Documento As WordDocument
         Private ReadOnly Indice As Integer
@@ -357,8 +387,8 @@ Namespace OfficeStandIn
 
     Public Class WordRange
         Private ReadOnly Documento As WordDocument
-        Public ReadOnly Property Start As Integer
-        Public ReadOnly Property [End] As Integer
+        Public Property Start As Integer
+        Public Property [End] As Integer
 
         Friend Sub New(ByVal pDocumento As WordDocument, ByVal pStart As Integer, ByVal pEnd As Integer)
             Documento = pDocumento
@@ -372,9 +402,21 @@ Namespace OfficeStandIn
             End Get
             Set(ByVal value As String)
                 Documento.Sostituisci(Start, [End], value, False)
-                _End = Start + value.Length
+                [End] = Start + value.Length
             End Set
         End Property
+
+        ''' <summary>Moves the end by Count characters (Unit 1), never before the start.</summary>
+        Public Function MoveEnd(Optional ByVal Unit As Integer = 1, Optional ByVal Count As Integer = 1) As Integer
+            Dim Prima As Integer = [End]
+            [End] = Math.Max(Start, Math.Min(Documento.Content.Length, [End] + Count))
+            Return [End] - Prima
+        End Function
+
+        Public Sub InsertAfter(ByVal Text As String)
+            Documento.Sostituisci([End], [End], Text, False)
+            [End] += Text.Length
+        End Sub
     End Class
 
     ''' <summary>Units and flags as Word numbers them: 1 character, 5 line, 6 story; Extend 1.</summary>
