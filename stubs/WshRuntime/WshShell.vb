@@ -1,7 +1,7 @@
 ' Stand-in for the Windows Script Host object model (IWshRuntimeLibrary, wshom.ocx) as
 ' ModPeldeRel.CreaCollegamento uses it: New WshShell, CreateShortcut(path), TargetPath, Save.
 ' Save writes a real, plain shortcut file at the given path: a desktop entry (as Linux desktops
-' read it) naming the target, in place of the Windows .lnk binary format.
+' read it) naming the target with this system's separators, in place of the Windows .lnk format.
 Imports System.IO
 Imports System.Text
 
@@ -45,7 +45,7 @@ Namespace IWshRuntimeLibrary
             Testo.AppendLine("[Desktop Entry]")
             Testo.AppendLine("Type=Application")
             Testo.AppendLine("Name=" & Path.GetFileNameWithoutExtension(mFullName.Replace("\"c, "/"c)))
-            Testo.AppendLine("Exec=""" & mTargetPath & """")
+            Testo.AppendLine("Exec=""" & mTargetPath.Replace("\"c, Path.DirectorySeparatorChar) & """")
             File.WriteAllText(mFullName, Testo.ToString())
         End Sub
 
