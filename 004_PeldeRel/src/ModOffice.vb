@@ -53,12 +53,11 @@ Module ModOffice
     End Sub
 
     ''' <summary>
-    ''' Lays the deed out on an A4 page (Word paper size 7) with no space between paragraphs.
+    ''' Lays the deed out on an A4 page (Word paper size 7).
     ''' </summary>
     Public Sub wrd_FormattaAttoA4(ByVal ObjWordApp As Object, ByVal ObjWordDoc As Object, ByVal TipoOffice As Integer)
         If TipoOffice = 2 Then Exit Sub
         ObjWordDoc.PageSetup.PaperSize = 7
-        ObjWordDoc.Content.ParagraphFormat.SpaceAfter = 0
     End Sub
 
     ''' <summary>
