@@ -204,11 +204,15 @@ Partial Module ModPeldeRel
                 End If
 
                 IO.File.Copy(Application.StartupPath & "\RentaTo.exe", PathSiClient & "\RentaTo.exe")
+                ' Its settings (the update server's address) go with it.
+                If IO.File.Exists(Application.StartupPath & "\RentaTo.exe.config") Then
+                    IO.File.Copy(Application.StartupPath & "\RentaTo.exe.config", PathSiClient & "\RentaTo.exe.config", True)
+                End If
 
                 'Lanciamo l'aggiornamento
                 '------------------------
                 Dim MioProc As New ProcessStartInfo
-                MioProc.FileName = PathSiClient & "\RentaTo.exe"
+                MioProc.FileName = IO.Path.Combine(PathSiClient, "RentaTo.exe")
                 MioProc.Arguments = "/UpdateDiretto|PeldeRel|" & Application.StartupPath
                 MioProc.Verb = ""
                 MioProc.WindowStyle = ProcessWindowStyle.Normal
