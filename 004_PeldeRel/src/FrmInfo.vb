@@ -240,10 +240,8 @@ Public Class FrmInfo
             Dim Address As System.Net.IPAddress = System.Net.IPAddress.Parse("127.0.0.1")
             Ritorno = "Creazione TcpListener: IP 127.0.0.1; Porta " & PortaNum
             Server = New System.Net.Sockets.TcpListener(Address, PortaNum)
-            ' An exclusive bind makes a second instance fail here instead of sharing the port. Off
-            ' Windows a second bind fails anyway, and an exclusive socket could not be bound again
-            ' by the restart after each request while the closed connection waits (TIME_WAIT).
-            Server.ExclusiveAddressUse = (Environment.OSVersion.Platform = PlatformID.Win32NT)
+            ' An exclusive bind makes a second instance fail here instead of sharing the port.
+            Server.ExclusiveAddressUse = True
             Ritorno = "Avvio TcpListener: IP 127.0.0.1; Porta " & PortaNum
             Server.Start()
             TmrAttesa.Start()
@@ -466,11 +464,15 @@ Public Class FrmInfo
                 Ritorno = "Stoppo il TcpListener"
                 ' Stop closes the listener socket, so connections queued while this one was
                 ' handled are discarded. Listening resumes only after the restart below.
-                Server.Stop()
-                System.Threading.Thread.Sleep(200)
+                ' Off Windows the exclusive socket cannot be bound again while the connection just
+                ' closed waits (TIME_WAIT), so there the listener goes on listening instead.
+                If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+                    Server.Stop()
+                    System.Threading.Thread.Sleep(200)
 
-                Ritorno = "Riavvio il TcpListener"
-                Server.Start()
+                    Ritorno = "Riavvio il TcpListener"
+                    Server.Start()
+                End If
                 TmrAttesa.Start()
             End If
 

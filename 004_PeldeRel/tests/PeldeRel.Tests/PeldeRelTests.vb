@@ -38,7 +38,15 @@ Public Class ServerTesto
 
     Public Sub New(porta As Integer, testo As String)
         Ascolto.Prefixes.Add("http://127.0.0.1:" & porta & "/")
-        Ascolto.Start()
+        Dim limite = Date.Now.AddSeconds(60)
+        Do
+            Try
+                Ascolto.Start()
+                Exit Do
+            Catch ex As Exception When Date.Now < limite
+                Threading.Thread.Sleep(500) ' the fixed port of the test config is still taken
+            End Try
+        Loop
         Dim dati = Encoding.ASCII.GetBytes(testo)
         Threading.Tasks.Task.Run(Sub()
                                      While Ascolto.IsListening
