@@ -13,8 +13,15 @@ Public Module Programma
 
     Private Const NsSoap As String = "http://schemas.xmlsoap.org/soap/envelope/"
 
-    ''' <summary>DocServer.exe [port, 8091] [folder, DocServerDati beside the program]</summary>
+    ''' <summary>
+    ''' DocServer.exe [port, 8091] [folder, DocServerDati beside the program]; DocServer.exe --cripta
+    ''' "launch string" writes it encrypted as PeldeRel's port takes it (GET /&lt;encrypted&gt;).
+    ''' </summary>
     Public Sub Main(ByVal args As String())
+        If args.Length = 2 AndAlso args(0) = "--cripta" Then
+            Console.WriteLine(New GartevexCrypt.AESEncryptor().Encrypt(args(1)))
+            Return
+        End If
         Dim Porta As Integer = If(args.Length > 0, CInt(args(0)), 8091)
         Dim Cartella As String = If(args.Length > 1, args(1), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DocServerDati"))
         Dim Ascolto As HttpListener = Avvia(Porta, Cartella)
