@@ -19,12 +19,12 @@ Partial Public Class FrmMenuWord
             ' Set before items are added so their image keys resolve against ImageList1.
             ListFileDoc.SmallImageList = ImageList1 'Spinge il Passaggio dell'ImageList1 come SmallImageList all'interno della ListView ListFileDoc
 
-            MioErrLocFunzione = "Test Esistenza File 'C:\SICLIENT\GartevexScanOutput.ini'"
-            If Dir("C:\SICLIENT\GartevexScanOutput.ini", FileAttribute.Normal) <> "" Then
+            MioErrLocFunzione = "Test Esistenza File '" & PathSiClient & "\GartevexScanOutput.ini'"
+            If Dir(PathSiClient & "\GartevexScanOutput.ini", FileAttribute.Normal) <> "" Then
 
-                MioErrLocFunzione = "Lettura File 'C:\SICLIENT\GartevexScanOutput.ini'"
+                MioErrLocFunzione = "Lettura File '" & PathSiClient & "\GartevexScanOutput.ini'"
                 ListFileDoc.Items.Clear()
-                NomeFileScan = New System.IO.StreamReader("C:\SICLIENT\GartevexScanOutput.ini")
+                NomeFileScan = New System.IO.StreamReader(PathSiClient & "\GartevexScanOutput.ini")
                 Do While Not NomeFileScan.EndOfStream
                     ' Each ini line is a full file path. Lines naming files that do not exist are
                     ' skipped.

@@ -20,6 +20,9 @@ Partial Public Class FrmMenuWord
     ''' </summary>
     Private Sub CaricaListaFile(ByVal pIDDocumento As Long)
         Try
+            ' Mono's ListView reports no selected item until its handle exists, and the list is
+            ' filled and selected while the window is still loading.
+            If Not LstFile.IsHandleCreated Then LstFile.Handle.ToInt32()
             LstFile.Items.Clear()
             Dim Righe() As String = ChiamaWebService("GartevexConnecting_4", CreaXml("GETDOCFILELIST", IDSessionLogin, pIDDocumento, Trim(CodEnte), Trim(CodAmbiente)))
             If Righe Is Nothing Then Exit Sub

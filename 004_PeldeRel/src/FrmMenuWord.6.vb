@@ -134,8 +134,8 @@ Partial Public Class FrmMenuWord
                 Posizione = "Attivazione GartevexScan - Scrittura GartevexScanInput-New.ini"
                 ' The settings are written to a "-New" file first and then renamed over the real
                 ' name, so the final file name only ever holds a complete file. StreamWriter
-                ' throws if C:\SICLIENT does not exist, and the outer Catch handles it.
-                Dim objW As Object = New StreamWriter("C:\SICLIENT\GartevexScanInput-New.ini")
+                ' throws if the client folder does not exist, and the outer Catch handles it.
+                Dim objW As Object = New StreamWriter(PathSiClient & "\GartevexScanInput-New.ini")
                 ' Each key is padded with spaces and cut to 25 characters, so every value starts
                 ' at column 26. For example, "ImgNomeFile:" is 12 characters and gets 13 spaces
                 ' before the value.
@@ -153,14 +153,14 @@ Partial Public Class FrmMenuWord
                 ' logged and does not stop the scan setup.
                 Try
                     Posizione = "Attivazione GartevexScan - Eliminazione GartevexScanInput.ini"
-                    Kill("C:\SICLIENT\GartevexScanInput.ini")
+                    Kill(PathSiClient & "\GartevexScanInput.ini")
                 Catch ex As Exception
                     ScriviLogErrori(ex.Message, Err.Number, Posizione, True, 0)
                 End Try
                 Posizione = "Attivazione GartevexScan - Rinomina 'GartevexScanInput-New.ini' in 'GartevexScanInput.ini'"
                 ' Rename fails if the target still exists, so this step depends on the delete
                 ' above having removed it.
-                Rename("C:\SICLIENT\GartevexScanInput-New.ini", "C:\SICLIENT\GartevexScanInput.ini")
+                Rename(PathSiClient & "\GartevexScanInput-New.ini", PathSiClient & "\GartevexScanInput.ini")
                 ' The scanner driver ini files are patched only when there is a phrase to imprint.
                 ' Each file is skipped when Dir returns "", meaning it does not exist.
                 If FrasePerScannerProtocollatore <> "" Then

@@ -488,6 +488,48 @@ ErrVediPDF:
         End Try
     End Sub
 #Region "Chiudi"
+    ''' <summary>
+    ''' Closing the document window: every file is closed and what changed goes up (a failure
+    ''' cancels the close), Word, Excel and the signed-file viewer are quit, the default printer of
+    ''' the start is put back, and the tab is taken off FrmMain.
+    ''' </summary>
+    Private Sub FrmMenuWord_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        Try
+            If Not ChiudiTuttiFile() Then
+                e.Cancel = True
+                Exit Sub
+            End If
+            If PnlWord.Visible Then QuitWord()
+            If PnlExcel.Visible Then QuitExcel()
+            If PnlP7M.Visible Then QuitFirma()
+            If StampantePredefinitaAvvio <> "" AndAlso UCase(GestioneStampante.DefaultPrinterName()) <> UCase(StampantePredefinitaAvvio) Then
+                GestioneStampante.SetDefaultPrinter(StampantePredefinitaAvvio)
+            End If
+            FrmMain.ChiudiGestioneDoc(IDFormWord)
+        Catch ex As Exception
+            VisualizzaErrori(Me.Name, "FrmMenuWord_FormClosing", 0, "")
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Opens for reading the file of a node tagged "File" and its id (keyed by its web path, as
+    ''' PopolaTVWMieiDoc makes it): downloaded into the reading folder and opened in its program.
+    ''' </summary>
+    Private Sub TvwMieiDoc_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TvwMieiDoc.DoubleClick
+        Try
+            Dim Nodo As TreeNode = TvwMieiDoc.SelectedNode
+            If Nodo Is Nothing OrElse Mid(Nodo.Tag, 1, 4) <> "File" Then Exit Sub
+            Dim Contenuto() As Byte = ChiamaWebService("GartevexConnecting_2", CreaXml("DOWNLOADFILESUAMBIENTELETTURATEMP", IDSessionLogin, Nodo.Name, Trim(CodEnte), Trim(CodAmbiente)))
+            If Contenuto Is Nothing Then
+                MsgBox("ATTENZIONE: Errore durante il Download del File" & vbCr & vbCr & Nodo.Name, MsgBoxStyle.Information, ProcPerMsg)
+                Exit Sub
+            End If
+            Dim PathLettura As String = PathProceduraTempLettura & "\" & NomeFileDaPercorso(Nodo.Name, False)
+            System.IO.File.WriteAllBytes(PathLettura, Contenuto)
+            System.Diagnostics.Process.Start(PathLettura)
+        Catch ex As Exception
+            VisualizzaErrori(Me.Name, "TvwMieiDoc_DoubleClick", 0, "")
+        End Try
+    End Sub
     Private Function QuitWord() As Boolean
         Try
             lblAttesaCaricamento.Text = "Chiusura di Word in Corso...."

@@ -3,7 +3,7 @@ Partial Public Class FrmMenuWord
 
     ''' <summary>
     ''' Closes all Word or Excel documents, resets the browser, then uploads and deletes the edited
-    ''' file; returns False if the user cancelled a close or an error occurred.
+    ''' file; returns False if the user cancelled a close, the upload failed or an error occurred.
     ''' </summary>
     Public Function ChiudiTuttiFile() As Boolean
 
@@ -273,6 +273,8 @@ Partial Public Class FrmMenuWord
 
                             IDDocFile = 0
 
+                        Else
+                            ret = False
                         End If
                     Else
                         If UploadFile(PathTestoWEB, IDDocFile, PathFileAperto, 0L, "", False, False, "") Then
@@ -286,6 +288,8 @@ Partial Public Class FrmMenuWord
 
                             IDDocFile = 0
 
+                        Else
+                            ret = False
                         End If
                     End If
                 End If
