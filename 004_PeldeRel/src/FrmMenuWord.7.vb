@@ -505,7 +505,9 @@ ErrVediPDF:
             If StampantePredefinitaAvvio <> "" AndAlso UCase(GestioneStampante.DefaultPrinterName()) <> UCase(StampantePredefinitaAvvio) Then
                 GestioneStampante.SetDefaultPrinter(StampantePredefinitaAvvio)
             End If
-            FrmMain.ChiudiGestioneDoc(IDFormWord)
+            ' After this window has closed (FrmMain may close with its last tab); FrmMain closing
+            ' closes its windows again, and then the tab is gone already.
+            If e.CloseReason <> CloseReason.MdiFormClosing Then FrmMain.BeginInvoke(New Action(Of Integer)(AddressOf FrmMain.ChiudiGestioneDoc), IDFormWord)
         Catch ex As Exception
             VisualizzaErrori(Me.Name, "FrmMenuWord_FormClosing", 0, "")
         End Try
