@@ -12,6 +12,8 @@ Imports System.Xml
 Public Module Programma
 
     Private Const NsSoap As String = "http://schemas.xmlsoap.org/soap/envelope/"
+    ' Made with the key setting of the program that starts the server, once.
+    Private Cifratore As GartevexCrypt.AESEncryptor
 
     ''' <summary>
     ''' DocServer.exe [port, 8091] [folder, DocServerDati beside the program]; DocServer.exe --cripta
@@ -32,6 +34,7 @@ Public Module Programma
     ''' <summary>Starts answering on 127.0.0.1:pPorta, on the folder pCartella, and returns the listener (Stop ends it).</summary>
     Public Function Avvia(ByVal pPorta As Integer, ByVal pCartella As String) As HttpListener
         Dim Archivio As New Archivio(pCartella)
+        Cifratore = New GartevexCrypt.AESEncryptor()
         Dim Ascolto As New HttpListener()
         Ascolto.Prefixes.Add("http://127.0.0.1:" & pPorta & "/")
         Ascolto.Start()
@@ -107,7 +110,7 @@ Public Module Programma
     ''' </summary>
     Public Function LeggiRichiestaCifrata(ByVal pConnectingString As String) As List(Of String)
         Dim Documento As New XmlDocument()
-        Documento.LoadXml(New GartevexCrypt.AESEncryptor().Decrypt(pConnectingString))
+        Documento.LoadXml(If(Cifratore, New GartevexCrypt.AESEncryptor()).Decrypt(pConnectingString))
         Dim Parametri As New List(Of String)
         Dim i As Integer = 0
         While Documento.DocumentElement("Parametro" & i) IsNot Nothing
