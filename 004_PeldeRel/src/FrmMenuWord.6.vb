@@ -284,7 +284,7 @@ Partial Public Class FrmMenuWord
                 ' The helper arguments are pipe-separated, so a "|" inside UserPunti or
                 ' FileBase64Punti would shift the fields. Only the VISURE launch replaces "|" with
                 ' "§". Shell does not wait, so the 2000 ms Timer runs while the helper is open.
-                Shell(Application.StartupPath & "\UranoMCTC\UranoMCTC.exe /LAUNCH_TOKEN_PLACEHOLDER|" & UserPunti & "|PUNTII|" & FileBase64Punti, AppWinStyle.NormalFocus, False, -1)
+                Shell(IO.Path.Combine(Application.StartupPath, "UranoMCTC", "UranoMCTC.exe") & " /LAUNCH_TOKEN_PLACEHOLDER|" & UserPunti & "|PUNTII|" & FileBase64Punti, AppWinStyle.NormalFocus, False, -1)
                 Timer.Start()
             End If
             If UCase(TipoProcedura) = "PUNTIO" AndAlso UCase(TipoFunzione) = "PUNTIO" Then
@@ -308,7 +308,7 @@ Partial Public Class FrmMenuWord
                 pnlScansioneGartevexScan.Visible = False
                 txtCartellaScansioni.Visible = False
                 Timer.Interval = 2000
-                Shell(Application.StartupPath & "\UranoMCTC\UranoMCTC.exe /LAUNCH_TOKEN_PLACEHOLDER|" & UserPunti & "|PUNTIO", AppWinStyle.NormalFocus, False, -1)
+                Shell(IO.Path.Combine(Application.StartupPath, "UranoMCTC", "UranoMCTC.exe") & " /LAUNCH_TOKEN_PLACEHOLDER|" & UserPunti & "|PUNTIO", AppWinStyle.NormalFocus, False, -1)
                 Timer.Start()
             End If
             If UCase(TipoProcedura) = "VISURE" AndAlso UCase(TipoFunzione) = "VISURE" Then
@@ -332,7 +332,7 @@ Partial Public Class FrmMenuWord
                 pnlScansioneGartevexScan.Visible = False
                 txtCartellaScansioni.Visible = False
                 Timer.Interval = 2000
-                Shell(Application.StartupPath & "\UranoMCTC\UranoMCTC.exe /LAUNCH_TOKEN_PLACEHOLDER|" & UserPunti.Replace("|", "§") & "|VISURE|" & FileBase64Punti.Replace("|", "§"), AppWinStyle.NormalFocus, False, -1)
+                Shell(IO.Path.Combine(Application.StartupPath, "UranoMCTC", "UranoMCTC.exe") & " /LAUNCH_TOKEN_PLACEHOLDER|" & UserPunti.Replace("|", "§") & "|VISURE|" & FileBase64Punti.Replace("|", "§"), AppWinStyle.NormalFocus, False, -1)
                 Timer.Start()
             End If
             If UCase(TipoProcedura) = "VISUREPDF" AndAlso UCase(TipoFunzione) = "VISUREPDF" Then
@@ -356,7 +356,7 @@ Partial Public Class FrmMenuWord
                 pnlScansioneGartevexScan.Visible = False
                 txtCartellaScansioni.Visible = False
                 Timer.Interval = 2000
-                Shell(Application.StartupPath & "\UranoMCTC\UranoMCTC.exe /LAUNCH_TOKEN_PLACEHOLDER|" & UserPunti & "|VISUREPDF|" & FileBase64Punti, AppWinStyle.NormalFocus, False, -1)
+                Shell(IO.Path.Combine(Application.StartupPath, "UranoMCTC", "UranoMCTC.exe") & " /LAUNCH_TOKEN_PLACEHOLDER|" & UserPunti & "|VISUREPDF|" & FileBase64Punti, AppWinStyle.NormalFocus, False, -1)
                 Timer.Start()
             End If
             If UCase(TipoProcedura) = "SESAMO" Then
