@@ -117,6 +117,24 @@ Public Class FinestraDocumento
     End Sub
 
     <Fact>
+    Public Sub J3_SalvataggioOlimpo_DataDelDocumentoSulServer()
+        Using s As New ServerDocumenti()
+            PathSiClient = NuovaCartella()
+            Dim main = Global.PeldeRel.My.MyProject.Forms.FrmMain
+            main.Parametri = ""
+            main.Show()
+            main.ApriNuovaGestioneDoc(s.Lancio("OLIMPO", "S2", 200, "Delibera.doc"))
+            Dim f = FormMenuWord(0)
+            ' Word has changed the document.
+            CType(Leggi(f, "ClsOffice"), TalveTo.ClsGartevexOffice).wrd_SetDocSaved(False)
+            Chiama(f, "CmdSalva_Click", Nothing, Nothing)
+            Assert.Matches("Data=\d\d/\d\d/\d{4} ", File.ReadAllText(Path.Combine(s.Dati, "200", "documento.ini")))
+            main.Close()
+            For i = 1 To 20 : Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J2_ListaFile_NomePercorsoIdDestinatariStato()
         Using s As New ServerDocumenti()
             Dim f = s.Finestra("OLIMPO", 100)
