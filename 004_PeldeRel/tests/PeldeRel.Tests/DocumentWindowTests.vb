@@ -53,6 +53,16 @@ Public Class ServerDocumenti
         Return f
     End Function
 
+    ''' <summary>FrmMain as the program names it (My.Forms), shown, with the document of the launch string open.</summary>
+    Public Function Principale(lancio As String) As FrmMain
+        PathSiClient = NuovaCartella()
+        Dim main = Global.PeldeRel.My.MyProject.Forms.FrmMain
+        main.Parametri = ""
+        main.Show()
+        main.ApriNuovaGestioneDoc(lancio)
+        Return main
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Ascolto.Close()
     End Sub
@@ -74,6 +84,11 @@ Public Module Interno
     Public Function Chiama(o As Object, nome As String, ParamArray argomenti As Object()) As Object
         Return o.GetType().GetMethod(nome, Tutti).Invoke(o, argomenti)
     End Function
+
+    ''' <summary>Lets the window's queued work (closing, BeginInvoke) run.</summary>
+    Public Sub Attendi()
+        For i = 1 To 20 : Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+    End Sub
 
     Public Function Righe(f As FrmMenuWord) As String()
         Return f.LstFile.Items.Cast(Of Windows.Forms.ListViewItem)() _
@@ -98,18 +113,14 @@ Public Class FinestraDocumento
     <Fact>
     Public Sub J1_J4_UnaSchedaPerDocumento_LaChiusuraRiportaIlFileEToglieLaScheda()
         Using s As New ServerDocumenti()
-            PathSiClient = NuovaCartella()
-            Dim main = Global.PeldeRel.My.MyProject.Forms.FrmMain
-            main.Parametri = ""
-            main.Show()
-            main.ApriNuovaGestioneDoc(s.Lancio("OLIMPO", "S2", 200, "Delibera.doc"))
+            Dim main = s.Principale(s.Lancio("OLIMPO", "S2", 200, "Delibera.doc"))
             main.ApriNuovaGestioneDoc(s.Lancio("OLIMPO", "S2", 200, "Delibera.doc"))
             Assert.Equal(1, main.SSTab1.TabCount)
             Dim lavoro = Path.Combine(PathSiClient, "OLIMPOLavoroTmp", "Delibera.doc")
             Assert.Equal("testo della delibera", File.ReadAllText(lavoro))
             File.WriteAllText(lavoro, "testo cambiato")
             FormMenuWord(0).Close()
-            For i = 1 To 20 : Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+            Attendi()
             Assert.Equal("testo cambiato", File.ReadAllText(s.FileDi(200, "Delibera.doc")))
             Assert.Empty(FormMenuWord)
             Assert.False(main.Visible)
@@ -119,18 +130,14 @@ Public Class FinestraDocumento
     <Fact>
     Public Sub J3_SalvataggioOlimpo_DataDelDocumentoSulServer()
         Using s As New ServerDocumenti()
-            PathSiClient = NuovaCartella()
-            Dim main = Global.PeldeRel.My.MyProject.Forms.FrmMain
-            main.Parametri = ""
-            main.Show()
-            main.ApriNuovaGestioneDoc(s.Lancio("OLIMPO", "S2", 200, "Delibera.doc"))
+            Dim main = s.Principale(s.Lancio("OLIMPO", "S2", 200, "Delibera.doc"))
             Dim f = FormMenuWord(0)
             ' Word has changed the document.
             CType(Leggi(f, "ClsOffice"), TalveTo.ClsGartevexOffice).wrd_SetDocSaved(False)
             Chiama(f, "CmdSalva_Click", Nothing, Nothing)
             Assert.Matches("Data=\d\d/\d\d/\d{4} ", File.ReadAllText(Path.Combine(s.Dati, "200", "documento.ini")))
             main.Close()
-            For i = 1 To 20 : Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+            Attendi()
         End Using
     End Sub
 
