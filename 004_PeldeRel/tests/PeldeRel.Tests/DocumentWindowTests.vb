@@ -166,6 +166,39 @@ Public Class FinestraDocumento
     End Sub
 
     <Fact>
+    Public Sub J5_EliminaFile_TolteDalServerERiselezionato()
+        Using s As New ServerDocumenti()
+            Dim f = s.Finestra("OLIMPO", 100)
+            Chiama(f, "CaricaListaFile", 100L)
+            f.LstFile.Items.Cast(Of Windows.Forms.ListViewItem)().Single(Function(i) i.Text = "Allegato.pdf").Selected = True
+            Chiama(f, "MenuElimina_Click", Nothing, Nothing)
+            Assert.Empty(Directory.GetFiles(Path.Combine(s.Dati, "100"), "Allegato.pdf", SearchOption.AllDirectories))
+            Assert.Equal("Atto.doc", f.LstFile.SelectedItems(0).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J5_TipoDiFileNonAccettato_RifiutatoSenzaInserirlo()
+        Using s As New ServerDocumenti(), Chiusore As New Windows.Forms.Timer With {.Interval = 500}
+            Dim f = s.Finestra("OLIMPO", 200)
+            Dim nuovo = Path.Combine(NuovaCartella(), "Programma.exe")
+            File.WriteAllText(nuovo, "MZ")
+            Imposta(f, "PathFileIncollato", nuovo)
+            ' The refusal is a message box: closed as the user would.
+            Dim Messaggi As New List(Of String)
+            AddHandler Chiusore.Tick, Sub()
+                                          For Each m In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                              Messaggi.Add(m.Text) : m.Close()
+                                          Next
+                                      End Sub
+            Chiusore.Start()
+            Chiama(f, "btnSfoglia_Click", Nothing, Nothing)
+            Assert.Single(Messaggi)
+            Assert.Empty(Directory.GetFiles(Path.Combine(s.Dati, "200"), "Programma.exe", SearchOption.AllDirectories))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J6_DocumentiDelProcesso_RiportaUnFileNelDocumento()
         Using s As New ServerDocumenti()
             Dim f = s.Finestra("OLIMPO", 200)
