@@ -59,8 +59,8 @@ Partial Module ModPeldeRel
 
         Dim mynomefile As String = ""
         If Len(Trim(MioPathFile)) > 0 Then
-            ' The last backslash is used whenever one is present, even if a slash comes after it:
-            ' "C:\a/b.txt" gives "a/b.txt".
+            ' A slash counts as a separator too (Mono lists a folder named with "\" as "C:\a/b.txt"): gives "b.txt".
+            MioPathFile = Replace(MioPathFile, "/", "\")
             If InStr(1, StrReverse(MioPathFile), "\", vbTextCompare) > 0 Then
                 mynomefile = Right(MioPathFile, InStr(1, StrReverse(MioPathFile), "\") - 1)
             ElseIf InStr(1, StrReverse(MioPathFile), "/", vbTextCompare) > 0 Then
