@@ -121,7 +121,7 @@ Partial Module ModPeldeRel
                 FileIniStr.Close()
 
                 '-- LANCIO DORVIRIO40 PER LETTURA CHIAVETTA
-                Dim ApriDorviRio As Process = Process.Start(PathDorviRioCrypt & "\" & "DorviRio40.exe")
+                Dim ApriDorviRio As Process = Process.Start(IO.Path.Combine(PathSiClient, "DorviRio", "DorviRio40.exe"))
                 Application.DoEvents()
                 ' Waits at most 60 seconds. If the tool has not written a result by then, the
                 ' certificate name stays empty and the "no certificate" branch runs.
@@ -249,7 +249,7 @@ Partial Module ModPeldeRel
 
                 '-- LANCIO DORVIRIO40 PER FIRMA DEL DOCUMENTO
                 Try
-                    Dim ApriDorviRio As Process = Process.Start(PathDorviRioCrypt & "\" & "DorviRio40.exe")
+                    Dim ApriDorviRio As Process = Process.Start(IO.Path.Combine(PathSiClient, "DorviRio", "DorviRio40.exe"))
                     Application.DoEvents()
                     ' Waits at most 180 seconds for signing.
                     ApriDorviRio.WaitForExit(180000)

@@ -91,7 +91,7 @@ Partial Module ModPeldeRel
                 Wr.WriteLine("1")
                 Wr.Close()
 
-                Dim processStart As System.Diagnostics.Process = System.Diagnostics.Process.Start(WSPaths & "\DorviRio40.exe")
+                Dim processStart As System.Diagnostics.Process = System.Diagnostics.Process.Start(IO.Path.Combine(PathSiClient, "DorviRio", "DorviRio40.exe"))
                 System.Windows.Forms.Application.DoEvents()
                 ' Waits at most 60 seconds. After a timeout the tool keeps running, and only the
                 ' presence of the result file decides what happens next.
@@ -188,7 +188,7 @@ Partial Module ModPeldeRel
             Wr.Flush()
             Wr.Close()
 
-            Dim processStart2 As System.Diagnostics.Process = System.Diagnostics.Process.Start(WSPaths & "\DorviRio40.exe")
+            Dim processStart2 As System.Diagnostics.Process = System.Diagnostics.Process.Start(IO.Path.Combine(PathSiClient, "DorviRio", "DorviRio40.exe"))
             System.Windows.Forms.Application.DoEvents()
             ' The signing run is allowed up to 3 minutes.
             processStart2.WaitForExit(180000)

@@ -161,7 +161,7 @@ Partial Module ModPeldeRel
 
                 Dim MioDorviRioLettura As Process
 
-                MioDorviRioLettura = System.Diagnostics.Process.Start(PathSign & "\DorviRio40.exe")
+                MioDorviRioLettura = System.Diagnostics.Process.Start(IO.Path.Combine(PathSiClient, "DorviRio", "DorviRio40.exe"))
                 Application.DoEvents()
                 ' Waits at most 60 s. After that the result file is read whatever state the tool
                 ' is in.
@@ -238,7 +238,7 @@ Partial Module ModPeldeRel
 
             Dim MioDorviRio As Process
 
-            MioDorviRio = System.Diagnostics.Process.Start(PathSign & "\DorviRio40.exe")
+            MioDorviRio = System.Diagnostics.Process.Start(IO.Path.Combine(PathSiClient, "DorviRio", "DorviRio40.exe"))
             Application.DoEvents()
             ' Waits at most 180 s before reading the result file.
             MioDorviRio.WaitForExit(180000)

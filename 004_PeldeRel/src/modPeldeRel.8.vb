@@ -204,7 +204,7 @@ RichiestaCredenziali:
                         StFR.Flush()
                         StFR.Close()
 
-                        Dim myProcessSessione As System.Diagnostics.Process = System.Diagnostics.Process.Start(DorviRio40_Path & "\DorviRio40.exe")
+                        Dim myProcessSessione As System.Diagnostics.Process = System.Diagnostics.Process.Start(IO.Path.Combine(PathSiClient, "DorviRio", "DorviRio40.exe"))
                         Application.DoEvents()
                         ' Waits at most 180000 ms, that is 3 minutes. After a timeout the code
                         ' goes on and reads whatever result file exists. Without one, nothing sets
@@ -333,7 +333,7 @@ RichiestaCredenziali:
             StIniSignFR.Flush()
             StIniSignFR.Close()
 
-            Dim myProcessSign As System.Diagnostics.Process = System.Diagnostics.Process.Start(DorviRio40_Path & "\DorviRio40.exe")
+            Dim myProcessSign As System.Diagnostics.Process = System.Diagnostics.Process.Start(IO.Path.Combine(PathSiClient, "DorviRio", "DorviRio40.exe"))
             Application.DoEvents()
             myProcessSign.WaitForExit(180000)
 
