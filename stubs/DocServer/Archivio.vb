@@ -13,7 +13,7 @@ Imports System.Data
 Imports System.Security.Cryptography
 Imports System.Text.RegularExpressions
 
-Public Class Archivio
+Partial Public Class Archivio
 
     Private ReadOnly Radice As String
 
@@ -92,6 +92,8 @@ Public Class Archivio
                 Return True
             Case "ELENCODOCUMENTICORRELATI", "ELENCODOCUMENTIPROCESSO", "ELENCOFASCICOLIDIGITALI"
                 Return Elenco(Val(P(2)), P(0))
+            Case "GETTESTIBASELIST", "FIRMAFILE_SALVAINFODB"
+                Return EseguiTestiBaseFirme(P)
         End Select
         Throw New NotSupportedException("Comando '" & P(0) & "' non gestito dal DocServer")
     End Function
