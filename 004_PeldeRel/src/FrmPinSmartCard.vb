@@ -73,7 +73,8 @@ Public Class FrmPinSmartCard
             AnnullaLogin = True
             ' Hide, not Close, keeps the instance and its fields readable. FormClosing and its
             ' resets do not run here.
-            Me.Hide()
+            ' Close ends ShowDialog as Hide does (the form stays for its caller to read); under Mono Hide left the caller disabled.
+            Me.Close()
         Catch ex As Exception
             VisualizzaErrori("FrmPinSmartCard", "CmdAnnulla_Click", 0, "")
         End Try
@@ -109,7 +110,8 @@ Public Class FrmPinSmartCard
             End If
             AnnullaLogin = False
             ' Hide keeps CodPin and the FR fields readable by the caller.
-            Me.Hide()
+            ' Close ends ShowDialog as Hide does (the form stays for its caller to read); under Mono Hide left the caller disabled.
+            Me.Close()
         Catch ex As Exception
             VisualizzaErrori("FrmPinSmartCard", "CmdConferma_Click", 0, "")
         End Try
