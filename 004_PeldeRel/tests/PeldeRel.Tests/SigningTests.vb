@@ -1,0 +1,103 @@
+Imports System.Diagnostics
+Imports PeldeRel
+
+' Signing through DorviRio40 as PeldeRel joins it: the client folder's DorviRio copy, the ini it
+' writes, the helper started and waited for, DorviRioResult.ini read back, PeldeRel's signer check.
+Public Class SigningTests
+    Implements IDisposable
+
+    Private ReadOnly Cartella As String = Path.Combine(Path.GetTempPath(), "sigtest" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Stato As New System.Windows.Forms.Label()
+    Private ReadOnly Documento As String
+
+    Public Sub New()
+        ' DorviRio40's build output, laid out in the client folder as Elmenia_CopiaDorviRioInLocale does.
+        Dim Radice As String = AppDomain.CurrentDomain.BaseDirectory
+        While Not Directory.Exists(Path.Combine(Radice, "003_DorviRio"))
+            Radice = Path.GetDirectoryName(Radice.TrimEnd("/"c, "\"c))
+        End While
+        Dim Origine As String = Directory.GetDirectories(Path.Combine(Radice, "003_DorviRio", "src", "bin"), "net48", SearchOption.AllDirectories).First(Function(d) File.Exists(Path.Combine(d, "DorviRio40.exe")))
+        Directory.CreateDirectory(Path.Combine(Cartella, "DorviRio"))
+        For Each f As String In Directory.GetFiles(Origine)
+            File.Copy(f, Path.Combine(Cartella, "DorviRio", Path.GetFileName(f)))
+        Next
+        PathSiClient = Cartella
+        Documento = Path.Combine(Cartella, "Atto.doc")
+        File.WriteAllText(Documento, "Atto da firmare")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Cartella, True)
+    End Sub
+
+    ''' <summary>A self-signed certificate for pCN: its .cer and its .pfx (password pPassword) in Cartella.</summary>
+    Private Function Certificato(ByVal pNome As String, ByVal pCN As String, ByVal pPassword As String) As String
+        Dim Base As String = Path.Combine(Cartella, pNome)
+        Esegui("openssl", "req -x509 -newkey rsa:2048 -sha256 -nodes -days 30 -subj ""/CN=" & pCN & "/C=IT"" -keyout " & Base & ".key -out " & Base & ".crt")
+        Esegui("openssl", "x509 -in " & Base & ".crt -outform DER -out " & Base & ".cer")
+        Esegui("openssl", "pkcs12 -export -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -inkey " & Base & ".key -in " & Base & ".crt -out " & Base & ".pfx -passout pass:" & pPassword)
+        Return Base
+    End Function
+
+    Private Shared Sub Esegui(ByVal pProgramma As String, ByVal pArgomenti As String)
+        Using p As Process = Process.Start(New ProcessStartInfo(pProgramma, pArgomenti) With {.UseShellExecute = False, .RedirectStandardError = True})
+            p.StandardError.ReadToEnd()
+            p.WaitForExit()
+            Assert.Equal(0, p.ExitCode)
+        End Using
+    End Sub
+
+    ''' <summary>The first signer's name as PeldeRel's own check reads it (signature verified).</summary>
+    Private Shared Function Firmatari(ByVal pFile As String) As String
+        Dim r As String = LeggiFirmatariFile(pFile)
+        Assert.Equal("1", Left(r, 1))
+        Return Split(Mid(r, 2) & "|", "|")(0)
+    End Function
+
+    <Fact>
+    Public Sub DigitalSign_SignsThroughDorviRio40AndTheCCypherDigestStandIn()
+        Dim Carta As String = Certificato("card", "BIANCHI LUCIA", "12345678")
+        Directory.CreateDirectory(Path.Combine(Cartella, "carta"))
+        File.Copy(Carta & ".cer", Path.Combine(Cartella, "carta", "card.cer"))
+        File.Copy(Carta & ".pfx", Path.Combine(Cartella, "carta", "card.pfx"))
+        Environment.SetEnvironmentVariable("CCYPHER_DIGEST_CARD", Path.Combine(Cartella, "carta"))
+
+        ' The card's holder, PIN and CSP known, as for a bulk run's second file: action 42 alone.
+        Dim r As String = DigitalSign_FirmaFile(Documento, Documento & ".p7m", True, Stato, True, "12345678", "BIANCHI LUCIA", False, "", "", "BIANCHI LUCIA", "", "CCypher.Digest")
+
+        Assert.Equal("1", Left(r, 1))
+        Assert.Equal("BIANCHI LUCIA", Firmatari(Mid(r, 2)))
+    End Sub
+
+    <Fact>
+    Public Sub ElmeNia_EndsInTheLicenceRefusalAsNoCertificateRead()
+        Dim r As String = Elmenia_FirmaFile_DotNet(Documento, Documento & ".p7m", True, Stato, False)
+
+        Assert.Equal("0Nessun Certificato Trovato sulla Chiavetta/SmartCard", r)
+        Assert.Equal("1", File.ReadAllLines(Path.Combine(Cartella, "DorviRio", "DorviRioResult.ini"))(0))
+        Assert.False(File.Exists(Documento & ".p7m"))
+    End Sub
+
+    <Fact>
+    Public Sub WindowsStore_SignsAndRefusesAFileSignedBySomeoneElse()
+        Dim Cert As String = Certificato("verdi", "VERDI ANNA", "prova")
+        Dim x As New Security.Cryptography.X509Certificates.X509Certificate2(Cert & ".cer")
+        Esegui("certmgr", "-add -c -p prova My " & Cert & ".pfx")
+        Try
+            ' The certificate known (as after action 21): action 22 signs with the serial's certificate.
+            Dim r As String = DSS_FirmaFile(Documento, Documento & ".p7m", True, Stato, False, "0000", "", False, "", "", "VERDI ANNA", x.SerialNumber, "Windows")
+            Assert.Equal("1", Left(r, 1))
+            Assert.Equal("VERDI ANNA", Firmatari(Mid(r, 2)))
+
+            ' The same file signed while another holder's certificate was expected.
+            r = DSS_FirmaFile(Documento, Documento & ".p7m", True, Stato, False, "0000", "", False, "", "", "ROSSI MARIO", x.SerialNumber, "Windows")
+            Assert.Equal("0TESTO NON FIRMATO CORRETTAMENTE!", r)
+        Finally
+            Dim Archivio As New Security.Cryptography.X509Certificates.X509Store("My", Security.Cryptography.X509Certificates.StoreLocation.CurrentUser)
+            Archivio.Open(Security.Cryptography.X509Certificates.OpenFlags.ReadWrite)
+            Archivio.Remove(x)
+            Archivio.Close()
+        End Try
+    End Sub
+
+End Class
