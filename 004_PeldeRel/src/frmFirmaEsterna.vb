@@ -424,7 +424,7 @@ Partial Public Class frmFirmaEsterna
                             If ListFileDoc.Items.Count > 1 Then : ControllaFileFirmati()
                             End If
                             For q = 0 To ListFileDoc.Items.Count - 1
-                                If ListFileDoc.Items(q).SubItems(5).Text = "" Then : ListFileDoc.Items(q).SubItems(4).Text = "trascina e firma.."
+                                If ListFileDoc.Items(q).SubItems(5).Text = "" Then : ListFileDoc.Items(q).SubItems(5).Text = "trascina e firma.."
                                 End If
                             Next
                             ImpostaForm("Trascinamento")
