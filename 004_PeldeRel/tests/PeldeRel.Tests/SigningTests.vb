@@ -100,4 +100,55 @@ Public Class SigningTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Remote_BulkOpensOneSessionAndAsksAgainAfterAWrongPassword()
+        ' The remote-signing stand-in on a free port, named in the client copy's DorviRio40.exe.config.
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim Porta As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Dim Config As String = Path.Combine(Cartella, "DorviRio", "DorviRio40.exe.config")
+        File.WriteAllText(Config, File.ReadAllText(Config).Replace("127.0.0.1:8092", "127.0.0.1:" & Porta))
+        Dim Radice As String = AppDomain.CurrentDomain.BaseDirectory
+        While Not Directory.Exists(Path.Combine(Radice, "stubs", "ArubaSign"))
+            Radice = Path.GetDirectoryName(Radice.TrimEnd("/"c, "\"c))
+        End While
+        Dim Exe As String = Directory.GetFiles(Path.Combine(Radice, "stubs", "ArubaSign", "bin"), "ArubaSign.exe", SearchOption.AllDirectories).First()
+        Using Servizio As Process = Process.Start(New ProcessStartInfo("mono", """" & Exe & """ " & Porta) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Servizio.StandardOutput.ReadLine()
+            Try
+                ' The credentials dialog answered as a user would: a wrong password first, then the right one.
+                Dim Richieste As New List(Of String)
+                Dim Orologio As New System.Windows.Forms.Timer With {.Interval = 200}
+                AddHandler Orologio.Tick, Sub()
+                                              For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+                                                  Dim Pin As FrmPinSmartCard = TryCast(f, FrmPinSmartCard)
+                                                  If Pin Is Nothing OrElse Not Pin.Visible OrElse Pin.Tag IsNot Nothing Then Continue For
+                                                  Pin.Tag = "risposto"
+                                                  Richieste.Add(Pin.ErroreCredenziali)
+                                                  Pin.TxtUserFR.Text = "FRMUTENTE01"
+                                                  Pin.TxtPswFR.Text = If(Richieste.Count = 1, "sbagliata", "Segreta.2026")
+                                                  Pin.TxtOTPFR.Text = "123456"
+                                                  Pin.CmdConferma.PerformClick()
+                                                  Exit For
+                                              Next
+                                          End Sub
+                Orologio.Start()
+                Dim Utente As String = "", Psw As String = "", Dominio As String = "", Sessione As String = ""
+                Dim r As String = FirmaRemota_FirmaFile(Documento, Documento & ".p7m", True, Stato, True, Utente, Psw, Dominio, Sessione)
+                File.WriteAllText(Documento & "2", "Secondo atto")
+                Dim r2 As String = FirmaRemota_FirmaFile(Documento & "2", Documento & "2.p7m", True, Stato, True, Utente, Psw, Dominio, Sessione)
+                Orologio.Stop()
+
+                Assert.Equal(New String() {"", "Nome utente o Password di firma remota errati"}, Richieste.ToArray())
+                Assert.NotEqual("", Sessione)
+                Assert.Equal("1", Left(r, 1))
+                Assert.Equal("1", Left(r2, 1))
+                Assert.NotEqual("", Firmatari(Mid(r2, 2)))
+            Finally
+                Servizio.Kill()
+            End Try
+        End Using
+    End Sub
+
 End Class
