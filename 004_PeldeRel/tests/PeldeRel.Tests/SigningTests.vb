@@ -12,15 +12,7 @@ Public Class SigningTests
 
     Public Sub New()
         ' DorviRio40's build output, laid out in the client folder as Elmenia_CopiaDorviRioInLocale does.
-        Dim Radice As String = AppDomain.CurrentDomain.BaseDirectory
-        While Not Directory.Exists(Path.Combine(Radice, "003_DorviRio"))
-            Radice = Path.GetDirectoryName(Radice.TrimEnd("/"c, "\"c))
-        End While
-        Dim Origine As String = Directory.GetDirectories(Path.Combine(Radice, "003_DorviRio", "src", "bin"), "net48", SearchOption.AllDirectories).First(Function(d) File.Exists(Path.Combine(d, "DorviRio40.exe")))
-        Directory.CreateDirectory(Path.Combine(Cartella, "DorviRio"))
-        For Each f As String In Directory.GetFiles(Origine)
-            File.Copy(f, Path.Combine(Cartella, "DorviRio", Path.GetFileName(f)))
-        Next
+        Copia(Uscita("003_DorviRio/src", "DorviRio40.exe"), "DorviRio")
         PathSiClient = Cartella
         Documento = Path.Combine(Cartella, "Atto.doc")
         File.WriteAllText(Documento, "Atto da firmare")
@@ -29,6 +21,32 @@ Public Class SigningTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(Cartella, True)
     End Sub
+
+    ''' <summary>The folder of this repository's net48 build output under pDove that holds pExe.</summary>
+    Private Shared Function Uscita(ByVal pDove As String, ByVal pExe As String) As String
+        Dim Radice As String = AppDomain.CurrentDomain.BaseDirectory
+        While Not Directory.Exists(Path.Combine(Radice, "stubs"))
+            Radice = Path.GetDirectoryName(Radice.TrimEnd("/"c, "\"c))
+        End While
+        Return Path.GetDirectoryName(Directory.GetFiles(Path.Combine(Radice, pDove, "bin"), pExe, SearchOption.AllDirectories).First(Function(x) x.Contains("net48")))
+    End Function
+
+    Private Sub Copia(ByVal pOrigine As String, ByVal pCartella As String)
+        Directory.CreateDirectory(Path.Combine(Cartella, pCartella))
+        For Each f As String In Directory.GetFiles(pOrigine)
+            File.Copy(f, Path.Combine(Cartella, pCartella, Path.GetFileName(f)))
+        Next
+    End Sub
+
+    ''' <summary>A stand-in started on a free port; its first line says it listens.</summary>
+    Private Shared Function Avvia(ByVal pExe As String, ByVal pArgomenti As String, ByRef pPorta As Integer) As Process
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        pPorta = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Avvia = Process.Start(New ProcessStartInfo("mono", """" & pExe & """ " & pPorta & " " & pArgomenti) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Avvia.StandardOutput.ReadLine()
+    End Function
 
     ''' <summary>A self-signed certificate for pCN: its .cer and its .pfx (password pPassword) in Cartella.</summary>
     Private Function Certificato(ByVal pNome As String, ByVal pCN As String, ByVal pPassword As String) As String
@@ -103,19 +121,10 @@ Public Class SigningTests
     <Fact>
     Public Sub Remote_BulkOpensOneSessionAndAsksAgainAfterAWrongPassword()
         ' The remote-signing stand-in on a free port, named in the client copy's DorviRio40.exe.config.
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
-        Dim Porta As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-        l.Stop()
-        Dim Config As String = Path.Combine(Cartella, "DorviRio", "DorviRio40.exe.config")
-        File.WriteAllText(Config, File.ReadAllText(Config).Replace("127.0.0.1:8092", "127.0.0.1:" & Porta))
-        Dim Radice As String = AppDomain.CurrentDomain.BaseDirectory
-        While Not Directory.Exists(Path.Combine(Radice, "stubs", "ArubaSign"))
-            Radice = Path.GetDirectoryName(Radice.TrimEnd("/"c, "\"c))
-        End While
-        Dim Exe As String = Directory.GetFiles(Path.Combine(Radice, "stubs", "ArubaSign", "bin"), "ArubaSign.exe", SearchOption.AllDirectories).First()
-        Using Servizio As Process = Process.Start(New ProcessStartInfo("mono", """" & Exe & """ " & Porta) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Servizio.StandardOutput.ReadLine()
+        Dim Porta As Integer
+        Using Servizio As Process = Avvia(Path.Combine(Uscita("stubs/ArubaSign", "ArubaSign.exe"), "ArubaSign.exe"), "", Porta)
+            Dim Config As String = Path.Combine(Cartella, "DorviRio", "DorviRio40.exe.config")
+            File.WriteAllText(Config, File.ReadAllText(Config).Replace("127.0.0.1:8092", "127.0.0.1:" & Porta))
             Try
                 ' The credentials dialog answered as a user would: a wrong password first, then the right one.
                 Dim Richieste As New List(Of String)
