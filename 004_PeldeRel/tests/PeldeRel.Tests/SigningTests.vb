@@ -160,4 +160,23 @@ Public Class SigningTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub BulkSigning_ReadsItsDocumentsFromField11AndDownloadsThem()
+        Using s As New ServerDocumenti()
+            Dim Id() As String = {Path.GetFileName(Path.GetDirectoryName(s.FileDi(100, "Atto.doc"))), Path.GetFileName(Path.GetDirectoryName(s.FileDi(200, "Delibera.doc")))}
+            Dim Firma As New frmFirmaEsterna With {.FirmaMassivaDaWeb = True,
+                .Parametri = "127.0.0.1:" & s.Porta & "/venere;VENERE;FIRMAMASSIVA;1;;SESS9;0;0;E1;A1;1;" & String.Join("|", Id) & ";;;;;0;;1;;;wsuser;456!psw!654"}
+            Firma.Show()
+            Dim Limite As Date = Now.AddSeconds(20)
+            While Firma.ListFileDoc.Items.Count < 2 And Now < Limite
+                System.Windows.Forms.Application.DoEvents()
+            End While
+
+            Assert.Equal(Id, Firma.ListFileDoc.Items.Cast(Of System.Windows.Forms.ListViewItem)().Select(Function(x) x.SubItems(3).Text).ToArray())
+            Assert.Equal("200\" & Id(1) & "\Delibera.doc", Firma.ListFileDoc.Items(1).SubItems(8).Text)
+            Assert.Equal("testo della delibera", File.ReadAllText(Path.Combine(Cartella, "FirmaMassivaTmp", "Delibera.doc")))
+            Firma.Hide()
+        End Using
+    End Sub
+
 End Class
