@@ -80,6 +80,8 @@ Namespace OfficeStandIn
     End Class
 
     Public Class WordDocument
+        Inherits DocumentoFile
+
         Private Shared ReadOnly RegCampo As New Regex(ChrW(19) & "(?<codice>[^" & ChrW(19) & ChrW(20) & ChrW(21) & "]*)" & ChrW(20) & "(?<valore>[^" & ChrW(19) & ChrW(21) & "]*)" & ChrW(21))
 
         Private mTesto As String = ""
@@ -87,9 +89,6 @@ Namespace OfficeStandIn
         Friend Anchor As Integer
         Friend Active As Integer
 
-        Public Property FullName As String
-        Public Property [ReadOnly] As Boolean
-        Public Property Saved As Boolean = True
         Public Property TrackRevisions As Boolean
         Public Property PrintRevisions As Boolean
         Public Property ShowRevisions As Boolean = True
@@ -117,30 +116,27 @@ Namespace OfficeStandIn
             End Try
         End Sub
 
-        Public ReadOnly Property Name As String
-            Get
-                Return Path.GetFileName(FullName.Replace("\"c, "/"c))
-            End Get
-        End Property
-
         Public ReadOnly Property Content As String
             Get
                 Return mTesto
             End Get
         End Property
 
-        Public Sub Save()
+        Public Overrides Sub Save()
             File.WriteAllBytes(FullName, mCodifica.GetBytes(mTesto))
             Saved = True
         End Sub
 
-        Public Sub SaveAs(ByVal FileName As String)
-            FullName = FileName
-            Save()
-        End Sub
-
         Public Sub ClosePrintPreview()
         End Sub
+
+        ''' <summary>One paragraph for each line, its line feed (the paragraph mark) included.</summary>
+        Public ReadOnly Property Paragraphs As WordCollection
+            Get
+                Dim Numero As Integer = Math.Max(1, mTesto.TrimEnd(vbLf(0)).Split(vbLf(0)).Length)
+                Return New WordCollection(Enumerable.Range(1, Numero).Select(Function(n) CObj(New WordParagraph(Me, n))).ToArray())
+            End Get
+        End Property
 
         Public ReadOnly Property FormFields(ByVal Index As Object) As WordFormField
             Get
@@ -326,6 +322,28 @@ Namespace OfficeStandIn
         Public ReadOnly Property Width As Single = 481.9F
     End Class
 
+    ''' <summary>Finds its line anew on each use, so that it follows changes made before it.</summary>
+    Public Class WordParagraph
+        Private ReadOnly Documento As WordDocument
+        Private ReadOnly Numero As Integer
+
+        Friend Sub New(ByVal pDocumento As WordDocument, ByVal pNumero As Integer)
+            Documento = pDocumento
+            Numero = pNumero
+        End Sub
+
+        Public ReadOnly Property Range As WordRange
+            Get
+                Dim Inizio As Integer = 0
+                For n As Integer = 2 To Numero
+                    Inizio = Documento.FineRiga(Inizio) + 1
+                Next
+                Dim Fine As Integer = Math.Min(Documento.Content.Length, Documento.FineRiga(Inizio) + 1)
+                Return New WordRange(Documento, Inizio, Fine)
+            End Get
+        End Property
+    End Class
+
     Public Class WordFormField
         Private ReadOnly Documento As WordDocument
         Private ReadOnly Indice As Integer
@@ -369,8 +387,8 @@ Namespace OfficeStandIn
 
     Public Class WordRange
         Private ReadOnly Documento As WordDocument
-        Public ReadOnly Property Start As Integer
-        Public ReadOnly Property [End] As Integer
+        Public Property Start As Integer
+        Public Property [End] As Integer
 
         Friend Sub New(ByVal pDocumento As WordDocument, ByVal pStart As Integer, ByVal pEnd As Integer)
             Documento = pDocumento
@@ -383,10 +401,22 @@ Namespace OfficeStandIn
                 Return Documento.Content.Substring(Start, [End] - Start)
             End Get
             Set(ByVal value As String)
-                Documento.Sostituisci(Start, [End], value)
-                _End = Start + value.Length
+                Documento.Sostituisci(Start, [End], value, False)
+                [End] = Start + value.Length
             End Set
         End Property
+
+        ''' <summary>Moves the end by Count characters (Unit 1), never before the start.</summary>
+        Public Function MoveEnd(Optional ByVal Unit As Integer = 1, Optional ByVal Count As Integer = 1) As Integer
+            Dim Prima As Integer = [End]
+            [End] = Math.Max(Start, Math.Min(Documento.Content.Length, [End] + Count))
+            Return [End] - Prima
+        End Function
+
+        Public Sub InsertAfter(ByVal Text As String)
+            Documento.Sostituisci([End], [End], Text, False)
+            [End] += Text.Length
+        End Sub
     End Class
 
     ''' <summary>Units and flags as Word numbers them: 1 character, 5 line, 6 story; Extend 1.</summary>
