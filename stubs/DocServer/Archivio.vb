@@ -13,7 +13,7 @@ Imports System.Data
 Imports System.Security.Cryptography
 Imports System.Text.RegularExpressions
 
-Public Class Archivio
+Partial Public Class Archivio
 
     Private ReadOnly Radice As String
 
@@ -93,6 +93,8 @@ Public Class Archivio
             Case "ELENCODOCUMENTICORRELATI", "ELENCODOCUMENTIPROCESSO", "ELENCOFASCICOLIDIGITALI"
                 Return Elenco(Val(P(2)), P(0))
         End Select
+        Dim Risposta As Object = Nothing
+        If EseguiComandoFinestra(P, Binario, Risposta) Then Return Risposta
         Throw New NotSupportedException("Comando '" & P(0) & "' non gestito dal DocServer")
     End Function
 

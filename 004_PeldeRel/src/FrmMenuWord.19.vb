@@ -1,0 +1,155 @@
+Imports System.IO
+
+Partial Public Class FrmMenuWord
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Registers the document in the protocol (PROTOCOLLA, OLIMPO). On "1|id|number|date" the
+    ''' button shows "Prot.number / year", keeps the id in Tag and is disabled, as the opening of
+    ''' the window does with StringaDatiProtocollo.
+    ''' </summary>
+    Private Sub CmdProtocolla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdProtocolla.Click
+        Dim Posizione As String = ""
+        Try
+            Posizione = "Lancio Routine 'Protocolla' da WebService"
+            Dim Risposta As String = ChiamaWebService("GartevexConnecting", CreaXml("PROTOCOLLA", IDSessionLogin, IDDocumento, IDDocFile, Trim(CodEnte), Trim(CodAmbiente)))
+            Dim DatiProt() As String = Split(Risposta & "|||", "|")
+            If Val(DatiProt(0)) <> 1 Then
+                MsgBox("ATTENZIONE: Protocollazione non riuscita." & vbCr & vbCr & DatiProt(1), MsgBoxStyle.Exclamation, ProcPerMsg)
+                Exit Sub
+            End If
+            StringaDatiProtocollo = Mid(Risposta, 3)
+            CmdProtocolla.Text = "Prot." & DatiProt(2) & " / " & Year(DatiProt(3))
+            CmdProtocolla.Tag = DatiProt(1)
+            CmdProtocolla.Enabled = False
+        Catch ex As Exception
+            VisualizzaErrori(Me.Name, "CmdProtocolla_Click", 0, Posizione)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Duplicates the selected file of the list in the document
+    ''' (DUPLICADOCFILEESISTENTEINDOCUMENTO, answer "1|IDDocFile of the copy"), after closing the
+    ''' open files as MenuElimina does, then reloads the list and selects the copy.
+    ''' </summary>
+    Private Sub MenuDuplica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuDuplica.Click
+        Dim Posizione As String = ""
+        Try
+            If LstFile.SelectedItems.Count = 0 Then Exit Sub
+            Dim MioIDDocFile As Long = Val(LstFile.SelectedItems(0).SubItems(2).Text)
+            Posizione = "Chiusura Documenti Aperti"
+            If UCase(EstensioneFile(LstFile.SelectedItems(0).SubItems(1).Text)) = ".DOC" Or UCase(EstensioneFile(LstFile.SelectedItems(0).SubItems(1).Text)) = ".RTF" Then QuitWord()
+            If UCase(EstensioneFile(LstFile.SelectedItems(0).SubItems(1).Text)) = ".XLS" Then QuitExcel()
+            ChiudiTuttiFile()
+            If MioIDDocFile = 0 Then Exit Sub
+            Posizione = "Lancio Routine 'DuplicaDocFileEsistenteInDocumento' da WebService"
+            Dim Campi() As String = Split(ChiamaWebService("GartevexConnecting", CreaXml("DUPLICADOCFILEESISTENTEINDOCUMENTO", IDSessionLogin, IDDocumento, MioIDDocFile, Trim(CodEnte), Trim(CodAmbiente), TipoTesto)) & "||", "|")
+            If Val(Campi(0)) <> 1 Then
+                MsgBox("ATTENZIONE: Duplicazione del file non riuscita." & vbCr & vbCr & Campi(1), MsgBoxStyle.Exclamation, ProcPerMsg)
+                Exit Sub
+            End If
+            Posizione = "Ricarica Lista File"
+            CaricaListaFile(IDDocumento)
+            For Each Elemento As ListViewItem In LstFile.Items
+                Elemento.Selected = Val(Elemento.SubItems(2).Text) = Val(Campi(1))
+                If Elemento.Selected Then Elemento.EnsureVisible()
+            Next
+        Catch ex As Exception
+            VisualizzaErrori(Me.Name, "MenuDuplica_Click", 0, Posizione)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sends the details panel of the open file (SETDETTAGLIFILEAPERTO: description, order, text
+    ''' type, name, path), then its new place in the order (ORDINAFILE) when the order differs from
+    ''' the server's, and reloads the list.
+    ''' </summary>
+    Private Sub CmdConfermaDettagli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdConfermaDettagli.Click
+        Dim Posizione As String = ""
+        Try
+            If IDDocFile = 0 Then Exit Sub
+            Posizione = "Lancio Routine 'GetDettagliFileAperto' da WebService"
+            Dim Dettagli() As String = ChiamaWebService("GartevexConnecting_4", CreaXml("GETDETTAGLIFILEAPERTO", IDSessionLogin, IDDocFile, Trim(CodEnte), Trim(CodAmbiente)))
+            Posizione = "Lancio Routine 'SetDettagliFileAperto' da WebService"
+            Dim Risposta As String = ChiamaWebService("GartevexConnecting", CreaXml("SETDETTAGLIFILEAPERTO", IDSessionLogin, IDDocFile, TxtDescrizioneFile.Text, CmbProgrFile.Text, LblTipoTesto.Text, TxtNomeFile.Text, PathTestoWEB, 0, 0, Trim(CodEnte), Trim(CodAmbiente)))
+            If Val(Risposta) <> 1 Then
+                MsgBox("ATTENZIONE: Salvataggio dei dettagli non riuscito." & vbCr & vbCr & Mid(Risposta, 3), MsgBoxStyle.Exclamation, ProcPerMsg)
+                Exit Sub
+            End If
+            If Dettagli IsNot Nothing AndAlso UBound(Dettagli) >= 1 AndAlso Trim(Dettagli(1)) <> Trim(CmbProgrFile.Text) Then
+                Posizione = "Lancio Routine 'OrdinaFile' da WebService"
+                Risposta = ChiamaWebService("GartevexConnecting", CreaXml("ORDINAFILE", IDSessionLogin, IDDocFile, IDDocumento, Trim(CmbProgrFile.Text), Trim(CodEnte), Trim(CodAmbiente)))
+                If Val(Risposta) <> 1 Then MsgBox("ATTENZIONE: Ordinamento dei file non riuscito." & vbCr & vbCr & Mid(Risposta, 3), MsgBoxStyle.Exclamation, ProcPerMsg)
+            End If
+            Posizione = "Ricarica Lista File"
+            CaricaListaFile(IDDocumento)
+            For Each Elemento As ListViewItem In LstFile.Items
+                Elemento.Selected = Val(Elemento.SubItems(2).Text) = IDDocFile
+            Next
+        Catch ex As Exception
+            VisualizzaErrori(Me.Name, "CmdConfermaDettagli_Click", 0, Posizione)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The single-recipient twins of btnAggiornaCampiPluri: the server makes one letter
+    ''' (GENERALETTEREDESTINATARISINGOLI) or one PDF (GENERAPDFDESTINATARISINGOLI) per recipient of
+    ''' the open file; the list is reloaded and the letter panel hidden.
+    ''' </summary>
+    Private Sub btnGeneraDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGeneraDoc.Click
+        GeneraDestinatariSingoli("GENERALETTEREDESTINATARISINGOLI")
+    End Sub
+
+    Private Sub btnGeneraPdf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGeneraPdf.Click
+        GeneraDestinatariSingoli("GENERAPDFDESTINATARISINGOLI")
+    End Sub
+
+    Private Sub GeneraDestinatariSingoli(ByVal pComando As String)
+        Dim Posizione As String = ""
+        Try
+            Dim MioIDDocFile As Long = IDDocFile
+            Posizione = "Salvataggio e Chiusura File Aperto"
+            SalvaFileDoc()
+            If Not ChiudiTuttiFile() Then Exit Sub
+            Posizione = "Lancio Routine '" & pComando & "' da WebService"
+            Dim Risposta As String = ChiamaWebService("GartevexConnecting", CreaXml(pComando, IDSessionLogin, IDDocumento, MioIDDocFile, Trim(CodEnte), Trim(CodAmbiente)))
+            If Val(Risposta) <> 1 Then MsgBox("ATTENZIONE: Generazione per i singoli destinatari non riuscita." & vbCr & vbCr & Mid(Risposta, 3), MsgBoxStyle.Exclamation, ProcPerMsg)
+            Posizione = "Ricarica Lista File"
+            CaricaListaFile(IDDocumento)
+            pnDettaglioLetteraOlimpo.Visible = False
+        Catch ex As Exception
+            VisualizzaErrori(Me.Name, "GeneraDestinatariSingoli", 0, Posizione)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Opens for reading the draft proposal of the deed (VENERE): DAMMITESTOPROPBOZZA gives
+    ''' "1|web path", which is downloaded into the read folder and opened, as FrmElencoTesti opens
+    ''' a text.
+    ''' </summary>
+    Private Sub CmdApriPropBozza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdApriPropBozza.Click
+        Dim Posizione As String = ""
+        Try
+            Posizione = "Lancio Routine 'DammiTestoPropBozza' da WebService"
+            Dim Campi() As String = Split(ChiamaWebService("GartevexConnecting", CreaXml("DAMMITESTOPROPBOZZA", IDSessionLogin, IDDocumento, TipoTesto, Trim(CodEnte), Trim(CodAmbiente))) & "||", "|")
+            If Val(Campi(0)) <> 1 Then
+                MsgBox("ATTENZIONE: Testo della proposta non disponibile." & vbCr & vbCr & Campi(1), MsgBoxStyle.Exclamation, ProcPerMsg)
+                Exit Sub
+            End If
+            Posizione = "Download File '" & Campi(1) & "'"
+            Dim Contenuto() As Byte = ChiamaWebService("GartevexConnecting_2", CreaXml("DOWNLOADFILESUAMBIENTELETTURATEMP", IDSessionLogin, Campi(1), Trim(CodEnte), Trim(CodAmbiente)))
+            If Contenuto Is Nothing Then
+                MsgBox("Attenzione!" & vbCrLf & "File '" & NomeFileDaPercorso(Campi(1), False) & "' non trovato!", MsgBoxStyle.Critical, ProcPerMsg)
+                Exit Sub
+            End If
+            Dim PathTmp As String = PathProceduraTempLettura & "\" & NomeFileDaPercorso(Campi(1), False)
+            Posizione = "Salvataggio File '" & PathTmp & "'"
+            File.WriteAllBytes(PathTmp, Contenuto)
+            Posizione = "Apertura File '" & PathTmp & "'"
+            System.Diagnostics.Process.Start(PathTmp)
+        Catch ex As Exception
+            VisualizzaErrori(Me.Name, "CmdApriPropBozza_Click", 0, Posizione)
+        End Try
+    End Sub
+
+End Class
