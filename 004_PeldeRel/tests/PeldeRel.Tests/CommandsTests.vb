@@ -1,0 +1,177 @@
+Imports System.Reflection
+Imports PeldeRel
+
+''' <summary>
+''' The document window's commands (protocol, copy, details, fields, PDF, letters per recipient),
+''' each clicked on a FrmMenuWord that FrmMain opens from a launch string, against the DocServer
+''' stand-in started here on a folder of its own; the server's folder shows the result.
+''' </summary>
+<Collection("FinestraDocumento")>
+Public Class CommandsTests
+
+    Private Shared ReadOnly Porta As Integer = PortaLibera()
+    Private Shared Server As Process
+    ''' <summary>The messages the window showed (each message box is closed as it opens, so that a run never waits).</summary>
+    Private Shared ReadOnly Messaggi As New List(Of String)
+    Private Shared WithEvents Chiudi As New Timer With {.Interval = 300}
+    Private Shared ReadOnly Dati As String = Path.Combine(Path.GetTempPath(), "PeldeRelComandi" & Process.GetCurrentProcess().Id)
+
+    ''' <summary>PeldeRel's module ModPeldeRel (Friend), whose members the program's start sets and uses.</summary>
+    Private Shared ReadOnly ModPeldeRel As Type = GetType(FrmMain).Assembly.GetType("PeldeRel.ModPeldeRel")
+
+    Private Shared Function Modulo(ByVal pNome As String, ParamArray pArgomenti As Object()) As Object
+        Dim Membro As MemberInfo = ModPeldeRel.GetMember(pNome).First()
+        If TypeOf Membro Is FieldInfo Then Return CType(Membro, FieldInfo).GetValue(Nothing)
+        Return CType(Membro, MethodInfo).Invoke(Nothing, pArgomenti)
+    End Function
+
+    Private Shared Function PortaLibera() As Integer
+        Dim Ascolto As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Ascolto.Start()
+        PortaLibera = CType(Ascolto.LocalEndpoint, Net.IPEndPoint).Port
+        Ascolto.Stop()
+    End Function
+
+    Private Shared Function Campo(ByVal pNome As String, ByVal pValore As String) As String
+        Return ChrW(19) & "FORMTEXT " & pNome & ChrW(20) & pValore & ChrW(21)
+    End Function
+
+    ''' <summary>A document pIDDoc on the server with the files given as (id, name, recipients), the first of them a letter with two fields.</summary>
+    Private Shared Sub CreaDocumento(ByVal pIDDoc As Long, ParamArray pFile As Object())
+        If Server Is Nothing Then
+            Server = Process.Start(New ProcessStartInfo("mono", """" & GetType(DocServer.Archivio).Assembly.Location & """ " & Porta & " """ & Path.Combine(Dati, "srv") & """") With {.UseShellExecute = False})
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Server.Kill()
+            Threading.Thread.Sleep(2000)
+            Chiudi.Start()
+            ' The web-service proxies make Mono hand the configuration to System.Web's, which reads
+            ' the test host's file: the settings of this test's file are put back into it.
+            Dim Impostazioni As New Specialized.NameValueCollection(Configuration.ConfigurationManager.AppSettings)
+            Dim Proxy As New WebServiceOlimpo.WebService()
+            Dim Attuali As Specialized.NameValueCollection = Configuration.ConfigurationManager.AppSettings
+            GetType(Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Attuali, False)
+            Attuali.Add(Impostazioni)
+            ModPeldeRel.GetField("PathSiClient").SetValue(Nothing, Path.Combine(Dati, "siclient"))
+            Directory.CreateDirectory(Path.Combine(Dati, "siclient"))
+        End If
+        Dim Cartella As String = Path.Combine(Dati, "srv", CStr(pIDDoc))
+        Directory.CreateDirectory(Cartella)
+        File.WriteAllText(Path.Combine(Cartella, "documento.ini"), "Descrizione=Documento " & pIDDoc)
+        File.WriteAllText(Path.Combine(Cartella, "campi.txt"), "NOME|Mario Rossi" & vbLf & "DATA|14/12/2026")
+        For i As Integer = 0 To pFile.Length - 1 Step 3
+            File.WriteAllLines(Path.Combine(Cartella, pFile(i) & ".ini"), New String() {"NomeFile=" & pFile(i + 1), "Descrizione=" & pFile(i + 1), "Progressivo=" & (i \ 3 + 1), "Tipo=A", "Destinatari=" & pFile(i + 2)})
+            Directory.CreateDirectory(Path.Combine(Cartella, CStr(pFile(i))))
+            File.WriteAllText(Path.Combine(Cartella, CStr(pFile(i)), CStr(pFile(i + 1))), "Gentile " & Campo("DESTINATARIO", "") & "," & vbLf & "firmato " & Campo("NOME", "") & vbLf)
+        Next
+    End Sub
+
+    ''' <summary>The window FrmMain opens for the launch string of a file of a document, as the port hands it on.</summary>
+    Private Shared Function ApriFinestra(ByVal pProcedura As String, ByVal pIDDoc As Long, ByVal pIDDocFile As Long, ByVal pNomeFile As String) As FrmMenuWord
+        Dim Stringa As String = String.Join(";", {"127.0.0.1:" & Porta, pProcedura, "GESTIONEDOC", "", pIDDoc & "\" & pIDDocFile & "\" & pNomeFile, "S1", CStr(pIDDoc), CStr(pIDDocFile), "ENTE", "AMB", "1",
+                                                  "", "", "", "", "", "0", "", "1", "", "", "wsuser", "", "", "", "", "", "", "", ""}) & "456!pw!654"
+        Dim Forms As Object = GetType(FrmMain).Assembly.GetType("PeldeRel.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim Principale As FrmMain = Forms.GetType().GetProperty("FrmMain").GetValue(Forms)
+        Principale.Show()
+        Principale.ApriNuovaGestioneDoc(Mid(Modulo("DecriptaStringaParametri", Mid(Modulo("CryptStringa", Stringa), 2)), 2))
+        Application.DoEvents()
+        Return CType(Modulo("FormMenuWord"), FrmMenuWord()).Last()
+    End Function
+
+    Private Shared Sub Chiudi_Tick() Handles Chiudi.Tick
+        For Each Finestra As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+            Dim Testo As FieldInfo = Finestra.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Messaggi.Add(If(Testo Is Nothing, Finestra.Text, CStr(Testo.GetValue(Finestra))))
+            Console.WriteLine("MSG " & Messaggi.Last())
+            Finestra.Close()
+        Next
+    End Sub
+
+    Private Shared Function Ctl(ByVal pForm As Form, ByVal pNome As String) As Object
+        Return pForm.GetType().GetProperty(pNome, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(pForm)
+    End Function
+
+    ''' <summary>Clicks a control the window shows (a button, or an item of its file menu).</summary>
+    Private Shared Sub Clicca(ByVal pForm As Form, ByVal pNome As String)
+        Dim c As Object = Ctl(pForm, pNome)
+        c.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function IniFile(ByVal pIDDoc As Long, ByVal pIDDocFile As Long) As String
+        Return File.ReadAllText(Path.Combine(Dati, "srv", CStr(pIDDoc), pIDDocFile & ".ini"))
+    End Function
+
+    Private Shared Function FileDelDoc(ByVal pIDDoc As Long, ByVal pNome As String) As String
+        Return Directory.GetFiles(Path.Combine(Dati, "srv", CStr(pIDDoc)), pNome, SearchOption.AllDirectories).Single()
+    End Function
+
+    <Fact>
+    Public Sub Protocolla_MostraNumeroEAnno()
+        CreaDocumento(110, 111, "lettera.doc", "")
+        Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 110, 111, "lettera.doc")
+        Dim Bottone As Button = Ctl(f, "CmdProtocolla")
+        Assert.True(Bottone.Visible)
+        Clicca(f, "CmdProtocolla")
+        Dim Prot() As String = Split(Split(File.ReadAllText(Path.Combine(Dati, "srv", "110", "documento.ini")), "Protocollo=")(1).Trim(), "|")
+        Assert.Equal("Prot." & Prot(1) & " / " & Now.Year, Bottone.Text)
+        Assert.Equal(Prot(0), Bottone.Tag)
+        Assert.False(Bottone.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Duplica_CopiaIlFileSelezionato()
+        CreaDocumento(120, 121, "lettera.doc", "")
+        Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 120, 121, "lettera.doc")
+        Dim Lista As ListView = Ctl(f, "LstFile")
+        Assert.NotEqual(IntPtr.Zero, Lista.Handle)
+        Lista.Items(0).Selected = True
+        Clicca(f, "MenuDuplica")
+        Assert.Equal(File.ReadAllText(FileDelDoc(120, "lettera.doc")), File.ReadAllText(FileDelDoc(120, "lettera_copia.doc")))
+        Assert.Equal("lettera_copia.doc", CType(Ctl(f, "LstFile"), ListView).SelectedItems(0).Text)
+    End Sub
+
+    <Fact>
+    Public Sub ConfermaDettagli_DescrizioneEOrdine()
+        CreaDocumento(130, 131, "lettera.doc", "", 132, "allegato.doc", "")
+        Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 130, 132, "allegato.doc")
+        CType(Ctl(f, "TxtDescrizioneFile"), TextBox).Text = "Allegato tecnico"
+        CType(Ctl(f, "CmbProgrFile"), ComboBox).Text = "1"
+        Clicca(f, "CmdConfermaDettagli")
+        Assert.Contains("Descrizione=Allegato tecnico", IniFile(130, 132))
+        Assert.Contains("Progressivo=1", IniFile(130, 132))
+        Assert.Contains("Progressivo=2", IniFile(130, 131))
+        Assert.Equal("allegato.doc", CType(Ctl(f, "LstFile"), ListView).Items(0).Text)
+    End Sub
+
+    <Fact>
+    Public Sub AggiornaCampi_RiempieIlTestoERiapre()
+        CreaDocumento(140, 141, "lettera.doc", "Comune di Prova")
+        Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 140, 141, "lettera.doc")
+        Clicca(f, "cmdAggiornaCampi")
+        Dim Testo As String = File.ReadAllText(FileDelDoc(140, "lettera.doc"))
+        Assert.Contains("NOME" & ChrW(20) & "Mario Rossi" & ChrW(21), Testo)
+        Assert.Contains("DESTINATARIO" & ChrW(20) & "Comune di Prova" & ChrW(21), Testo)
+        Assert.Equal(141, f.IDDocFile)
+    End Sub
+
+    <Fact>
+    Public Sub CreaPdf_AggiungeIlPdfAllaLista()
+        CreaDocumento(150, 151, "lettera.doc", "")
+        Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 150, 151, "lettera.doc")
+        Clicca(f, "CmdCreaPDF")
+        Assert.StartsWith("%PDF", File.ReadAllText(FileDelDoc(150, "lettera.pdf")))
+        Assert.Contains("lettera.pdf", CType(Ctl(f, "LstFile"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+    End Sub
+
+    <Fact>
+    Public Sub GeneraDoc_UnaLetteraPerDestinatario()
+        CreaDocumento(160, 161, "lettera.doc", "Rossi;Bianchi")
+        Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 160, 161, "lettera.doc")
+        Clicca(f, "btnGeneraDoc")
+        Assert.Contains("DESTINATARIO" & ChrW(20) & "Bianchi" & ChrW(21), File.ReadAllText(FileDelDoc(160, "lettera_Bianchi.doc")))
+        Assert.Equal(3, CType(Ctl(f, "LstFile"), ListView).Items.Count)
+        Assert.False(CType(Ctl(f, "pnDettaglioLetteraOlimpo"), Panel).Visible)
+    End Sub
+
+End Class
+
+
