@@ -287,7 +287,7 @@ Public Class FrmStampaVenere
                     msgErr = "Eliminazione Path PDF A3 Temp"
 
                     Try
-                        File.Exists(PathA3)
+                        File.Delete(PathA3)
                     Catch ex As Exception
                         ScriviLogErrori(ex.Message, "", msgErr, False, 0)
                     End Try
@@ -306,7 +306,7 @@ Public Class FrmStampaVenere
                     msgErr = "Eliminazione Path PDF A4 Temp"
 
                     Try
-                        File.Exists(PathA4)
+                        File.Delete(PathA4)
                     Catch ex As Exception
                         ScriviLogErrori(ex.Message, "", msgErr, False, 0)
                     End Try
