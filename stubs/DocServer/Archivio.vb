@@ -92,6 +92,8 @@ Partial Public Class Archivio
                 Return True
             Case "ELENCODOCUMENTICORRELATI", "ELENCODOCUMENTIPROCESSO", "ELENCOFASCICOLIDIGITALI"
                 Return Elenco(Val(P(2)), P(0))
+            Case "GETTESTIBASELIST", "FIRMAFILE_SALVAINFODB"
+                Return EseguiTestiBaseFirme(P)
         End Select
         Dim Risposta As Object = Nothing
         If EseguiComandoFinestra(P, Binario, Risposta) Then Return Risposta
