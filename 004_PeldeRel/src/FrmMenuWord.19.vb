@@ -152,4 +152,86 @@ Partial Public Class FrmMenuWord
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Signs files of the document. SIOPEPLUS signs its open XML through RichiamaSiopePlus.
+    ''' Otherwise the open file is saved and closed, the files to sign are chosen among those of
+    ''' the list (frmSelezioneFileFirma, which gives back their ids), downloaded into the work
+    ''' folder and signed through frmFirmaEsterna with the method of InfoFirma.ini; each signed
+    ''' file goes back beside its original (its web path with the signed extension) and, for
+    ''' VENERE and SATURNPUBBL, is recorded with its signers (FIRMAFILE_SALVAINFODB, after
+    ''' FIRMAFILE_CONTROLLAITERDOCUMENTO for VENERE). The list is reloaded.
+    ''' </summary>
+    Private Sub CmdFirma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdFirma.Click
+        Dim Posizione As String = ""
+        Try
+            If UCase(TipoProcedura) = "SIOPEPLUS" Then
+                Posizione = "Firma SiopePlus"
+                RichiamaSiopePlus(PathFileAperto, False)
+                Exit Sub
+            End If
+            Posizione = "Salvataggio e Chiusura File Aperto"
+            SalvaFileDoc()
+            If Not ChiudiTuttiFile() Then Exit Sub
+
+            Posizione = "Selezione File da Firmare"
+            Dim Righe As List(Of ListViewItem) = LstFile.Items.Cast(Of ListViewItem)().Where(Function(r) Val(r.SubItems(2).Text) > 0).ToList()
+            If Righe.Count = 0 Then Exit Sub
+            Dim Selezione As New frmSelezioneFileFirma
+            Selezione.SelezioneFilePathDaFirmare = String.Join("|", Righe.Select(Function(r) r.SubItems(1).Text))
+            Selezione.SelezioneFileDescrDaFirmare = String.Join("|", Righe.Select(Function(r) r.Text))
+            Selezione.SelezioneFileIDDaFirmare = String.Join("|", Righe.Select(Function(r) r.SubItems(2).Text))
+            Selezione.SelezioneFileTipoDaFirmare = String.Join("|", Righe.Select(Function(r) CStr(TipoTesto)))
+            Selezione.ShowDialog()
+            ' The chosen files come back as their ids (column 3 of the chooser).
+            Dim Scelti As List(Of ListViewItem) = Righe.Where(Function(r) Split(Selezione.ResultSelezionePathFileFirmati, "|").Contains(r.SubItems(2).Text)).ToList()
+            If Scelti.Count = 0 Then Exit Sub
+
+            Dim PathLocali As New List(Of String)
+            For Each Riga As ListViewItem In Scelti
+                Posizione = "Download File '" & Riga.SubItems(1).Text & "'"
+                Dim Contenuto() As Byte = ChiamaWebService("GartevexConnecting_2", CreaXml("DOWNLOADFILESUAMBIENTELAVOROTEMP", IDSessionLogin, Riga.SubItems(1).Text, Riga.SubItems(2).Text, Trim(CodEnte), Trim(CodAmbiente)))
+                If Contenuto Is Nothing Then
+                    MsgBox("ATTENZIONE: Errore durante il Download del File" & vbCr & vbCr & Riga.SubItems(1).Text, MsgBoxStyle.Information, ProcPerMsg)
+                    Exit Sub
+                End If
+                PathLocali.Add(PathProceduraTempLavoro & "\" & NomeFileDaPercorso(Riga.SubItems(1).Text, False))
+                File.WriteAllBytes(PathLocali.Last(), Contenuto)
+            Next
+
+            Posizione = "Firma dei File"
+            Dim Firma As New frmFirmaEsterna
+            Firma.FilePathDaFirmare = String.Join("|", PathLocali)
+            Firma.FileDescrDaFirmare = String.Join("|", Scelti.Select(Function(r) r.Text))
+            Firma.FileIDDaFirmare = String.Join("|", Scelti.Select(Function(r) r.SubItems(2).Text))
+            Firma.FileTipoDaFirmare = String.Join("|", Scelti.Select(Function(r) CStr(TipoTesto)))
+            Firma.ShowDialog()
+            If Trim(Firma.ResultPathFileFirmati) = "" Then Exit Sub
+
+            Dim IDFirmati() As String = Split(Firma.ResultIDDocFileFirmati, "|")
+            Dim PathFirmati() As String = Split(Firma.ResultPathFileFirmati, "|")
+            For i As Integer = 0 To UBound(PathFirmati)
+                Dim IDFirmato As String = IDFirmati(i)
+                Dim Originale As ListViewItem = Scelti.First(Function(r) r.SubItems(2).Text = IDFirmato)
+                Posizione = "Upload File '" & PathFirmati(i) & "'"
+                If Not UploadFile(Originale.SubItems(1).Text & EstensioneFile(PathFirmati(i), True), Val(IDFirmato), PathFirmati(i), 0, TipoTesto, True, False, "") Then Exit For
+                If UCase(TipoProcedura) = "VENERE" Or UCase(TipoProcedura) = "SATURNPUBBL" Then
+                    Dim Risposta As String = "1|"
+                    If UCase(TipoProcedura) = "VENERE" Then
+                        Posizione = "Lancio Routine 'FirmaFile_ControllaIterDocumento' da WebService"
+                        Risposta = ChiamaWebService("GartevexConnecting", CreaXml("FIRMAFILE_CONTROLLAITERDOCUMENTO", IDSessionLogin, IDDocumento, IDFirmato, 0, TipoTesto, Trim(CodEnte), Trim(CodAmbiente)))
+                    End If
+                    If Val(Risposta) = 1 Then
+                        Posizione = "Lancio Routine 'FirmaFile_SalvaInfoDB' da WebService"
+                        Risposta = ChiamaWebService("GartevexConnecting", CreaXml("FIRMAFILE_SALVAINFODB", IDSessionLogin, IDDocumento, IDFirmato, TipoTesto, NomeFileDaPercorso(PathFirmati(i), False), TestStringaPerXML(Mid(LeggiFirmatariFile(PathFirmati(i)), 2)), Trim(CodEnte), Trim(CodAmbiente)))
+                    End If
+                    If Val(Risposta) <> 1 Then MsgBox("ATTENZIONE: Registrazione della firma di '" & NomeFileDaPercorso(PathFirmati(i), False) & "' non riuscita." & vbCr & vbCr & Mid(Risposta, 3), MsgBoxStyle.Exclamation, ProcPerMsg)
+                End If
+            Next
+            Posizione = "Ricarica Lista File"
+            CaricaListaFile(IDDocumento)
+        Catch ex As Exception
+            VisualizzaErrori(Me.Name, "CmdFirma_Click", 0, Posizione)
+        End Try
+    End Sub
+
 End Class

@@ -166,7 +166,14 @@ Partial Public Class FrmMenuWord
     End Sub
 
     Private Sub CmdRimuoviFirma_Click(sender As System.Object, e As System.EventArgs) Handles CmdRimuoviFirma.Click
-
+        ' Removes the digital signature of the open file (FIRMAFILE_RIMUOVIFIRMADIGITALE) and reloads the list.
+        Try
+            Dim Risposta As String = ChiamaWebService("GartevexConnecting", CreaXml("FIRMAFILE_RIMUOVIFIRMADIGITALE", IDSessionLogin, IDDocumento, IDDocFile, TipoTesto, Trim(CodEnte), Trim(CodAmbiente)))
+            If Val(Risposta) <> 1 Then MsgBox("ATTENZIONE: Rimozione della firma non riuscita." & vbCr & vbCr & Mid(Risposta, 3), MsgBoxStyle.Exclamation, ProcPerMsg)
+            CaricaListaFile(IDDocumento)
+        Catch ex As Exception
+            VisualizzaErrori(Me.Name, "CmdRimuoviFirma_Click", 0, "")
+        End Try
     End Sub
 
 

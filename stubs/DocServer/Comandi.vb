@@ -1,6 +1,6 @@
 ' Stand-in for the web application's back end, as Archivio.vb: the commands that the buttons of
 ' PeldeRel's document window send (protocol, copy, details and order, fields, PDF, letters for
-' each recipient, draft of the proposal), done on the same folder. A document's text is its file
+' each recipient, draft of the proposal, signature check and removal), done on the same folder. A document's text is its file
 ' read as TalveTo's Word stand-in keeps it: fields are Chr(19) "FORMTEXT name" Chr(20) value
 ' Chr(21). Beside the files of Archivio.vb:
 '   protocollo.txt            year|last protocol number given
@@ -123,6 +123,26 @@ Partial Public Class Archivio
                 ' session, IDAtto, TipoTesto: "1|web path" of the draft named in documento.ini.
                 f = DatiFile(Val(LeggiIni(Path.Combine(CartellaDoc(Val(P(2))), "documento.ini"), "PropBozza")("PropBozza")), Val(P(2)))
                 Risposta = If(f Is Nothing, "0|Nessuna proposta di bozza per l'atto " & P(2), "1|" & f("PathWeb"))
+            Case "FIRMAFILE_CONTROLLAITERDOCUMENTO"
+                ' session, IDDoc, IDDocFile, IDRifDoc, TipoTesto: the file may be signed when it is in the document.
+                Risposta = If(DatiFile(Val(P(3)), Val(P(2))) Is Nothing, "0|Il file " & P(3) & " non è nel documento " & P(2), "1|")
+            Case "FIRMAFILE_RIMUOVIFIRMADIGITALE"
+                ' session, IDDoc, IDDocFile, TipoTesto: the signed copies beside the file and their record go.
+                f = DatiFile(Val(P(3)), Val(P(2)))
+                If f Is Nothing Then
+                    Risposta = "0|Il file " & P(3) & " non è nel documento " & P(2)
+                Else
+                    Dim Firmati() As String = Directory.GetFiles(Path.GetDirectoryName(PercorsoDi(f("PathWeb"))), f("NomeFile") & ".p7*")
+                    Dim PathFirme As String = Path.Combine(Radice, "firme.txt")
+                    Dim Registrate() As String = If(File.Exists(PathFirme), File.ReadAllLines(PathFirme), New String() {})
+                    If Firmati.Length = 0 And Not Registrate.Any(Function(r) Split(r & "||", "|")(2) = f("ID")) Then
+                        Risposta = "0|Il file " & f("NomeFile") & " non è firmato"
+                    Else
+                        For Each Firmato As String In Firmati : File.Delete(Firmato) : Next
+                        File.WriteAllLines(PathFirme, Registrate.Where(Function(r) Split(r & "||", "|")(2) <> f("ID")))
+                        Risposta = "1|"
+                    End If
+                End If
             Case Else
                 Return False
         End Select
