@@ -1,10 +1,13 @@
 ' Stand-in for the web application's back end, as Archivio.vb: the commands that the buttons of
 ' PeldeRel's document window send (protocol, copy, details and order, fields, PDF, letters for
-' each recipient, draft of the proposal, signature check and removal), done on the same folder. A document's text is its file
-' read as TalveTo's Word stand-in keeps it: fields are Chr(19) "FORMTEXT name" Chr(20) value
-' Chr(21). Beside the files of Archivio.vb:
+' each recipient, draft of the proposal, signature check and removal, glossary and deed search),
+' done on the same folder. A document's text is its file read as TalveTo's Word stand-in keeps
+' it: fields are Chr(19) "FORMTEXT name" Chr(20) value Chr(21). Beside the files of Archivio.vb:
 '   protocollo.txt            year|last protocol number given
-'   <IDDoc>\documento.ini     Protocollo=id|number|date, PropBozza=IDDocFile of the draft
+'   <IDDoc>\documento.ini     Protocollo=id|number|date, PropBozza=IDDocFile of the draft; as a deed
+'                             Stato (DEF final, PROP proposal), Organo, Anno, Numero, Data, Oggetto
+'   organi.txt                the bodies, "id|body"
+'   glossario\argomenti.txt   the glossary's topics, "id|topic"; glossario\<id>\<text> their texts
 Imports System.Text
 Imports System.Text.RegularExpressions
 
@@ -143,10 +146,47 @@ Partial Public Class Archivio
                         Risposta = "1|"
                     End If
                 End If
+            Case "GETARGOMENTILIST"
+                ' The topics of the glossary, "id|topic" (glossario\argomenti.txt).
+                Risposta = Righe(Path.Combine(Radice, "glossario", "argomenti.txt"))
+            Case "GETARGOMENTOTESTI"
+                ' session, topic id (0 every topic): "text|web path" rows joined by "§" (glossario\<id>\<text>).
+                Dim Cartelle As IEnumerable(Of String) = Righe(Path.Combine(Radice, "glossario", "argomenti.txt")).Select(Function(r) CStr(Val(r))).Where(Function(id) Val(P(2)) = 0 Or id = CStr(Val(P(2))))
+                Risposta = String.Join("§", Cartelle.Where(Function(id) Directory.Exists(Path.Combine(Radice, "glossario", id))) _
+                    .SelectMany(Function(id) Directory.GetFiles(Path.Combine(Radice, "glossario", id)).OrderBy(Function(x) x).Select(Function(x) Path.GetFileNameWithoutExtension(x) & "|glossario\" & id & "\" & Path.GetFileName(x))))
+            Case "GETORGANILIST"
+                ' The bodies that pass deeds, "id|body" (organi.txt).
+                Risposta = Righe(Path.Combine(Radice, "organi.txt"))
+            Case "GETANNILIST"
+                ' session, DEF or PROP: the years of the deeds of that kind, latest first.
+                Risposta = Documenti().Select(Function(d) DatiAtto(d)).Where(Function(a) a("Stato") = P(2)).Select(Function(a) a("Anno")).Distinct().OrderByDescending(Function(x) x).ToArray()
+            Case "GETATTIDEFINITIVILIST", "GETPROPOSTEBOZZELIST"
+                ' The deeds of a body by year, from a number, dates and subject: "file|particulars|subject|web path".
+                Dim Def As Boolean = P(0) = "GETATTIDEFINITIVILIST"
+                Dim Stati() As String = If(Def, {"DEF"}, If(CBool(P(6)), {"PROP", "DEF"}, {"PROP"}))
+                Dim Anno As Integer = CInt(Val(P(3))), DaNumero As Long = CLng(Val(P(4))), IDOrgano As String = CStr(Val(P(If(Def, 8, 9))))
+                Dim DaData As String = P(If(Def, 6, 7)), AData As String = P(If(Def, 7, 8)), Oggetto As String = P(10)
+                Risposta = Documenti().Select(Function(d) DatiAtto(d)).Where(Function(a) Stati.Contains(a("Stato")) AndAlso a("Organo") = IDOrgano _
+                        AndAlso (Anno = 0 OrElse Val(a("Anno")) = Anno) AndAlso Val(a("Numero")) >= DaNumero _
+                        AndAlso (DaData = "" OrElse (IsDate(a("Data")) AndAlso CDate(a("Data")) >= CDate(DaData))) AndAlso (AData = "" OrElse (IsDate(a("Data")) AndAlso CDate(a("Data")) <= CDate(AData))) _
+                        AndAlso InStr(a("Oggetto"), Oggetto, CompareMethod.Text) > 0 AndAlso FileDi(Val(a("ID"))).Count > 0) _
+                    .Select(Function(a) FileDi(Val(a("ID")))(0)("NomeFile") & "|N. " & a("Numero") & " del " & a("Data") & "|" & a("Oggetto") & "|" & FileDi(Val(a("ID")))(0)("PathWeb")).ToArray()
             Case Else
                 Return False
         End Select
         Return True
+    End Function
+
+    ''' <summary>The lines of a "id|name" list, none when it is missing.</summary>
+    Private Shared Function Righe(ByVal pPath As String) As String()
+        Return If(File.Exists(pPath), File.ReadAllLines(pPath).Where(Function(r) Trim(r) <> "").ToArray(), New String() {})
+    End Function
+
+    ''' <summary>A document as a deed (documento.ini: Stato DEF or PROP, Organo, Anno, Numero, Data, Oggetto).</summary>
+    Private Function DatiAtto(ByVal pIDDoc As Long) As Dictionary(Of String, String)
+        Dim Atto As Dictionary(Of String, String) = LeggiIni(Path.Combine(CartellaDoc(pIDDoc), "documento.ini"), "Stato", "Organo", "Anno", "Numero", "Data", "Oggetto")
+        Atto("ID") = CStr(pIDDoc)
+        Return Atto
     End Function
 
     ''' <summary>Sets one key of a file's .ini.</summary>
