@@ -10,10 +10,13 @@ Imports PeldeRel
 Public Class CommandsTests
 
     Private Shared ReadOnly Porta As Integer = PortaLibera()
-    Private Shared Server As Process
+    Private Shared Server As Net.HttpListener
     ''' <summary>The messages the window showed (each message box is closed as it opens, so that a run never waits).</summary>
     Private Shared ReadOnly Messaggi As New List(Of String)
     Private Shared WithEvents Chiudi As New Timer With {.Interval = 300}
+    ''' <summary>What to do in a dialog the window opens, by the dialog's class, once.</summary>
+    Private Shared ReadOnly Azioni As New Dictionary(Of String, Action(Of Form))
+    Private Shared InCorso As Boolean
     Private Shared ReadOnly Dati As String = Path.Combine(Path.GetTempPath(), "PeldeRelComandi" & Process.GetCurrentProcess().Id)
 
     ''' <summary>PeldeRel's module ModPeldeRel (Friend), whose members the program's start sets and uses.</summary>
@@ -39,9 +42,6 @@ Public Class CommandsTests
     ''' <summary>A document pIDDoc on the server with the files given as (id, name, recipients), the first of them a letter with two fields.</summary>
     Private Shared Sub CreaDocumento(ByVal pIDDoc As Long, ParamArray pFile As Object())
         If Server Is Nothing Then
-            Server = Process.Start(New ProcessStartInfo("mono", """" & GetType(DocServer.Archivio).Assembly.Location & """ " & Porta & " """ & Path.Combine(Dati, "srv") & """") With {.UseShellExecute = False})
-            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Server.Kill()
-            Threading.Thread.Sleep(2000)
             Chiudi.Start()
             ' The web-service proxies make Mono hand the configuration to System.Web's, which reads
             ' the test host's file: the settings of this test's file are put back into it.
@@ -50,6 +50,7 @@ Public Class CommandsTests
             Dim Attuali As Specialized.NameValueCollection = Configuration.ConfigurationManager.AppSettings
             GetType(Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Attuali, False)
             Attuali.Add(Impostazioni)
+            Server = DocServer.Programma.Avvia(Porta, Path.Combine(Dati, "srv"))
             ModPeldeRel.GetField("PathSiClient").SetValue(Nothing, Path.Combine(Dati, "siclient"))
             Directory.CreateDirectory(Path.Combine(Dati, "siclient"))
         End If
@@ -83,6 +84,29 @@ Public Class CommandsTests
             Console.WriteLine("MSG " & Messaggi.Last())
             Finestra.Close()
         Next
+        For Each Finestra As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Azioni.ContainsKey(x.GetType().Name)).ToList()
+            If InCorso Then Exit For
+            InCorso = True
+            Dim Nome As String = Finestra.GetType().Name
+            ' Done after this tick, so that the message boxes it opens are closed by the next ones;
+            ' tried again at the next tick while the dialog is not ready for it.
+            Finestra.BeginInvoke(Sub()
+                                     Try
+                                         Azioni(Nome)(Finestra)
+                                         Azioni.Remove(Nome)
+                                     Catch ex As Exception
+                                         Messaggi.Add(ex.Message)
+                                     End Try
+                                     InCorso = False
+                                 End Sub)
+        Next
+    End Sub
+
+    ''' <summary>Selects the row of a list with that text and double-clicks it.</summary>
+    Private Shared Sub DoppioClic(ByVal pLista As ListView, ByVal pTesto As String)
+        Assert.NotEqual(IntPtr.Zero, pLista.Handle)
+        pLista.Items.Cast(Of ListViewItem)().First(Function(r) r.Text = pTesto).Selected = True
+        pLista.GetType().GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pLista, {EventArgs.Empty})
     End Sub
 
     Private Shared Function Ctl(ByVal pForm As Form, ByVal pNome As String) As Object
@@ -172,6 +196,36 @@ Public Class CommandsTests
         Assert.False(CType(Ctl(f, "pnDettaglioLetteraOlimpo"), Panel).Visible)
     End Sub
 
+    <Fact>
+    Public Sub Glossario_InserisceIlTestoNelDocumento()
+        CreaDocumento(170, 171, "atto.doc", "")
+        Directory.CreateDirectory(Path.Combine(Dati, "srv", "glossario", "5"))
+        File.WriteAllText(Path.Combine(Dati, "srv", "glossario", "argomenti.txt"), "5|Premesse")
+        File.WriteAllText(Path.Combine(Dati, "srv", "glossario", "5", "visto.doc"), "Visto lo statuto comunale")
+        Dim f As FrmMenuWord = ApriFinestra("VENERE", 170, 171, "atto.doc")
+        Azioni("FrmArgomenti") = Sub(d) DoppioClic(Ctl(d, "LstGlossario"), "visto")
+        Clicca(f, "CmdInsGlossario")
+        f.SalvaFileDoc()
+        f.ChiudiTuttiFile()
+        Assert.Contains("Visto lo statuto comunale", File.ReadAllText(FileDelDoc(170, "atto.doc")))
+    End Sub
+
+    <Fact>
+    Public Sub CercaTesti_ScaricaLAttoPerLaLettura()
+        CreaDocumento(180, 181, "delibera.doc", "")
+        File.AppendAllText(Path.Combine(Dati, "srv", "180", "documento.ini"), vbLf & "Stato=DEF" & vbLf & "Organo=3" & vbLf & "Anno=2026" & vbLf & "Numero=12" & vbLf & "Data=01/12/2026" & vbLf & "Oggetto=Bilancio")
+        File.WriteAllText(Path.Combine(Dati, "srv", "organi.txt"), "3|Giunta")
+        CreaDocumento(185, 186, "lettera.doc", "")
+        Dim f As FrmMenuWord = ApriFinestra("VENERE", 185, 186, "lettera.doc")
+        Azioni("FrmElencoTesti") = Sub(d)
+                                       Dim Albero As TreeView = Ctl(d, "TvwOrgani")
+                                       Albero.SelectedNode = Albero.Nodes.Find("DEF3", True).Single()
+                                       Albero.GetType().GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Albero, {EventArgs.Empty})
+                                       DoppioClic(Ctl(d, "LstElencoTesti"), "delibera.doc")
+                                       If Not d.IsDisposed Then d.Close()
+                                   End Sub
+        Clicca(f, "CmdCercaTesti")
+        Assert.Equal(File.ReadAllText(FileDelDoc(180, "delibera.doc")), File.ReadAllText(Path.Combine(Dati, "siclient", "VENERELetturaTmp", "delibera.doc")))
+    End Sub
+
 End Class
-
-
