@@ -1,12 +1,14 @@
 ' Stand-in for the web application's back end, as Archivio.vb: the commands that the buttons of
 ' PeldeRel's document window send (protocol, copy, details and order, fields, PDF, letters for
-' each recipient, draft of the proposal, signature check and removal, glossary and deed search),
-' done on the same folder. A document's text is its file read as TalveTo's Word stand-in keeps
-' it: fields are Chr(19) "FORMTEXT name" Chr(20) value Chr(21). Beside the files of Archivio.vb:
+' each recipient, draft of the proposal, signature check and removal, glossary and deed search,
+' print PDFs), done on the same folder. A document's text is its file read as TalveTo's Word
+' stand-in keeps it: fields are Chr(19) "FORMTEXT name" Chr(20) value Chr(21). Beside the files
+' of Archivio.vb:
 '   protocollo.txt            year|last protocol number given
 '   <IDDoc>\documento.ini     Protocollo=id|number|date, PropBozza=IDDocFile of the draft; as a deed
 '                             Stato (DEF final, PROP proposal), Organo, Anno, Numero, Data, Oggetto
 '   organi.txt                the bodies, "id|body"
+'   <IDDoc>\stampe\<name>_A4.pdf, _A3.pdf  the print PDFs of a deed
 '   glossario\argomenti.txt   the glossary's topics, "id|topic"; glossario\<id>\<text> their texts
 Imports System.Text
 Imports System.Text.RegularExpressions
@@ -171,6 +173,35 @@ Partial Public Class Archivio
                         AndAlso (DaData = "" OrElse (IsDate(a("Data")) AndAlso CDate(a("Data")) >= CDate(DaData))) AndAlso (AData = "" OrElse (IsDate(a("Data")) AndAlso CDate(a("Data")) <= CDate(AData))) _
                         AndAlso InStr(a("Oggetto"), Oggetto, CompareMethod.Text) > 0 AndAlso FileDi(Val(a("ID"))).Count > 0) _
                     .Select(Function(a) FileDi(Val(a("ID")))(0)("NomeFile") & "|N. " & a("Numero") & " del " & a("Data") & "|" & a("Oggetto") & "|" & FileDi(Val(a("ID")))(0)("PathWeb")).ToArray()
+            Case "CREAPDFSTAMPA"
+                ' session, IDAtto, IDDocFile, ente, ambiente, TipoTesto, 0 original / 1 copy, A4 | COPERTINA A3 | A3,
+                ' first inner page in A3, last inner page in A3, single inner page SX/DX: "1|A4 web path|A3 web path".
+                f = DatiFile(Val(P(3)), Val(P(2)))
+                If f Is Nothing Then
+                    Risposta = "0|Il file " & P(3) & " non è nell'atto " & P(2)
+                ElseIf Not {"A4", "COPERTINA A3", "A3"}.Contains(P(8)) Then
+                    Risposta = "0|Formato di stampa non valido: " & P(8)
+                Else
+                    Dim Pagine As List(Of String) = Split(RegCampo.Replace(LeggiTesto(PercorsoDi(f("PathWeb"))), "${valore}"), ChrW(12)).ToList()
+                    Dim Titolo As String = If(Val(P(7)) = 1, "COPIA CONFORME", "ORIGINALE") & " - " & f("Descrizione")
+                    Dim A3 As New List(Of String), A4 As New List(Of String)(Pagine)
+                    If P(8) = "A3" Then
+                        A3.AddRange(Pagine) : A4.Clear()
+                    ElseIf P(8) = "COPERTINA A3" Then
+                        A3.Add("Copertina - " & Titolo & vbLf & "Interno unico: " & P(11))
+                        If CBool(P(9)) AndAlso A4.Count > 0 Then A3.Add(A4(0)) : A4.RemoveAt(0)
+                        If CBool(P(10)) AndAlso A4.Count > 0 Then A3.Add(A4.Last()) : A4.RemoveAt(A4.Count - 1)
+                    End If
+                    Dim Cartella As String = f("IDDoc") & "\stampe\" & Path.GetFileNameWithoutExtension(f("NomeFile"))
+                    Directory.CreateDirectory(Path.GetDirectoryName(PercorsoDi(Cartella & "_A4.pdf")))
+                    Dim Web(1) As String
+                    For Each Parte As KeyValuePair(Of String, List(Of String)) In {New KeyValuePair(Of String, List(Of String))("_A4.pdf", A4), New KeyValuePair(Of String, List(Of String))("_A3.pdf", A3)}
+                        If Parte.Value.Count = 0 Then Continue For
+                        OfficeStandIn.PdfFile.Scrivi(Titolo & vbLf & vbLf & String.Join(ChrW(12), Parte.Value), PercorsoDi(Cartella & Parte.Key))
+                        Web(If(Parte.Key = "_A4.pdf", 0, 1)) = Cartella & Parte.Key
+                    Next
+                    Risposta = "1|" & Web(0) & "|" & Web(1)
+                End If
             Case Else
                 Return False
         End Select

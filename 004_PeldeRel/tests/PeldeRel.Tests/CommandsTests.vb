@@ -66,8 +66,8 @@ Public Class CommandsTests
     End Sub
 
     ''' <summary>The window FrmMain opens for the launch string of a file of a document, as the port hands it on.</summary>
-    Private Shared Function ApriFinestra(ByVal pProcedura As String, ByVal pIDDoc As Long, ByVal pIDDocFile As Long, ByVal pNomeFile As String) As FrmMenuWord
-        Dim Stringa As String = String.Join(";", {"127.0.0.1:" & Porta, pProcedura, "GESTIONEDOC", "", pIDDoc & "\" & pIDDocFile & "\" & pNomeFile, "S1", CStr(pIDDoc), CStr(pIDDocFile), "ENTE", "AMB", "1",
+    Private Shared Function ApriFinestra(ByVal pProcedura As String, ByVal pIDDoc As Long, ByVal pIDDocFile As Long, ByVal pNomeFile As String, Optional ByVal pTipoTesto As Integer = 1) As FrmMenuWord
+        Dim Stringa As String = String.Join(";", {"127.0.0.1:" & Porta, pProcedura, "GESTIONEDOC", "", pIDDoc & "\" & pIDDocFile & "\" & pNomeFile, "S1", CStr(pIDDoc), CStr(pIDDocFile), "ENTE", "AMB", CStr(pTipoTesto),
                                                   "", "", "", "", "", "0", "", "1", "", "", "wsuser", "", "", "", "", "", "", "", ""}) & "456!pw!654"
         Dim Forms As Object = GetType(FrmMain).Assembly.GetType("PeldeRel.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Dim Principale As FrmMain = Forms.GetType().GetProperty("FrmMain").GetValue(Forms)
@@ -226,6 +226,36 @@ Public Class CommandsTests
                                    End Sub
         Clicca(f, "CmdCercaTesti")
         Assert.Equal(File.ReadAllText(FileDelDoc(180, "delibera.doc")), File.ReadAllText(Path.Combine(Dati, "siclient", "VENERELetturaTmp", "delibera.doc")))
+    End Sub
+
+    <Fact>
+    Public Sub StampaOriginale_CreaEScaricaIPdf()
+        CreaDocumento(190, 191, "atto.doc", "")
+        Dim f As FrmMenuWord = ApriFinestra("VENERE", 190, 191, "atto.doc")
+        Dim PathA3 As String = Path.Combine(Dati, "siclient", "VENERELetturaTmp", "atto_A3.pdf")
+        Dim Mostrati As Boolean, Scaricato As String = ""
+        Azioni("FrmStampaVenere") = Sub(d)
+                                        CType(Ctl(d, "OptCopertinaA3"), RadioButton).Checked = True
+                                        Clicca(d, "CmdConferma")
+                                        Mostrati = CType(Ctl(d, "PnlApriPDF"), Panel).Visible And CType(Ctl(d, "CmdApriA3"), Button).Visible
+                                        Scaricato = File.ReadAllText(PathA3)
+                                        d.Close()
+                                    End Sub
+        Clicca(f, "CmdStampaOriginale")
+        Assert.True(Mostrati)
+        Assert.StartsWith("%PDF", Scaricato)
+        Assert.Contains("Tipo Stampa: COPERTINA A3", File.ReadAllText(Path.Combine(Dati, "siclient", "InfoStampa.ini")))
+        Assert.False(File.Exists(PathA3))
+    End Sub
+
+    <Fact>
+    Public Sub ApriPropBozza_ScaricaLaPropostaPerLaLettura()
+        CreaDocumento(200, 201, "atto.doc", "", 202, "proposta.doc", "")
+        File.AppendAllText(Path.Combine(Dati, "srv", "200", "documento.ini"), vbLf & "PropBozza=202")
+        Dim f As FrmMenuWord = ApriFinestra("VENERE", 200, 201, "atto.doc", 2)
+        Assert.True(CType(Ctl(f, "CmdApriPropBozza"), Button).Visible)
+        Clicca(f, "CmdApriPropBozza")
+        Assert.Equal(File.ReadAllText(FileDelDoc(200, "proposta.doc")), File.ReadAllText(Path.Combine(Dati, "siclient", "VENERELetturaTmp", "proposta.doc")))
     End Sub
 
 End Class
