@@ -267,7 +267,9 @@ Partial Public Class FrmMenuWord
     ''' <summary>
     ''' Closes the open file, so that its changes are on the server, has the server make its PDF
     ''' (CREAPDF, replacing an older one, authenticated when ckAutenticaPdf is ticked; answer
-    ''' "1|IDDocFile of the PDF"), reloads the list and opens the PDF.
+    ''' "1|IDDocFile of the PDF"; VENERE and SATURNPUBBL in their own form, for the files chosen in
+    ''' frmSelezioneFileFirma), reloads the list, opens the PDF and goes on to the signature when
+    ''' CreaPdfELanciaFirma says so.
     ''' </summary>
     Private Sub CmdCreaPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCreaPDF.Click
         Dim Posizione As String = ""
@@ -276,7 +278,31 @@ Partial Public Class FrmMenuWord
             Posizione = "Chiusura File Aperto"
             If Not ChiudiTuttiFile() Then Exit Sub
             Posizione = "Lancio Routine 'CreaPdf' da WebService"
-            Dim Campi() As String = Split(ChiamaWebService("GartevexConnecting", CreaXml("CREAPDF", IDSessionLogin, IDDocumento, MioIDDocFile, Trim(CodEnte), Trim(CodAmbiente), TipoTesto, True, ckAutenticaPdf.Checked)) & "||", "|")
+            Dim Campi() As String
+            If UCase(TipoProcedura) = "VENERE" Or UCase(TipoProcedura) = "SATURNPUBBL" Then
+                ' Their own form of the call, for each file chosen among those of the list (the
+                ' open one alone when the list holds no other).
+                Dim IDDaConvertire() As String = {CStr(MioIDDocFile)}
+                If LstFile.Items.Count > 1 Then
+                    Dim Righe As List(Of ListViewItem) = LstFile.Items.Cast(Of ListViewItem)().ToList()
+                    Dim Selezione As New frmSelezioneFileFirma
+                    Selezione.SelezioneFilePathDaConvertire = String.Join("|", Righe.Select(Function(r) r.SubItems(1).Text))
+                    Selezione.SelezioneFileDescrDaConvertire = String.Join("|", Righe.Select(Function(r) r.Text))
+                    Selezione.SelezioneFileIDDaConvertire = String.Join("|", Righe.Select(Function(r) r.SubItems(2).Text))
+                    Selezione.SelezioneFileTipoDaConvertire = String.Join("|", Righe.Select(Function(r) CStr(TipoTesto)))
+                    Selezione.SelezioneFileIDDaCheccare = CStr(MioIDDocFile)
+                    Selezione.ShowDialog()
+                    If Trim(Selezione.ResultIDDocFileDaConvertire) = "" Then Exit Sub
+                    IDDaConvertire = Split(Selezione.ResultIDDocFileDaConvertire, "|")
+                End If
+                Campi = Nothing
+                For Each IDFile As String In IDDaConvertire
+                    Campi = Split(ChiamaWebService("GartevexConnecting", CreaXml("CREAPDF", IDSessionLogin, IDDocumento, IDFile, Trim(CodEnte), Trim(CodAmbiente), TipoTesto)) & "||", "|")
+                    If Val(Campi(0)) <> 1 Then Exit For
+                Next
+            Else
+                Campi = Split(ChiamaWebService("GartevexConnecting", CreaXml("CREAPDF", IDSessionLogin, IDDocumento, MioIDDocFile, Trim(CodEnte), Trim(CodAmbiente), TipoTesto, True, ckAutenticaPdf.Checked)) & "||", "|")
+            End If
             If Val(Campi(0)) <> 1 Then
                 MsgBox("ATTENZIONE: Creazione del PDF non riuscita." & vbCr & vbCr & Campi(1), MsgBoxStyle.Exclamation, ProcPerMsg)
                 Exit Sub
@@ -284,6 +310,7 @@ Partial Public Class FrmMenuWord
             Posizione = "Ricarica Lista File"
             CaricaListaFile(IDDocumento)
             ApriFileDellaLista(Val(Campi(1)))
+            If CreaPdfELanciaFirma Then CmdFirma_Click(Nothing, Nothing)
         Catch ex As Exception
             VisualizzaErrori(Me.Name, "CmdCreaPDF_Click", 0, Posizione)
         End Try

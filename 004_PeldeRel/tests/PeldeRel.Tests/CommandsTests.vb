@@ -258,4 +258,21 @@ Public Class CommandsTests
         Assert.Equal(File.ReadAllText(FileDelDoc(200, "proposta.doc")), File.ReadAllText(Path.Combine(Dati, "siclient", "VENERELetturaTmp", "proposta.doc")))
     End Sub
 
+    <Fact>
+    Public Sub CreaPdf_VenereConvertiIFileScelti()
+        CreaDocumento(210, 211, "atto.doc", "", 212, "allegato.doc", "")
+        Dim f As FrmMenuWord = ApriFinestra("VENERE", 210, 211, "atto.doc")
+        Clicca(f, "CmdCreaPDF")
+        Assert.StartsWith("%PDF", File.ReadAllText(FileDelDoc(210, "atto.pdf")))
+        Azioni("frmSelezioneFileFirma") = Sub(d)
+                                              For Each Riga As ListViewItem In CType(Ctl(d, "ListFileDoc"), ListView).Items
+                                                  Riga.Checked = Riga.SubItems(1).Text = "allegato.doc"
+                                              Next
+                                              Clicca(d, "cmdLanciaConversione")
+                                          End Sub
+        Clicca(f, "CmdCreaPDF")
+        Assert.StartsWith("%PDF", File.ReadAllText(FileDelDoc(210, "allegato.pdf")))
+        Assert.Equal(4, CType(Ctl(f, "LstFile"), ListView).Items.Count)
+    End Sub
+
 End Class
