@@ -169,12 +169,16 @@ Partial Public Class FrmMenuWord
                 RichiamaSiopePlus(PathFileAperto, False)
                 Exit Sub
             End If
+            Dim MioIDDocFile As Long = IDDocFile
+            Dim MioPathTestoWEB As String = PathTestoWEB
             Posizione = "Salvataggio e Chiusura File Aperto"
             SalvaFileDoc()
             If Not ChiudiTuttiFile() Then Exit Sub
 
             Posizione = "Selezione File da Firmare"
             Dim Righe As List(Of ListViewItem) = LstFile.Items.Cast(Of ListViewItem)().Where(Function(r) Val(r.SubItems(2).Text) > 0).ToList()
+            ' With no list (VENERE, SATURNPUBBL ...) the open file is the one to sign.
+            If Righe.Count = 0 And MioIDDocFile > 0 Then Righe.Add(New ListViewItem(New String() {NomeFileDaPercorso(MioPathTestoWEB, False), MioPathTestoWEB, CStr(MioIDDocFile)}))
             If Righe.Count = 0 Then Exit Sub
             Dim Selezione As New frmSelezioneFileFirma
             Selezione.SelezioneFilePathDaFirmare = String.Join("|", Righe.Select(Function(r) r.SubItems(1).Text))

@@ -275,4 +275,33 @@ Public Class CommandsTests
         Assert.Equal(4, CType(Ctl(f, "LstFile"), ListView).Items.Count)
     End Sub
 
+    ''' <summary>Signs a file as the signing device would, with a self-signed certificate of openssl, into pFile.p7m.</summary>
+    Private Shared Function FirmaConOpenssl(ByVal pFile As String) As String
+        Dim Chiave As String = Path.Combine(Dati, "firma.key"), Certificato As String = Path.Combine(Dati, "firma.pem")
+        For Each Argomenti As String In {"req -x509 -newkey rsa:2048 -sha256 -nodes -days 30 -keyout """ & Chiave & """ -out """ & Certificato & """ -subj ""/C=IT/SN=ROSSI/GN=MARIO/CN=ROSSI MARIO""",
+                                         "cms -sign -binary -nodetach -outform DER -in """ & pFile & """ -signer """ & Certificato & """ -inkey """ & Chiave & """ -out """ & pFile & ".p7m"""}
+            Process.Start(New ProcessStartInfo("openssl", Argomenti) With {.UseShellExecute = False, .RedirectStandardError = True}).WaitForExit()
+        Next
+        Return pFile & ".p7m"
+    End Function
+
+    <Fact>
+    Public Sub Firma_CaricaERegistraIlFileFirmato()
+        CreaDocumento(220, 221, "atto.doc", "")
+        Dim f As FrmMenuWord = ApriFinestra("VENERE", 220, 221, "atto.doc")
+        Azioni("frmSelezioneFileFirma") = Sub(d)
+                                              CType(Ctl(d, "ListFileDoc"), ListView).Items(0).Checked = True
+                                              Clicca(d, "cmdConferma")
+                                          End Sub
+        Azioni("frmFirmaEsterna") = Sub(d)
+                                        Dim Firma As frmFirmaEsterna = d
+                                        Firma.ResultPathFileFirmati = FirmaConOpenssl(CType(Ctl(d, "ListFileDoc"), ListView).Items(0).SubItems(2).Text.Replace("\"c, "/"c))
+                                        Firma.ResultIDDocFileFirmati = "221"
+                                        d.Close()
+                                    End Sub
+        Clicca(f, "CmdFirma")
+        Assert.Equal(File.ReadAllBytes(Path.Combine(Dati, "siclient", "VENERELavoroTmp", "atto.doc.p7m")), File.ReadAllBytes(FileDelDoc(220, "atto.doc.p7m")))
+        Assert.Contains("|220|221|1|atto.doc.p7m|ROSSI MARIO", File.ReadAllText(Path.Combine(Dati, "srv", "firme.txt")))
+    End Sub
+
 End Class
