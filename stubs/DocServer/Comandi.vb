@@ -1,15 +1,17 @@
 ' Stand-in for the web application's back end, as Archivio.vb: the commands that the buttons of
 ' PeldeRel's document window send (protocol, copy, details and order, fields, PDF, letters for
 ' each recipient, draft of the proposal, signature check and removal, glossary and deed search,
-' print PDFs), done on the same folder. A document's text is its file read as TalveTo's Word
-' stand-in keeps it: fields are Chr(19) "FORMTEXT name" Chr(20) value Chr(21). Beside the files
-' of Archivio.vb:
-'   protocollo.txt            year|last protocol number given
-'   <IDDoc>\documento.ini     Protocollo=id|number|date, PropBozza=IDDocFile of the draft; as a deed
-'                             Stato (DEF final, PROP proposal), Organo, Anno, Numero, Data, Oggetto
-'   organi.txt                the bodies, "id|body"
-'   <IDDoc>\stampe\<name>_A4.pdf, _A3.pdf  the print PDFs of a deed
-'   glossario\argomenti.txt   the glossary's topics, "id|topic"; glossario\<id>\<text> their texts
+' print PDFs, SESAMO's pages, the SIOPE+ plug-in), done on the same folder. A document's text is
+' its file read as TalveTo's Word stand-in keeps it: fields are Chr(19) "FORMTEXT name" Chr(20)
+' value Chr(21). Beside the files of Archivio.vb:
+'   protocollo.txt              year|last protocol number given
+'   <IDDoc>\documento.ini       Protocollo=id|number|date, PropBozza=IDDocFile of the draft; as a
+'                               deed Stato (DEF final, PROP proposal), Organo, Anno, Numero, Data, Oggetto
+'   <IDDoc>\<IDDocFile>.ini     Pagina=D or S, a page of a deed of SESAMO
+'   <IDDoc>\stampe\<name>_A4.pdf, <name>_A3.pdf   the print PDFs of a deed
+'   organi.txt                  the bodies, "id|body"
+'   glossario\argomenti.txt     the glossary's topics, "id|topic"; glossario\<id>\<text> their texts
+'   siopeplus\                  siscsiopeplus.exe, FirmaXadesNet.dll, Microsoft.Xades.dll, SiopePlus.xslt
 Imports System.Text
 Imports System.Text.RegularExpressions
 
@@ -202,6 +204,43 @@ Partial Public Class Archivio
                     Next
                     Risposta = "1|" & Web(0) & "|" & Web(1)
                 End If
+            Case "CREANUOVAPAGINAATTO"
+                ' session, IDDoc, web path of the deed's text, page (D right, S left): a new page from that text, "1|its id".
+                f = FileDi(Val(P(2))).FirstOrDefault(Function(x) String.Equals(x("PathWeb"), Trim(P(3)), StringComparison.OrdinalIgnoreCase))
+                If f Is Nothing Then
+                    Risposta = "0|Il testo '" & P(3) & "' non è nell'atto " & P(2)
+                Else
+                    Dim Pagina As Dictionary(Of String, String) = NuovoFile(Val(P(2)), Path.GetFileNameWithoutExtension(f("NomeFile")) & "_pagina" & (FileDi(Val(P(2))).Count + 1) & Path.GetExtension(f("NomeFile")), f("Tipo"), f("TipoTesto"))
+                    File.Copy(PercorsoDi(f("PathWeb")), PercorsoDi(Pagina("PathWeb")))
+                    ImpostaFile(Pagina, "Pagina", If(P(4) = "S", "S", "D"))
+                    Risposta = "1|" & Pagina("ID")
+                End If
+            Case "ELIMINAPAGINAATTO"
+                ' session, web path of the page, IDDoc, pages in the list, page: the deed keeps one page at least.
+                f = FileDi(Val(P(3))).FirstOrDefault(Function(x) String.Equals(x("PathWeb"), Trim(P(2)), StringComparison.OrdinalIgnoreCase))
+                If f Is Nothing Then
+                    Risposta = "0|La pagina '" & P(2) & "' non è nell'atto " & P(3)
+                ElseIf FileDi(Val(P(3))).Count <= 1 Then
+                    Risposta = "0|L'atto deve avere almeno una pagina"
+                Else
+                    Directory.Delete(Path.GetDirectoryName(PercorsoDi(f("PathWeb"))), True)
+                    File.Delete(Path.Combine(CartellaDoc(Val(P(3))), f("ID") & ".ini"))
+                    Dim Rimaste As List(Of Dictionary(Of String, String)) = FileDi(Val(P(3)))
+                    For i As Integer = 0 To Rimaste.Count - 1
+                        ImpostaFile(Rimaste(i), "Progressivo", CStr(i + 1))
+                    Next
+                    Risposta = "1|"
+                End If
+            Case "DAMMIDATAFILESISCSIOPEPLUS"
+                ' The date of the SIOPE+ plug-in the server gives (siopeplus\siscsiopeplus.exe), empty when it has none.
+                Dim Plugin As String = Path.Combine(Radice, "siopeplus", "siscsiopeplus.exe")
+                Risposta = If(File.Exists(Plugin), File.GetLastWriteTime(Plugin).ToString("dd/MM/yyyy"), "")
+            Case "SCARICAFILESISCSIOPEPLUS", "SCARICAFILEFIRMAXADESNETDLL", "SCARICAFILEMICROSOFTXADESDLL", "SCARICAFILESIOPEPLUSXSLT"
+                ' The SIOPE+ plug-in, its two signing libraries and its style sheet (siopeplus\).
+                Dim Nome As String = New Dictionary(Of String, String) From {{"SCARICAFILESISCSIOPEPLUS", "siscsiopeplus.exe"}, {"SCARICAFILEFIRMAXADESNETDLL", "FirmaXadesNet.dll"},
+                                                                            {"SCARICAFILEMICROSOFTXADESDLL", "Microsoft.Xades.dll"}, {"SCARICAFILESIOPEPLUSXSLT", "SiopePlus.xslt"}}(P(0))
+                Dim PathFile As String = Path.Combine(Radice, "siopeplus", Nome)
+                Risposta = If(File.Exists(PathFile), File.ReadAllBytes(PathFile), Nothing)
             Case Else
                 Return False
         End Select

@@ -66,8 +66,8 @@ Public Class CommandsTests
     End Sub
 
     ''' <summary>The window FrmMain opens for the launch string of a file of a document, as the port hands it on.</summary>
-    Private Shared Function ApriFinestra(ByVal pProcedura As String, ByVal pIDDoc As Long, ByVal pIDDocFile As Long, ByVal pNomeFile As String, Optional ByVal pTipoTesto As Integer = 1) As FrmMenuWord
-        Dim Stringa As String = String.Join(";", {"127.0.0.1:" & Porta, pProcedura, "GESTIONEDOC", "", pIDDoc & "\" & pIDDocFile & "\" & pNomeFile, "S1", CStr(pIDDoc), CStr(pIDDocFile), "ENTE", "AMB", CStr(pTipoTesto),
+    Private Shared Function ApriFinestra(ByVal pProcedura As String, ByVal pIDDoc As Long, ByVal pIDDocFile As Long, ByVal pNomeFile As String, Optional ByVal pTipoTesto As Integer = 1, Optional ByVal pFunzione As String = "GESTIONEDOC") As FrmMenuWord
+        Dim Stringa As String = String.Join(";", {"127.0.0.1:" & Porta, pProcedura, pFunzione, "", pIDDoc & "\" & pIDDocFile & "\" & pNomeFile, "S1", CStr(pIDDoc), CStr(pIDDocFile), "ENTE", "AMB", CStr(pTipoTesto),
                                                   "", "", "", "", "", "0", "", "1", "", "", "wsuser", "", "", "", "", "", "", "", ""}) & "456!pw!654"
         Dim Forms As Object = GetType(FrmMain).Assembly.GetType("PeldeRel.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Dim Principale As FrmMain = Forms.GetType().GetProperty("FrmMain").GetValue(Forms)
@@ -302,6 +302,43 @@ Public Class CommandsTests
         Clicca(f, "CmdFirma")
         Assert.Equal(File.ReadAllBytes(Path.Combine(Dati, "siclient", "VENERELavoroTmp", "atto.doc.p7m")), File.ReadAllBytes(FileDelDoc(220, "atto.doc.p7m")))
         Assert.Contains("|220|221|1|atto.doc.p7m|ROSSI MARIO", File.ReadAllText(Path.Combine(Dati, "srv", "firme.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub AggiungiCampo_OmissisNelTesto()
+        CreaDocumento(230, 231, "atto.doc", "")
+        File.AppendAllText(Path.Combine(Dati, "srv", "230", "campi.txt"), vbLf & "Omissis_O1|Dati personali")
+        Dim f As FrmMenuWord = ApriFinestra("VENERE", 230, 231, "atto.doc")
+        Dim Campi As ComboBox = Ctl(f, "CmbElencoCampi")
+        Campi.SelectedItem = Campi.Items.Cast(Of Object)().First(Function(c) CStr(c).StartsWith("Omissis_O1"))
+        Azioni("FrmOmissis") = Sub(d)
+                                   CType(Ctl(d, "TxtValore1"), TextBox).Text = "Mario Rossi"
+                                   CType(Ctl(d, "TxtValore2"), TextBox).Text = "M.R."
+                                   Clicca(d, "cmdConferma")
+                               End Sub
+        Clicca(f, "CmdAggiungiCampo")
+        f.SalvaFileDoc()
+        f.ChiudiTuttiFile()
+        Dim Testo As String = File.ReadAllText(FileDelDoc(230, "atto.doc"))
+        Assert.Contains(ChrW(20) & "Mario Rossi" & ChrW(21), Testo)
+        Assert.Contains(ChrW(20) & "M.R." & ChrW(21), Testo)
+    End Sub
+
+    <Fact>
+    Public Sub Sesamo_NuovaPaginaEEliminazione()
+        CreaDocumento(240, 241, "atto.doc", "")
+        Dim f As FrmMenuWord = ApriFinestra("SESAMO", 240, 241, "atto.doc", 1, "STAMPAATTO")
+        Clicca(f, "CmdNuovaPaginaAtto")
+        Dim Lista As ListView = Ctl(f, "LstFile")
+        Assert.Equal({"atto.doc", "atto_pagina2.doc"}, Lista.Items.Cast(Of ListViewItem)().Select(Function(r) r.Text).ToArray())
+        Assert.NotEqual(IntPtr.Zero, Lista.Handle)
+        For Each Riga As ListViewItem In Lista.Items
+            Riga.Selected = Riga.Text = "atto_pagina2.doc"
+        Next
+        Lista.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Lista, {New KeyEventArgs(Keys.Delete)})
+        Application.DoEvents()
+        Assert.Empty(Directory.GetFiles(Path.Combine(Dati, "srv", "240"), "atto_pagina2.doc", SearchOption.AllDirectories))
+        Assert.Equal(1, Lista.Items.Count)
     End Sub
 
 End Class
