@@ -17,7 +17,7 @@ Partial Public Class FrmMenuWord
 
         s = ""
         Try
-            SiopeXst = Replace(UCase(FileXMLDaFirmare), ".XML", "VIS.XML")
+            SiopeXst = Replace(FileXMLDaFirmare, ".XML", "VIS.XML", 1, -1, CompareMethod.Text)
             s = "Copia File '" & FileXMLDaFirmare & "' in '" & SiopeXst & "'"
             FileCopy(FileXMLDaFirmare, SiopeXst)
 
