@@ -72,9 +72,7 @@ Partial Public Class Archivio
                 Else
                     Dim Altri As List(Of Dictionary(Of String, String)) = FileDi(Val(P(3))).Where(Function(x) x("ID") <> f("ID")).ToList()
                     Altri.Insert(Math.Min(Nuovo - 1, Altri.Count), f)
-                    For i As Integer = 0 To Altri.Count - 1
-                        ImpostaFile(Altri(i), "Progressivo", CStr(i + 1))
-                    Next
+                    Rinumera(Altri)
                     Risposta = "1|"
                 End If
             Case "AGGIORNACAMPI"
@@ -225,10 +223,7 @@ Partial Public Class Archivio
                 Else
                     Directory.Delete(Path.GetDirectoryName(PercorsoDi(f("PathWeb"))), True)
                     File.Delete(Path.Combine(CartellaDoc(Val(P(3))), f("ID") & ".ini"))
-                    Dim Rimaste As List(Of Dictionary(Of String, String)) = FileDi(Val(P(3)))
-                    For i As Integer = 0 To Rimaste.Count - 1
-                        ImpostaFile(Rimaste(i), "Progressivo", CStr(i + 1))
-                    Next
+                    Rinumera(FileDi(Val(P(3))))
                     Risposta = "1|"
                 End If
             Case "DAMMIDATAFILESISCSIOPEPLUS"
@@ -258,6 +253,13 @@ Partial Public Class Archivio
         Atto("ID") = CStr(pIDDoc)
         Return Atto
     End Function
+
+    ''' <summary>Numbers the files 1, 2, 3 ... in the order given.</summary>
+    Private Sub Rinumera(ByVal pFile As List(Of Dictionary(Of String, String)))
+        For i As Integer = 0 To pFile.Count - 1
+            ImpostaFile(pFile(i), "Progressivo", CStr(i + 1))
+        Next
+    End Sub
 
     ''' <summary>Sets one key of a file's .ini.</summary>
     Private Sub ImpostaFile(ByVal f As Dictionary(Of String, String), ByVal pChiave As String, ByVal pValore As String)
