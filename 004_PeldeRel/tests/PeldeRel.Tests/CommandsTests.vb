@@ -8,6 +8,28 @@ Imports PeldeRel
 ''' </summary>
 <Collection("FinestraDocumento")>
 Public Class CommandsTests
+    Implements IClassFixture(Of CommandsTests.FineServer), IDisposable
+
+    ''' <summary>Ends the stand-in started for these tests once they are done.</summary>
+    Public Class FineServer
+        Implements IDisposable
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If Server IsNot Nothing Then Server.Stop()
+        End Sub
+    End Class
+
+    ''' <summary>Closes the windows a test opened (their documents taken as saved), as the user would.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Finestra As FrmMenuWord In CType(Modulo("FormMenuWord"), FrmMenuWord()).Where(Function(x) x IsNot Nothing).ToList()
+            Dim Office As TalveTo.ClsGartevexOffice = GetType(FrmMenuWord).GetField("ClsOffice", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Finestra)
+            If Office IsNot Nothing Then Office.wrd_SetDocSaved(True)
+            Finestra.Close()
+        Next
+        For i As Integer = 1 To 20
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Next
+    End Sub
 
     Private Shared ReadOnly Porta As Integer = PortaLibera()
     Private Shared Server As Net.HttpListener
@@ -49,7 +71,9 @@ Public Class CommandsTests
             Dim Proxy As New WebServiceOlimpo.WebService()
             Dim Attuali As Specialized.NameValueCollection = Configuration.ConfigurationManager.AppSettings
             GetType(Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Attuali, False)
-            Attuali.Add(Impostazioni)
+            For Each Chiave As String In Impostazioni.AllKeys
+                Attuali(Chiave) = Impostazioni(Chiave)
+            Next
             Server = DocServer.Programma.Avvia(Porta, Path.Combine(Dati, "srv"))
             ModPeldeRel.GetField("PathSiClient").SetValue(Nothing, Path.Combine(Dati, "siclient"))
             Directory.CreateDirectory(Path.Combine(Dati, "siclient"))
