@@ -20,7 +20,7 @@ Public Class CommandsTests
 
     ''' <summary>Closes the windows a test opened (their documents taken as saved), as the user would.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each Finestra As FrmMenuWord In CType(Modulo("FormMenuWord"), FrmMenuWord()).Where(Function(x) x IsNot Nothing).ToList()
+        For Each Finestra As FrmMenuWord In CType(FormMenuWord, FrmMenuWord()).Where(Function(x) x IsNot Nothing).ToList()
             Dim Office As TalveTo.ClsGartevexOffice = GetType(FrmMenuWord).GetField("ClsOffice", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Finestra)
             If Office IsNot Nothing Then Office.wrd_SetDocSaved(True)
             Finestra.Close()
@@ -40,15 +40,6 @@ Public Class CommandsTests
     Private Shared ReadOnly Azioni As New Dictionary(Of String, Action(Of Form))
     Private Shared InCorso As Boolean
     Private Shared ReadOnly Dati As String = Path.Combine(Path.GetTempPath(), "PeldeRelComandi" & Process.GetCurrentProcess().Id)
-
-    ''' <summary>PeldeRel's module ModPeldeRel (Friend), whose members the program's start sets and uses.</summary>
-    Private Shared ReadOnly ModPeldeRel As Type = GetType(FrmMain).Assembly.GetType("PeldeRel.ModPeldeRel")
-
-    Private Shared Function Modulo(ByVal pNome As String, ParamArray pArgomenti As Object()) As Object
-        Dim Membro As MemberInfo = ModPeldeRel.GetMember(pNome).First()
-        If TypeOf Membro Is FieldInfo Then Return CType(Membro, FieldInfo).GetValue(Nothing)
-        Return CType(Membro, MethodInfo).Invoke(Nothing, pArgomenti)
-    End Function
 
     Private Shared Function PortaLibera() As Integer
         Dim Ascolto As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
@@ -75,7 +66,7 @@ Public Class CommandsTests
                 Attuali(Chiave) = Impostazioni(Chiave)
             Next
             Server = DocServer.Programma.Avvia(Porta, Path.Combine(Dati, "srv"))
-            ModPeldeRel.GetField("PathSiClient").SetValue(Nothing, Path.Combine(Dati, "siclient"))
+            PathSiClient = Path.Combine(Dati, "siclient")
             Directory.CreateDirectory(Path.Combine(Dati, "siclient"))
         End If
         Dim Cartella As String = Path.Combine(Dati, "srv", CStr(pIDDoc))
@@ -93,12 +84,11 @@ Public Class CommandsTests
     Private Shared Function ApriFinestra(ByVal pProcedura As String, ByVal pIDDoc As Long, ByVal pIDDocFile As Long, ByVal pNomeFile As String, Optional ByVal pTipoTesto As Integer = 1, Optional ByVal pFunzione As String = "GESTIONEDOC") As FrmMenuWord
         Dim Stringa As String = String.Join(";", {"127.0.0.1:" & Porta, pProcedura, pFunzione, "", pIDDoc & "\" & pIDDocFile & "\" & pNomeFile, "S1", CStr(pIDDoc), CStr(pIDDocFile), "ENTE", "AMB", CStr(pTipoTesto),
                                                   "", "", "", "", "", "0", "", "1", "", "", "wsuser", "", "", "", "", "", "", "", ""}) & "456!pw!654"
-        Dim Forms As Object = GetType(FrmMain).Assembly.GetType("PeldeRel.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Dim Principale As FrmMain = Forms.GetType().GetProperty("FrmMain").GetValue(Forms)
+        Dim Principale As FrmMain = Global.PeldeRel.My.MyProject.Forms.FrmMain
         Principale.Show()
-        Principale.ApriNuovaGestioneDoc(Mid(Modulo("DecriptaStringaParametri", Mid(Modulo("CryptStringa", Stringa), 2)), 2))
+        Principale.ApriNuovaGestioneDoc(Mid(DecriptaStringaParametri(Mid(CryptStringa(Stringa), 2)), 2))
         Application.DoEvents()
-        Return CType(Modulo("FormMenuWord"), FrmMenuWord()).Last()
+        Return CType(FormMenuWord, FrmMenuWord()).Last()
     End Function
 
     Private Shared Sub Chiudi_Tick() Handles Chiudi.Tick
@@ -124,6 +114,11 @@ Public Class CommandsTests
                                      InCorso = False
                                  End Sub)
         Next
+    End Sub
+
+    ''' <summary>What to do, once, in the next dialog of class T the window opens.</summary>
+    Private Shared Sub Quando(Of T As Form)(ByVal pAzione As Action(Of T))
+        Azioni(GetType(T).Name) = Sub(d) pAzione(CType(d, T))
     End Sub
 
     ''' <summary>Selects the row of a list with that text and double-clicks it.</summary>
@@ -156,7 +151,7 @@ Public Class CommandsTests
     Public Sub Protocolla_MostraNumeroEAnno()
         CreaDocumento(110, 111, "lettera.doc", "")
         Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 110, 111, "lettera.doc")
-        Dim Bottone As Button = Ctl(f, "CmdProtocolla")
+        Dim Bottone As Button = f.CmdProtocolla
         Assert.True(Bottone.Visible)
         Clicca(f, "CmdProtocolla")
         Dim Prot() As String = Split(Split(File.ReadAllText(Path.Combine(Dati, "srv", "110", "documento.ini")), "Protocollo=")(1).Trim(), "|")
@@ -169,25 +164,25 @@ Public Class CommandsTests
     Public Sub Duplica_CopiaIlFileSelezionato()
         CreaDocumento(120, 121, "lettera.doc", "")
         Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 120, 121, "lettera.doc")
-        Dim Lista As ListView = Ctl(f, "LstFile")
+        Dim Lista As ListView = f.LstFile
         Assert.NotEqual(IntPtr.Zero, Lista.Handle)
         Lista.Items(0).Selected = True
         Clicca(f, "MenuDuplica")
         Assert.Equal(File.ReadAllText(FileDelDoc(120, "lettera.doc")), File.ReadAllText(FileDelDoc(120, "lettera_copia.doc")))
-        Assert.Equal("lettera_copia.doc", CType(Ctl(f, "LstFile"), ListView).SelectedItems(0).Text)
+        Assert.Equal("lettera_copia.doc", f.LstFile.SelectedItems(0).Text)
     End Sub
 
     <Fact>
     Public Sub ConfermaDettagli_DescrizioneEOrdine()
         CreaDocumento(130, 131, "lettera.doc", "", 132, "allegato.doc", "")
         Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 130, 132, "allegato.doc")
-        CType(Ctl(f, "TxtDescrizioneFile"), TextBox).Text = "Allegato tecnico"
-        CType(Ctl(f, "CmbProgrFile"), ComboBox).Text = "1"
+        f.TxtDescrizioneFile.Text = "Allegato tecnico"
+        f.CmbProgrFile.Text = "1"
         Clicca(f, "CmdConfermaDettagli")
         Assert.Contains("Descrizione=Allegato tecnico", IniFile(130, 132))
         Assert.Contains("Progressivo=1", IniFile(130, 132))
         Assert.Contains("Progressivo=2", IniFile(130, 131))
-        Assert.Equal("allegato.doc", CType(Ctl(f, "LstFile"), ListView).Items(0).Text)
+        Assert.Equal("allegato.doc", f.LstFile.Items(0).Text)
     End Sub
 
     <Fact>
@@ -207,7 +202,7 @@ Public Class CommandsTests
         Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 150, 151, "lettera.doc")
         Clicca(f, "CmdCreaPDF")
         Assert.StartsWith("%PDF", File.ReadAllText(FileDelDoc(150, "lettera.pdf")))
-        Assert.Contains("lettera.pdf", CType(Ctl(f, "LstFile"), ListView).Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        Assert.Contains("lettera.pdf", f.LstFile.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
     End Sub
 
     <Fact>
@@ -216,8 +211,8 @@ Public Class CommandsTests
         Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 160, 161, "lettera.doc")
         Clicca(f, "btnGeneraDoc")
         Assert.Contains("DESTINATARIO" & ChrW(20) & "Bianchi" & ChrW(21), File.ReadAllText(FileDelDoc(160, "lettera_Bianchi.doc")))
-        Assert.Equal(3, CType(Ctl(f, "LstFile"), ListView).Items.Count)
-        Assert.False(CType(Ctl(f, "pnDettaglioLetteraOlimpo"), Panel).Visible)
+        Assert.Equal(3, f.LstFile.Items.Count)
+        Assert.False(f.pnDettaglioLetteraOlimpo.Visible)
     End Sub
 
     <Fact>
@@ -227,7 +222,7 @@ Public Class CommandsTests
         File.WriteAllText(Path.Combine(Dati, "srv", "glossario", "argomenti.txt"), "5|Premesse")
         File.WriteAllText(Path.Combine(Dati, "srv", "glossario", "5", "visto.doc"), "Visto lo statuto comunale")
         Dim f As FrmMenuWord = ApriFinestra("VENERE", 170, 171, "atto.doc")
-        Azioni("FrmArgomenti") = Sub(d) DoppioClic(Ctl(d, "LstGlossario"), "visto")
+        Quando(Of FrmArgomenti)(Sub(d) DoppioClic(d.LstGlossario, "visto"))
         Clicca(f, "CmdInsGlossario")
         f.SalvaFileDoc()
         f.ChiudiTuttiFile()
@@ -241,13 +236,13 @@ Public Class CommandsTests
         File.WriteAllText(Path.Combine(Dati, "srv", "organi.txt"), "3|Giunta")
         CreaDocumento(185, 186, "lettera.doc", "")
         Dim f As FrmMenuWord = ApriFinestra("VENERE", 185, 186, "lettera.doc")
-        Azioni("FrmElencoTesti") = Sub(d)
-                                       Dim Albero As TreeView = Ctl(d, "TvwOrgani")
+        Quando(Of FrmElencoTesti)(Sub(d)
+                                       Dim Albero As TreeView = d.TvwOrgani
                                        Albero.SelectedNode = Albero.Nodes.Find("DEF3", True).Single()
                                        Albero.GetType().GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Albero, {EventArgs.Empty})
-                                       DoppioClic(Ctl(d, "LstElencoTesti"), "delibera.doc")
+                                       DoppioClic(d.LstElencoTesti, "delibera.doc")
                                        If Not d.IsDisposed Then d.Close()
-                                   End Sub
+                                   End Sub)
         Clicca(f, "CmdCercaTesti")
         Assert.Equal(File.ReadAllText(FileDelDoc(180, "delibera.doc")), File.ReadAllText(Path.Combine(Dati, "siclient", "VENERELetturaTmp", "delibera.doc")))
     End Sub
@@ -258,13 +253,13 @@ Public Class CommandsTests
         Dim f As FrmMenuWord = ApriFinestra("VENERE", 190, 191, "atto.doc")
         Dim PathA3 As String = Path.Combine(Dati, "siclient", "VENERELetturaTmp", "atto_A3.pdf")
         Dim Mostrati As Boolean, Scaricato As String = ""
-        Azioni("FrmStampaVenere") = Sub(d)
-                                        CType(Ctl(d, "OptCopertinaA3"), RadioButton).Checked = True
+        Quando(Of FrmStampaVenere)(Sub(d)
+                                        d.OptCopertinaA3.Checked = True
                                         Clicca(d, "CmdConferma")
-                                        Mostrati = CType(Ctl(d, "PnlApriPDF"), Panel).Visible And CType(Ctl(d, "CmdApriA3"), Button).Visible
+                                        Mostrati = d.PnlApriPDF.Visible And d.CmdApriA3.Visible
                                         Scaricato = File.ReadAllText(PathA3)
                                         d.Close()
-                                    End Sub
+                                    End Sub)
         Clicca(f, "CmdStampaOriginale")
         Assert.True(Mostrati)
         Assert.StartsWith("%PDF", Scaricato)
@@ -277,7 +272,7 @@ Public Class CommandsTests
         CreaDocumento(200, 201, "atto.doc", "", 202, "proposta.doc", "")
         File.AppendAllText(Path.Combine(Dati, "srv", "200", "documento.ini"), vbLf & "PropBozza=202")
         Dim f As FrmMenuWord = ApriFinestra("VENERE", 200, 201, "atto.doc", 2)
-        Assert.True(CType(Ctl(f, "CmdApriPropBozza"), Button).Visible)
+        Assert.True(f.CmdApriPropBozza.Visible)
         Clicca(f, "CmdApriPropBozza")
         Assert.Equal(File.ReadAllText(FileDelDoc(200, "proposta.doc")), File.ReadAllText(Path.Combine(Dati, "siclient", "VENERELetturaTmp", "proposta.doc")))
     End Sub
@@ -288,15 +283,15 @@ Public Class CommandsTests
         Dim f As FrmMenuWord = ApriFinestra("VENERE", 210, 211, "atto.doc")
         Clicca(f, "CmdCreaPDF")
         Assert.StartsWith("%PDF", File.ReadAllText(FileDelDoc(210, "atto.pdf")))
-        Azioni("frmSelezioneFileFirma") = Sub(d)
-                                              For Each Riga As ListViewItem In CType(Ctl(d, "ListFileDoc"), ListView).Items
+        Quando(Of frmSelezioneFileFirma)(Sub(d)
+                                              For Each Riga As ListViewItem In d.ListFileDoc.Items
                                                   Riga.Checked = Riga.SubItems(1).Text = "allegato.doc"
                                               Next
                                               Clicca(d, "cmdLanciaConversione")
-                                          End Sub
+                                          End Sub)
         Clicca(f, "CmdCreaPDF")
         Assert.StartsWith("%PDF", File.ReadAllText(FileDelDoc(210, "allegato.pdf")))
-        Assert.Equal(4, CType(Ctl(f, "LstFile"), ListView).Items.Count)
+        Assert.Equal(4, f.LstFile.Items.Count)
     End Sub
 
     ''' <summary>Signs a file as the signing device would, with a self-signed certificate of openssl, into pFile.p7m.</summary>
@@ -313,16 +308,15 @@ Public Class CommandsTests
     Public Sub Firma_CaricaERegistraIlFileFirmato()
         CreaDocumento(220, 221, "atto.doc", "")
         Dim f As FrmMenuWord = ApriFinestra("VENERE", 220, 221, "atto.doc")
-        Azioni("frmSelezioneFileFirma") = Sub(d)
-                                              CType(Ctl(d, "ListFileDoc"), ListView).Items(0).Checked = True
+        Quando(Of frmSelezioneFileFirma)(Sub(d)
+                                              d.ListFileDoc.Items(0).Checked = True
                                               Clicca(d, "cmdConferma")
-                                          End Sub
-        Azioni("frmFirmaEsterna") = Sub(d)
-                                        Dim Firma As frmFirmaEsterna = d
-                                        Firma.ResultPathFileFirmati = FirmaConOpenssl(CType(Ctl(d, "ListFileDoc"), ListView).Items(0).SubItems(2).Text.Replace("\"c, "/"c))
-                                        Firma.ResultIDDocFileFirmati = "221"
+                                          End Sub)
+        Quando(Of frmFirmaEsterna)(Sub(d)
+                                        d.ResultPathFileFirmati = FirmaConOpenssl(d.ListFileDoc.Items(0).SubItems(2).Text.Replace("\"c, "/"c))
+                                        d.ResultIDDocFileFirmati = "221"
                                         d.Close()
-                                    End Sub
+                                    End Sub)
         Clicca(f, "CmdFirma")
         Assert.Equal(File.ReadAllBytes(Path.Combine(Dati, "siclient", "VENERELavoroTmp", "atto.doc.p7m")), File.ReadAllBytes(FileDelDoc(220, "atto.doc.p7m")))
         Assert.Contains("|220|221|1|atto.doc.p7m|ROSSI MARIO", File.ReadAllText(Path.Combine(Dati, "srv", "firme.txt")))
@@ -333,13 +327,13 @@ Public Class CommandsTests
         CreaDocumento(230, 231, "atto.doc", "")
         File.AppendAllText(Path.Combine(Dati, "srv", "230", "campi.txt"), vbLf & "Omissis_O1|Dati personali")
         Dim f As FrmMenuWord = ApriFinestra("VENERE", 230, 231, "atto.doc")
-        Dim Campi As ComboBox = Ctl(f, "CmbElencoCampi")
+        Dim Campi As ComboBox = f.CmbElencoCampi
         Campi.SelectedItem = Campi.Items.Cast(Of Object)().First(Function(c) CStr(c).StartsWith("Omissis_O1"))
-        Azioni("FrmOmissis") = Sub(d)
-                                   CType(Ctl(d, "TxtValore1"), TextBox).Text = "Mario Rossi"
-                                   CType(Ctl(d, "TxtValore2"), TextBox).Text = "M.R."
+        Quando(Of FrmOmissis)(Sub(d)
+                                   d.TxtValore1.Text = "Mario Rossi"
+                                   d.TxtValore2.Text = "M.R."
                                    Clicca(d, "cmdConferma")
-                               End Sub
+                               End Sub)
         Clicca(f, "CmdAggiungiCampo")
         f.SalvaFileDoc()
         f.ChiudiTuttiFile()
@@ -353,7 +347,7 @@ Public Class CommandsTests
         CreaDocumento(240, 241, "atto.doc", "")
         Dim f As FrmMenuWord = ApriFinestra("SESAMO", 240, 241, "atto.doc", 1, "STAMPAATTO")
         Clicca(f, "CmdNuovaPaginaAtto")
-        Dim Lista As ListView = Ctl(f, "LstFile")
+        Dim Lista As ListView = f.LstFile
         Assert.Equal({"atto.doc", "atto_pagina2.doc"}, Lista.Items.Cast(Of ListViewItem)().Select(Function(r) r.Text).ToArray())
         Assert.NotEqual(IntPtr.Zero, Lista.Handle)
         For Each Riga As ListViewItem In Lista.Items
