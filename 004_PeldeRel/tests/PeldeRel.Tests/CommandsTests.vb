@@ -360,4 +360,16 @@ Public Class CommandsTests
         Assert.Equal(1, Lista.Items.Count)
     End Sub
 
+    <Fact>
+    Public Sub Protocolla_RifiutoDelServerLasciaIlPulsante()
+        CreaDocumento(250, 251, "lettera.doc", "")
+        File.AppendAllText(Path.Combine(Dati, "srv", "250", "documento.ini"), vbLf & "Protocollo=9|7|01/12/2026")
+        Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 250, 251, "lettera.doc")
+        Dim Testo As String = f.CmdProtocolla.Text
+        Clicca(f, "CmdProtocolla")
+        Assert.Contains(Messaggi, Function(m) m.Contains("protocollato: 9"))
+        Assert.Equal(Testo, f.CmdProtocolla.Text)
+        Assert.True(f.CmdProtocolla.Enabled)
+    End Sub
+
 End Class
