@@ -19,7 +19,7 @@ Public Class CommandsTests
         End Sub
     End Class
 
-    ''' <summary>Closes the windows a test opened (their documents taken as saved), as the user would.</summary>
+    ''' <summary>Closes the windows a test opened (their documents taken as saved), as the user would, and stops closing message boxes.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each Finestra As FrmMenuWord In CType(FormMenuWord, FrmMenuWord()).Where(Function(x) x IsNot Nothing).ToList()
             Dim Office As TalveTo.ClsGartevexOffice = GetType(FrmMenuWord).GetField("ClsOffice", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Finestra)
@@ -30,6 +30,7 @@ Public Class CommandsTests
             Application.DoEvents()
             Threading.Thread.Sleep(50)
         Next
+        Chiudi.Stop()
     End Sub
 
     Private Shared ReadOnly Porta As Integer = PortaLibera()
@@ -55,8 +56,8 @@ Public Class CommandsTests
 
     ''' <summary>A document pIDDoc on the server with the files given as (id, name, recipients), the first of them a letter with two fields.</summary>
     Private Shared Sub CreaDocumento(ByVal pIDDoc As Long, ParamArray pFile As Object())
+        Chiudi.Start()
         If Server Is Nothing Then
-            Chiudi.Start()
             ' The web-service proxies make Mono hand the configuration to System.Web's, which reads
             ' the test host's file: the settings of this test's file are put back into it.
             Dim Impostazioni As New Specialized.NameValueCollection(Configuration.ConfigurationManager.AppSettings)
