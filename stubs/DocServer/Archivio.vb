@@ -95,6 +95,8 @@ Partial Public Class Archivio
             Case "GETTESTIBASELIST", "FIRMAFILE_SALVAINFODB"
                 Return EseguiTestiBaseFirme(P)
         End Select
+        Dim Risposta As Object = Nothing
+        If EseguiComandoFinestra(P, Binario, Risposta) Then Return Risposta
         Throw New NotSupportedException("Comando '" & P(0) & "' non gestito dal DocServer")
     End Function
 
