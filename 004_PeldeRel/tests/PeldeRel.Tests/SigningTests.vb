@@ -104,7 +104,7 @@ Public Class SigningTests
         Try
             ' The certificate known (as after action 21): action 22 signs with the serial's certificate.
             Dim r As String = DSS_FirmaFile(Documento, Documento & ".p7m", True, Stato, False, "0000", "", False, "", "", "VERDI ANNA", x.SerialNumber, "Windows")
-            Assert.Equal("1", Left(r, 1))
+            Assert.True(Left(r, 1) = "1", r)
             Assert.Equal("VERDI ANNA", Firmatari(Mid(r, 2)))
 
             ' The same file signed while another holder's certificate was expected.
