@@ -87,6 +87,7 @@ Public Class CommandsTests
         Dim Stringa As String = String.Join(";", {"127.0.0.1:" & Porta, pProcedura, pFunzione, "", pIDDoc & "\" & pIDDocFile & "\" & pNomeFile, "S1", CStr(pIDDoc), CStr(pIDDocFile), "ENTE", "AMB", CStr(pTipoTesto),
                                                   "", "", "", "", "", "0", "", "1", "", "", "wsuser", "", "", "", "", "", "", "", ""}) & "456!pw!654"
         Dim Principale As FrmMain = Global.PeldeRel.My.MyProject.Forms.FrmMain
+        Principale.Parametri = ""
         Principale.Show()
         Principale.ApriNuovaGestioneDoc(Mid(DecriptaStringaParametri(Mid(CryptStringa(Stringa), 2)), 2))
         Application.DoEvents()
