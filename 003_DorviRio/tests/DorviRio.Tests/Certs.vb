@@ -14,13 +14,13 @@ Module Certs
         If p.ExitCode <> 0 Then Throw New Exception(exe & " " & args & ": " & err)
     End Sub
 
-    ''' <summary>Makes dir/name.pfx (password "prova") and dir/name.cer for a self-signed sha256RSA certificate.</summary>
+    ''' <summary>Makes dir/name.pfx (password "prova") and dir/name.cer for a self-signed sha256RSA certificate of the key prova.key.</summary>
     Public Function Make(dir As String, name As String, subject As String) As X509Certificate2
         Dim b As String = Path.Combine(dir, name)
-        Run("openssl", "req -x509 -newkey rsa:2048 -sha256 -nodes -days 30 -keyout """ & b & ".key"" -out """ & b & ".cer"" -outform DER -subj """ & subject & """")
+        Dim key As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "prova.key")
+        Run("openssl", "req -x509 -key """ & key & """ -sha256 -days 30 -out """ & b & ".cer"" -outform DER -subj """ & subject & """")
         Run("openssl", "x509 -inform DER -in """ & b & ".cer"" -out """ & b & ".pem""")
-        Run("openssl", "pkcs12 -export -in """ & b & ".pem"" -inkey """ & b & ".key"" -out """ & b & ".pfx"" -passout pass:prova -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1")
-        File.Delete(b & ".key")
+        Run("openssl", "pkcs12 -export -in """ & b & ".pem"" -inkey """ & key & """ -out """ & b & ".pfx"" -passout pass:prova -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1")
         Return New X509Certificate2(b & ".cer")
     End Function
 

@@ -48,12 +48,13 @@ Public Class SigningTests
         Avvia.StandardOutput.ReadLine()
     End Function
 
-    ''' <summary>A self-signed certificate for pCN: its .cer and its .pfx (password pPassword) in Cartella.</summary>
+    ''' <summary>A self-signed certificate for pCN of the key prova.key: its .cer and its .pfx (password pPassword) in Cartella.</summary>
     Private Function Certificato(ByVal pNome As String, ByVal pCN As String, ByVal pPassword As String) As String
         Dim Base As String = Path.Combine(Cartella, pNome)
-        Esegui("openssl", "req -x509 -newkey rsa:2048 -sha256 -nodes -days 30 -subj ""/CN=" & pCN & "/C=IT"" -keyout " & Base & ".key -out " & Base & ".crt")
+        Dim Chiave As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "prova.key")
+        Esegui("openssl", "req -x509 -key " & Chiave & " -sha256 -days 30 -subj ""/CN=" & pCN & "/C=IT"" -out " & Base & ".crt")
         Esegui("openssl", "x509 -in " & Base & ".crt -outform DER -out " & Base & ".cer")
-        Esegui("openssl", "pkcs12 -export -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -inkey " & Base & ".key -in " & Base & ".crt -out " & Base & ".pfx -passout pass:" & pPassword)
+        Esegui("openssl", "pkcs12 -export -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -inkey " & Chiave & " -in " & Base & ".crt -out " & Base & ".pfx -passout pass:" & pPassword)
         Return Base
     End Function
 
