@@ -30,6 +30,9 @@ Partial Public Class FrmMenuWord
                 Dim Campi() As String = Split(Riga & "||||", "|")
                 LstFile.Items.Add(Campi(0)).SubItems.AddRange(New String() {Campi(1), Campi(2), Campi(3), Campi(4)})
             Next
+            ' The list shows once loaded; the layout hides it again where the procedure has none.
+            PnlFile.Visible = True
+            FrmMenuWord_Resize(Nothing, Nothing)
         Catch ex As Exception
             VisualizzaErrori(Me.Name, "CaricaListaFile", 0, "")
         End Try
@@ -98,6 +101,10 @@ Partial Public Class FrmMenuWord
 
             Posizione = "Visualizzazione File"
             VisualizzaFile()
+            ' The details of a Word or Excel file and the field list, when it has fields, show; the layout hides them where the procedure has none.
+            If {".DOC", ".DOCX", ".RTF", ".ODT", ".XLS", ".XLSX"}.Contains(UCase(EstensioneFile(PathLocale, False))) Then PnlDettagli.Visible = True
+            If CmbElencoCampi.Items.Count > 0 Then PnlInserimentoCampi.Visible = True
+            FrmMenuWord_Resize(Nothing, Nothing)
         Catch ex As Exception
             VisualizzaErrori(Me.Name, "CaricaFile", 0, Posizione)
         End Try

@@ -214,7 +214,9 @@ Partial Public Class FrmMenuWord
             Dim IDFirmati() As String = Split(Firma.ResultIDDocFileFirmati, "|")
             Dim PathFirmati() As String = Split(Firma.ResultPathFileFirmati, "|")
             For i As Integer = 0 To UBound(PathFirmati)
-                Dim IDFirmato As String = IDFirmati(i)
+                ' One path per row of the list in its order, empty for a row not signed; in multi-select mode the signed rows only, each with its id.
+                If Trim(PathFirmati(i)) = "" Then Continue For
+                Dim IDFirmato As String = If(IDFirmati.Length = PathFirmati.Length, IDFirmati(i), Scelti(i).SubItems(2).Text)
                 Dim Originale As ListViewItem = Scelti.First(Function(r) r.SubItems(2).Text = IDFirmato)
                 Posizione = "Upload File '" & PathFirmati(i) & "'"
                 If Not UploadFile(Originale.SubItems(1).Text & EstensioneFile(PathFirmati(i), True), Val(IDFirmato), PathFirmati(i), 0, TipoTesto, True, False, "") Then Exit For

@@ -86,11 +86,12 @@ Public Class Lavori
         Scrivi(Path.Combine(srv, "New.dll"), "nuovo")
         Scrivi(Path.Combine(srv, "Old.dll"), "aggiornato")
         Scrivi(Path.Combine(srv, "Same.dll"), "server")
-        Scrivi(Path.Combine(srv, "PELDEREL_EXE_CONFIG.XML"), Config("Server=nuovo", "NuovaChiave=n"))
+        Scrivi(Path.Combine(srv, "PELDEREL_EXE_CONFIG.XML"), Config("NumPortaDefault=1", "NuovaChiave=n"))
         Scrivi(Path.Combine(inst, "Old.dll"), "vecchio")
         File.SetLastWriteTime(Path.Combine(inst, "Old.dll"), New Date(2020, 1, 1))
         Scrivi(Path.Combine(inst, "Same.dll"), "mio")
-        Scrivi(Path.Combine(inst, "PeldeRel.exe.config"), Config("Server=mio"))
+        ' The installed config is the one that PeldeRel's build makes.
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PeldeRel.exe.config"), Path.Combine(inst, "PeldeRel.exe.config"))
         Dim avviato = Path.Combine(radice, "avviato.txt")
         ProgrammaCheScrive(inst, "PeldeRel", avviato)
 
@@ -108,7 +109,7 @@ Public Class Lavori
         Assert.Equal("nuovo", File.ReadAllText(Path.Combine(inst, "New.dll")).Trim())
         Assert.Equal("aggiornato", File.ReadAllText(Path.Combine(inst, "Old.dll")).Trim())
         Assert.Equal("mio", File.ReadAllText(Path.Combine(inst, "Same.dll")).Trim())
-        Assert.Equal("mio", Valore(Path.Combine(inst, "PeldeRel.exe.config"), "Server"))
+        Assert.Equal("8888", Valore(Path.Combine(inst, "PeldeRel.exe.config"), "NumPortaDefault"))
         Assert.Equal("n", Valore(Path.Combine(inst, "PeldeRel.exe.config"), "NuovaChiave"))
         Dim attesa = Stopwatch.StartNew()
         While Not File.Exists(avviato) AndAlso attesa.ElapsedMilliseconds < 20000

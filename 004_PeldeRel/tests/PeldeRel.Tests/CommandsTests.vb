@@ -31,6 +31,7 @@ Public Class CommandsTests
             Threading.Thread.Sleep(50)
         Next
         Chiudi.Stop()
+        RispondiSi = False
     End Sub
 
     Private Shared ReadOnly Porta As Integer = PortaLibera()
@@ -40,7 +41,8 @@ Public Class CommandsTests
     Private Shared WithEvents Chiudi As New Timer With {.Interval = 300}
     ''' <summary>What to do in a dialog the window opens, by the dialog's class, once.</summary>
     Private Shared ReadOnly Azioni As New Dictionary(Of String, Action(Of Form))
-    Private Shared InCorso As Boolean
+    ''' <summary>Message boxes are answered Yes (OK) instead of closed.</summary>
+    Private Shared RispondiSi As Boolean
     Private Shared ReadOnly Dati As String = Path.Combine(Path.GetTempPath(), "PeldeRelComandi" & Process.GetCurrentProcess().Id)
 
     Private Shared Function PortaLibera() As Integer
@@ -99,22 +101,21 @@ Public Class CommandsTests
             Dim Testo As FieldInfo = Finestra.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Messaggi.Add(If(Testo Is Nothing, Finestra.Text, CStr(Testo.GetValue(Finestra))))
             Console.WriteLine("MSG " & Messaggi.Last())
-            Finestra.Close()
+            If RispondiSi Then Finestra.DialogResult = DialogResult.Yes Else Finestra.Close()
         Next
         For Each Finestra As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Azioni.ContainsKey(x.GetType().Name)).ToList()
-            If InCorso Then Exit For
-            InCorso = True
             Dim Nome As String = Finestra.GetType().Name
-            ' Done after this tick, so that the message boxes it opens are closed by the next ones;
-            ' tried again at the next tick while the dialog is not ready for it.
+            Dim Azione As Action(Of Form) = Azioni(Nome)
+            Azioni.Remove(Nome)
+            ' Done after this tick, so that the message boxes and dialogs it opens are handled by the
+            ' next ones; tried again at the next tick while the dialog is not ready for it.
             Finestra.BeginInvoke(Sub()
                                      Try
-                                         Azioni(Nome)(Finestra)
-                                         Azioni.Remove(Nome)
+                                         Azione(Finestra)
                                      Catch ex As Exception
                                          Messaggi.Add(ex.Message)
+                                         Azioni(Nome) = Azione
                                      End Try
-                                     InCorso = False
                                  End Sub)
         Next
     End Sub
@@ -297,32 +298,47 @@ Public Class CommandsTests
         Assert.Equal(4, f.LstFile.Items.Count)
     End Sub
 
-    ''' <summary>Signs a file as the signing device would, with a self-signed certificate of openssl, into pFile.p7m.</summary>
-    Private Shared Function FirmaConOpenssl(ByVal pFile As String) As String
-        Dim Chiave As String = Path.Combine(Dati, "firma.key"), Certificato As String = Path.Combine(Dati, "firma.pem")
-        For Each Argomenti As String In {"req -x509 -newkey rsa:2048 -sha256 -nodes -days 30 -keyout """ & Chiave & """ -out """ & Certificato & """ -subj ""/C=IT/SN=ROSSI/GN=MARIO/CN=ROSSI MARIO""",
-                                         "cms -sign -binary -nodetach -outform DER -in """ & pFile & """ -signer """ & Certificato & """ -inkey """ & Chiave & """ -out """ & pFile & ".p7m"""}
-            Process.Start(New ProcessStartInfo("openssl", Argomenti) With {.UseShellExecute = False, .RedirectStandardError = True}).WaitForExit()
+    ''' <summary>The card of the DigitalSign stand-in (CCYPHER_DIGEST_CARD): card.cer and card.pfx (PIN 12345678) of ROSSI MARIO, made from the test key.</summary>
+    Private Shared Function Carta() As String
+        Dim Cartella As String = Path.Combine(Dati, "carta"), Chiave As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "prova.key")
+        Directory.CreateDirectory(Cartella)
+        For Each Argomenti As String In {"req -x509 -key """ & Chiave & """ -sha256 -days 30 -subj ""/C=IT/SN=ROSSI/GN=MARIO/CN=ROSSI MARIO"" -out card.crt",
+                                         "x509 -in card.crt -outform DER -out card.cer",
+                                         "pkcs12 -export -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -inkey """ & Chiave & """ -in card.crt -out card.pfx -passout pass:12345678"}
+            Process.Start(New ProcessStartInfo("openssl", Argomenti) With {.UseShellExecute = False, .WorkingDirectory = Cartella}).WaitForExit()
         Next
-        Return pFile & ".p7m"
+        Return Cartella
     End Function
 
     <Fact>
-    Public Sub Firma_CaricaERegistraIlFileFirmato()
-        CreaDocumento(220, 221, "atto.doc", "")
-        Dim f As FrmMenuWord = ApriFinestra("VENERE", 220, 221, "atto.doc")
+    Public Sub Firma_DueFileOgnunoCaricatoAccantoAlProprio()
+        CreaDocumento(220, 221, "atto.doc", "", 222, "allegato.doc", "")
+        Dim f As FrmMenuWord = ApriFinestra("OLIMPO", 220, 221, "atto.doc")
+        ' DigitalSign, chosen in InfoFirma.ini, through the client folder's DorviRio40 and the stand-in's card.
+        File.WriteAllText(Path.Combine(PathSiClient, "InfoFirma.ini"), "Firma DigitalSign:1")
+        LeggiMetodoFirma()
+        FileIO.FileSystem.CopyDirectory(SigningTests.Uscita("003_DorviRio/src", "DorviRio40.exe"), Path.Combine(PathSiClient, "DorviRio"), True)
+        Environment.SetEnvironmentVariable("CCYPHER_DIGEST_CARD", Carta())
+        RispondiSi = True
         Quando(Of frmSelezioneFileFirma)(Sub(d)
                                               d.ListFileDoc.Items(0).Checked = True
+                                              d.ListFileDoc.Items(1).Checked = True
                                               Clicca(d, "cmdConferma")
                                           End Sub)
-        Quando(Of frmFirmaEsterna)(Sub(d)
-                                        d.ResultPathFileFirmati = FirmaConOpenssl(d.ListFileDoc.Items(0).SubItems(2).Text.Replace("\"c, "/"c))
-                                        d.ResultIDDocFileFirmati = "221"
-                                        d.Close()
+        Quando(Of frmFirmaEsterna)(Sub(d) Clicca(d, "cmdConferma"))
+        Quando(Of FrmPinSmartCard)(Sub(d)
+                                        d.TxtPin.Text = "12345678"
+                                        Clicca(d, "CmdConferma")
                                     End Sub)
-        Clicca(f, "CmdFirma")
-        Assert.Equal(File.ReadAllBytes(Path.Combine(Dati, "siclient", "VENERELavoroTmp", "atto.doc.p7m")), File.ReadAllBytes(FileDelDoc(220, "atto.doc.p7m")))
-        Assert.Contains("|220|221|1|atto.doc.p7m|ROSSI MARIO", File.ReadAllText(Path.Combine(Dati, "srv", "firme.txt")))
+        Try
+            Clicca(f, "CmdFirma")
+        Finally
+            FirmaConDigitalSign = False
+        End Try
+        For Each Nome As String In {"atto.doc", "allegato.doc"}
+            Assert.Equal(Path.GetDirectoryName(FileDelDoc(220, Nome)), Path.GetDirectoryName(FileDelDoc(220, Nome & ".p7m")))
+        Next
+        Assert.Equal(2, Directory.GetFiles(Path.Combine(Dati, "srv", "220"), "*.p7m", SearchOption.AllDirectories).Length)
     End Sub
 
     <Fact>

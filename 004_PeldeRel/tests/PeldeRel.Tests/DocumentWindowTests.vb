@@ -142,13 +142,20 @@ Public Class FinestraDocumento
     End Sub
 
     <Fact>
-    Public Sub J2_ListaFile_NomePercorsoIdDestinatariStato()
+    Public Sub J2_ListaFile_NomePercorsoIdDestinatariStato_VisibileTranneVenere()
         Using s As New ServerDocumenti()
-            Dim f = s.Finestra("OLIMPO", 100)
-            Chiama(f, "CaricaListaFile", 100L)
+            Dim main = s.Principale(s.Lancio("OLIMPO", "S2", 100, "Atto.doc"))
+            Dim f = FormMenuWord(0)
             Dim id = Path.GetFileName(Path.GetDirectoryName(s.FileDi(100, "Atto.doc")))
             Assert.Contains("Atto.doc|100\" & id & "\Atto.doc|" & id & "||", Righe(f))
             Assert.Equal(2, Righe(f).Length)
+            Assert.True(f.PnlFile.Visible)
+            ' VENERE has no list, also when a command loads it again.
+            main.ApriNuovaGestioneDoc(s.Lancio("VENERE", "S3", 200, "Delibera.doc"))
+            Chiama(FormMenuWord(1), "CaricaListaFile", 200L)
+            Assert.False(FormMenuWord(1).PnlFile.Visible)
+            main.Close()
+            Attendi()
         End Using
     End Sub
 

@@ -175,6 +175,27 @@ Public Class Lavori
             Assert.Contains("alterata", risposta)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub J5_StringaPuntiO_AvviaUranoMCTCCheAccedeAllaWebApi()
+        Dim api = NuovaCartella(), portaApi = PortaLibera()
+        Using s As New ServerDocumenti(), p As New Programma(),
+              webApi = Process.Start(New ProcessStartInfo("python3", String.Format("""{0}"" --dati ""{1}"" --porta {2}", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "uranowebapi.py"), api, portaApi)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            webApi.StandardOutput.ReadLine()
+            ' UranoMCTC beside PeldeRel.exe, as PeldeRel's build lays it out.
+            FileIO.FileSystem.CopyDirectory(SigningTests.Uscita("005_UranoMCTC/src", "UranoMCTC.exe"), Path.Combine(p.Cartella, "app", "UranoMCTC"))
+            ' 25 fields: 23 the UserPunti (Web API address, user, password, registry user, password), 24 the payload (none for PUNTIO).
+            Dim stringa = "127.0.0.1:" & s.Porta & "/punti;PUNTIO;PUNTIO;1;;S1;0;0;E1;A1;1;;;;;;0;;1;;;wsuser;456!psw!654;PUsr!http://127.0.0.1:" & portaApi & "/;operatore;segreta;urano;urano2024!PUsr;"
+            Assert.Contains("COMUNICAZIONE OK", p.Invia(Cripta(stringa)))
+            Dim ricevuti = Path.Combine(api, "ricevuti.jsonl"), limite = Date.Now.AddSeconds(60)
+            Do Until (File.Exists(ricevuti) AndAlso File.ReadAllText(ricevuti).Contains("""/login""")) OrElse Date.Now > limite
+                Threading.Thread.Sleep(500)
+            Loop
+            webApi.Kill()
+            Assert.True(File.Exists(ricevuti), "UranoMCTC did not call the Web API")
+            Assert.Contains("""/login""", File.ReadAllText(ricevuti))
+        End Using
+    End Sub
 End Class
 
 Public Class Regole

@@ -23,7 +23,7 @@ Public Class SigningTests
     End Sub
 
     ''' <summary>The folder of this repository's net48 build output under pDove that holds pExe.</summary>
-    Private Shared Function Uscita(ByVal pDove As String, ByVal pExe As String) As String
+    Friend Shared Function Uscita(ByVal pDove As String, ByVal pExe As String) As String
         Dim Radice As String = AppDomain.CurrentDomain.BaseDirectory
         While Not Directory.Exists(Path.Combine(Radice, "stubs"))
             Radice = Path.GetDirectoryName(Radice.TrimEnd("/"c, "\"c))
