@@ -154,7 +154,7 @@ Public Class FinestraDocumento
             main.ApriNuovaGestioneDoc(s.Lancio("VENERE", "S3", 200, "Delibera.doc"))
             Chiama(FormMenuWord(1), "CaricaListaFile", 200L)
             Assert.False(FormMenuWord(1).PnlFile.Visible)
-            main.Close()
+            For Each w In FormMenuWord.ToList() : w.Close() : Next
             Attendi()
         End Using
     End Sub
