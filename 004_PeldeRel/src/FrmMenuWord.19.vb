@@ -216,8 +216,8 @@ Partial Public Class FrmMenuWord
             For i As Integer = 0 To UBound(PathFirmati)
                 ' One path per row of the list in its order, empty for a row not signed; in multi-select mode the signed rows only, each with its id.
                 If Trim(PathFirmati(i)) = "" Then Continue For
-                Dim IDFirmato As String = If(IDFirmati.Length = PathFirmati.Length, IDFirmati(i), Scelti(i).SubItems(2).Text)
-                Dim Originale As ListViewItem = Scelti.First(Function(r) r.SubItems(2).Text = IDFirmato)
+                Dim Originale As ListViewItem = If(IDFirmati.Length = PathFirmati.Length, Scelti.First(Function(r) r.SubItems(2).Text = IDFirmati(i)), Scelti(i))
+                Dim IDFirmato As String = Originale.SubItems(2).Text
                 Posizione = "Upload File '" & PathFirmati(i) & "'"
                 If Not UploadFile(Originale.SubItems(1).Text & EstensioneFile(PathFirmati(i), True), Val(IDFirmato), PathFirmati(i), 0, TipoTesto, True, False, "") Then Exit For
                 If UCase(TipoProcedura) = "VENERE" Or UCase(TipoProcedura) = "SATURNPUBBL" Then

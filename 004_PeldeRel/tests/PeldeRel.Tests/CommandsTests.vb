@@ -45,13 +45,6 @@ Public Class CommandsTests
     Private Shared RispondiSi As Boolean
     Private Shared ReadOnly Dati As String = Path.Combine(Path.GetTempPath(), "PeldeRelComandi" & Process.GetCurrentProcess().Id)
 
-    Private Shared Function PortaLibera() As Integer
-        Dim Ascolto As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        Ascolto.Start()
-        PortaLibera = CType(Ascolto.LocalEndpoint, Net.IPEndPoint).Port
-        Ascolto.Stop()
-    End Function
-
     Private Shared Function Campo(ByVal pNome As String, ByVal pValore As String) As String
         Return ChrW(19) & "FORMTEXT " & pNome & ChrW(20) & pValore & ChrW(21)
     End Function
@@ -298,18 +291,6 @@ Public Class CommandsTests
         Assert.Equal(4, f.LstFile.Items.Count)
     End Sub
 
-    ''' <summary>The card of the DigitalSign stand-in (CCYPHER_DIGEST_CARD): card.cer and card.pfx (PIN 12345678) of ROSSI MARIO, made from the test key.</summary>
-    Private Shared Function Carta() As String
-        Dim Cartella As String = Path.Combine(Dati, "carta"), Chiave As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "prova.key")
-        Directory.CreateDirectory(Cartella)
-        For Each Argomenti As String In {"req -x509 -key """ & Chiave & """ -sha256 -days 30 -subj ""/C=IT/SN=ROSSI/GN=MARIO/CN=ROSSI MARIO"" -out card.crt",
-                                         "x509 -in card.crt -outform DER -out card.cer",
-                                         "pkcs12 -export -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -inkey """ & Chiave & """ -in card.crt -out card.pfx -passout pass:12345678"}
-            Process.Start(New ProcessStartInfo("openssl", Argomenti) With {.UseShellExecute = False, .WorkingDirectory = Cartella}).WaitForExit()
-        Next
-        Return Cartella
-    End Function
-
     <Fact>
     Public Sub Firma_DueFileOgnunoCaricatoAccantoAlProprio()
         CreaDocumento(220, 221, "atto.doc", "", 222, "allegato.doc", "")
@@ -318,7 +299,9 @@ Public Class CommandsTests
         File.WriteAllText(Path.Combine(PathSiClient, "InfoFirma.ini"), "Firma DigitalSign:1")
         LeggiMetodoFirma()
         FileIO.FileSystem.CopyDirectory(SigningTests.Uscita("003_DorviRio/src", "DorviRio40.exe"), Path.Combine(PathSiClient, "DorviRio"), True)
-        Environment.SetEnvironmentVariable("CCYPHER_DIGEST_CARD", Carta())
+        Dim Carta As String = Directory.CreateDirectory(Path.Combine(Dati, "carta")).FullName
+        SigningTests.Certificato(Carta, "card", "ROSSI MARIO", "12345678")
+        Environment.SetEnvironmentVariable("CCYPHER_DIGEST_CARD", Carta)
         RispondiSi = True
         Quando(Of frmSelezioneFileFirma)(Sub(d)
                                               d.ListFileDoc.Items(0).Checked = True

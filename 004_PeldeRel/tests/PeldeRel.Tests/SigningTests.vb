@@ -40,17 +40,14 @@ Public Class SigningTests
 
     ''' <summary>A stand-in started on a free port; its first line says it listens.</summary>
     Private Shared Function Avvia(ByVal pExe As String, ByVal pArgomenti As String, ByRef pPorta As Integer) As Process
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
-        pPorta = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-        l.Stop()
+        pPorta = PortaLibera()
         Avvia = Process.Start(New ProcessStartInfo("mono", """" & pExe & """ " & pPorta & " " & pArgomenti) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Avvia.StandardOutput.ReadLine()
     End Function
 
-    ''' <summary>A self-signed certificate for pCN of the key prova.key: its .cer and its .pfx (password pPassword) in Cartella.</summary>
-    Private Function Certificato(ByVal pNome As String, ByVal pCN As String, ByVal pPassword As String) As String
-        Dim Base As String = Path.Combine(Cartella, pNome)
+    ''' <summary>A self-signed certificate for pCN of the key prova.key: its .cer and its .pfx (password pPassword) in pCartella.</summary>
+    Friend Shared Function Certificato(ByVal pCartella As String, ByVal pNome As String, ByVal pCN As String, ByVal pPassword As String) As String
+        Dim Base As String = Path.Combine(pCartella, pNome)
         Dim Chiave As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "prova.key")
         Esegui("openssl", "req -x509 -key " & Chiave & " -sha256 -days 30 -subj ""/CN=" & pCN & "/C=IT"" -out " & Base & ".crt")
         Esegui("openssl", "x509 -in " & Base & ".crt -outform DER -out " & Base & ".cer")
@@ -75,7 +72,7 @@ Public Class SigningTests
 
     <Fact>
     Public Sub DigitalSign_SignsThroughDorviRio40AndTheCCypherDigestStandIn()
-        Dim Carta As String = Certificato("card", "BIANCHI LUCIA", "12345678")
+        Dim Carta As String = Certificato(Cartella, "card", "BIANCHI LUCIA", "12345678")
         Directory.CreateDirectory(Path.Combine(Cartella, "carta"))
         File.Copy(Carta & ".cer", Path.Combine(Cartella, "carta", "card.cer"))
         File.Copy(Carta & ".pfx", Path.Combine(Cartella, "carta", "card.pfx"))
@@ -99,7 +96,7 @@ Public Class SigningTests
 
     <Fact>
     Public Sub WindowsStore_SignsAndRefusesAFileSignedBySomeoneElse()
-        Dim Cert As String = Certificato("verdi", "VERDI ANNA", "prova")
+        Dim Cert As String = Certificato(Cartella, "verdi", "VERDI ANNA", "prova")
         Dim x As New Security.Cryptography.X509Certificates.X509Certificate2(Cert & ".cer")
         Esegui("certmgr", "-add -c -p prova My " & Cert & ".pfx")
         Try
