@@ -1071,9 +1071,9 @@ internal partial class Module1
             case enumTraceTarget.ttFile:
                 *(int*)((nint)self + 276) = (int)target;
                 if (pszFile != null) {
-                    // The file name is copied into the fixed buffer at offset 12 with no length
-                    // limit.
-                    strcpy((sbyte*)((nint)self + 12), pszFile);
+                    // The file name is copied into the fixed 260-byte buffer at offset 12 and
+                    // truncated to fit.
+                    CopyTracePath((sbyte*)((nint)self + 12), pszFile);
                 }
                 break;
             case enumTraceTarget.ttWindow:
@@ -1083,12 +1083,21 @@ internal partial class Module1
             case enumTraceTarget.ttFileAndWindow:
                 *(int*)((nint)self + 276) = (int)target;
                 if (pszFile != null) {
-                    strcpy((sbyte*)((nint)self + 12), pszFile);
+                    CopyTracePath((sbyte*)((nint)self + 12), pszFile);
                 }
                 ege(self);
                 break;
         }
         *(bool*)((nint)self + 280) = true;
+    }
+
+    private static unsafe void CopyTracePath(sbyte* dest, sbyte* src)
+    {
+        int i = 0;
+        for (; i < 259 && src[i] != 0; i++) {
+            dest[i] = src[i];
+        }
+        dest[i] = 0;
     }
 
     internal static unsafe uint FormatMessage(uint dwFlags, void* lpSource, uint dwMessageId, uint dwLanguageId, sbyte* lpBuffer, uint nSize, sbyte** Arguments)
