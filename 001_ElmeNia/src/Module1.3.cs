@@ -586,7 +586,8 @@ internal unsafe partial class Module1
             token = (sbyte*)@new(position + 1);
             token[position] = 0;
             _mbsnbcpy((byte*)token, (byte*)buffer, position);
-            *CharCodeFound = foundIndex;
+            if (CharCodeFound != null)
+                *CharCodeFound = foundIndex;
             if (CutString)
             {
                 sbyte* foundCode = (sbyte*)*(int*)((byte*)CharCodes + foundIndex * 8);
