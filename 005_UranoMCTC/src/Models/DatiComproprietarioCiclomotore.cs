@@ -123,7 +123,7 @@ namespace UranoMCTC.Models
                                         // leave Sesso as "".
                                         if (Proprietario.anagrafica.codiceFiscale.Length == 16)
                                         {
-                                            if (int.Parse(Proprietario.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                            if (Proprietario.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                             {
                                                 Sesso = "F";
                                             }
@@ -201,10 +201,9 @@ namespace UranoMCTC.Models
                                     }
                                 }
 
-                                // The condition checks datiCiclomotore, but the model is read from
-                                // datiAggiuntiviCiclomotore. If only the first is present, reading
-                                // the model throws NullReferenceException.
-                                if (DatiComproprietari.datiCiclomotore != null)
+                                // The model is read from datiAggiuntiviCiclomotore only when that
+                                // block is present.
+                                if (DatiComproprietari.datiAggiuntiviCiclomotore != null)
                                 {
                                     Modello = DatiComproprietari.datiAggiuntiviCiclomotore.modello;
                                 }
