@@ -158,9 +158,10 @@ namespace UranoMCTC.Models
                 // Imposto TSLv1.2
                 ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12;
 
-                // Disposing the client closes the channel when the block ends, whether the call
-                // succeeded or threw.
-                using (var client = new dettaglioMacchinaAgricolaComproprietariClient())
+                // The channel is closed when the block ends, whether the call succeeded or threw,
+                // and aborted instead if it faulted.
+                var client = new dettaglioMacchinaAgricolaComproprietariClient();
+                try
                 {
                     // Headers added through OperationContext.Current only travel with calls made
                     // while this scope is open. The service call further down must stay inside it.
@@ -251,7 +252,7 @@ namespace UranoMCTC.Models
                                             // Characters 10-11 of the tax code are the birth day,
                                             // with 40 added for women. For example, "45" gives F
                                             // (day 5) and "12" gives M.
-                                            if (int.Parse(item.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                            if (item.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                             {
                                                 Sesso = "F";
                                             }
@@ -370,6 +371,10 @@ namespace UranoMCTC.Models
                             }
                         }
                     }
+                }
+                finally
+                {
+                    client.Chiudi();
                 }
             }
             catch (Exception ex)
