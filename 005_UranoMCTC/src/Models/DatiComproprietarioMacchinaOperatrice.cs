@@ -241,7 +241,7 @@ namespace UranoMCTC.Models
                                             // Positions 10-11 hold the birth day, raised by 40 for
                                             // women. For example, "52" gives F (day 12) and "07"
                                             // gives M.
-                                            if (int.Parse(item.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                            if (item.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                             {
                                                 Sesso = "F";
                                             }
