@@ -132,12 +132,10 @@ namespace UranoMCTC.Models
                                         CodiceFiscale = pf.anagrafica.codiceFiscale;
                                         // In a 16-character codice fiscale, characters 9 and 10
                                         // give the birth day, and women's days are increased by
-                                        // 40. For example, "45" means the 5th, female. int.Parse
-                                        // throws if those two characters are not digits, which
-                                        // ends the whole lookup in the catch below.
+                                        // 40. For example, "45" means the 5th, female.
                                         if (pf.anagrafica.codiceFiscale.Length == 16)
                                         {
-                                            if (int.Parse(pf.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                            if (pf.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                             {
                                                 Sesso = "F";
                                             }
