@@ -122,11 +122,10 @@ namespace UranoMCTC.Models
                                         CodiceFiscale = Proprietario.anagrafica.codiceFiscale;
                                         // In a 16-character fiscal code, characters 10 and 11 are
                                         // the day of birth, with 40 added for women. For example
-                                        // "45" gives F and "05" gives M. A non-numeric pair makes
-                                        // int.Parse throw.
+                                        // "45" gives F and "05" gives M.
                                         if (Proprietario.anagrafica.codiceFiscale.Length == 16)
                                         {
-                                            if (int.Parse(Proprietario.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                            if (Proprietario.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                             {
                                                 Sesso = "F";
                                             }

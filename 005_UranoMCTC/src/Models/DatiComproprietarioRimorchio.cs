@@ -132,12 +132,10 @@ namespace UranoMCTC.Models
                                         CodiceFiscale = pf.anagrafica.codiceFiscale;
                                         // Characters 9 and 10 of a 16-character codice fiscale
                                         // give the birth day, plus 40 for women. For example, "52"
-                                        // means the 12th, female. If those characters are not
-                                        // digits, int.Parse throws and the lookup fails in the
-                                        // catch below.
+                                        // means the 12th, female.
                                         if (pf.anagrafica.codiceFiscale.Length == 16)
                                         {
-                                            if (int.Parse(pf.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                            if (pf.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                             {
                                                 Sesso = "F";
                                             }

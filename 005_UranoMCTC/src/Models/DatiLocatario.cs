@@ -135,11 +135,10 @@ namespace UranoMCTC.Models
                                     // Sex is derived only for a 16-character fiscal code;
                                     // positions 9-10 hold the birth day, which is above 40 for
                                     // women, so "45" gives F and "12" gives M. A shorter code
-                                    // leaves Sesso empty, and non-digits there make Int32.Parse
-                                    // throw.
+                                    // leaves Sesso empty.
                                     if (datapersonafisica.anagrafica.codiceFiscale.Length == 16)
                                     {
-                                        if (Int32.Parse(datapersonafisica.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                        if (datapersonafisica.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                         {
                                             Sesso = "F";
                                         }

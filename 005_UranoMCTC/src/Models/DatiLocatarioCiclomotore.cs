@@ -133,10 +133,7 @@ namespace UranoMCTC.Models
                                     // "07" gives M. Other lengths leave Sesso empty.
                                     if (datapersonafisica.anagrafica.codiceFiscale.Length == 16)
                                     {
-                                        // Int32.Parse throws on non-digit characters in these
-                                        // positions, which ends the whole lookup through the catch
-                                        // below.
-                                        if (Int32.Parse(datapersonafisica.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                        if (datapersonafisica.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                         {
                                             Sesso = "F";
                                         }

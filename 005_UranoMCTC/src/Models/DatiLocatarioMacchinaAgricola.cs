@@ -206,7 +206,7 @@ namespace UranoMCTC.Models
                                             // Characters 10 and 11 hold the birth day, which is
                                             // above 40 for women, e.g. "45" gives F and "12" gives
                                             // M.
-                                            if (int.Parse(personaFisica.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                            if (personaFisica.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                             {
                                                 Sesso = "F";
                                             }

@@ -195,7 +195,7 @@ namespace UranoMCTC.Models
                                             // Characters 10 and 11 of a 16-character tax code hold
                                             // the birth day, above 40 for women, e.g. "45" gives F
                                             // and "12" gives M.
-                                            if (int.Parse(personaFisica.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                            if (personaFisica.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                             {
                                                 Sesso = "F";
                                             }

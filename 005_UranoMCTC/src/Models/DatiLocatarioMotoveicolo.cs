@@ -135,10 +135,10 @@ namespace UranoMCTC.Models
                                         // In a 16-character tax code, positions 9–10 hold the
                                         // birth day; it is above 40 for women. For example "45"
                                         // gives F and "12" gives M. Other lengths leave Sesso
-                                        // empty, and non-digits there make int.Parse throw.
+                                        // empty.
                                         if (plt.anagrafica.codiceFiscale.Length == 16)
                                         {
-                                            if (int.Parse(plt.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                            if (plt.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                             {
                                                 Sesso = "F";
                                             }

@@ -129,7 +129,7 @@ namespace UranoMCTC.Models
                                         // Other lengths leave Sesso empty.
                                         if (plt.anagrafica.codiceFiscale.Length == 16)
                                         {
-                                            if (int.Parse(plt.anagrafica.codiceFiscale.Substring(9, 2)) > 40)
+                                            if (plt.anagrafica.codiceFiscale.GiornoNascita() > 40)
                                             {
                                                 Sesso = "F";
                                             }
