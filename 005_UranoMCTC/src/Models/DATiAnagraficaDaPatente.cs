@@ -58,7 +58,8 @@ namespace UranoMCTC.Models
                 // This setting is process-wide. Setting it here forces TLS 1.2 for every later
                 // HTTPS connection the application opens, not just this client.
                 ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12;
-                using (var client = new dettaglioPatenteBaseClient()) {
+                var client = new dettaglioPatenteBaseClient();
+                try {
                     // The credentials header must be added inside this scope, because
                     // OperationContext.Current exists only while the scope is active. It applies
                     // only to calls made before the scope is disposed.
@@ -223,6 +224,8 @@ namespace UranoMCTC.Models
                             }
                         }
                     }
+                } finally {
+                    client.Chiudi();
                 }
             }
             catch (Exception ex)

@@ -29,7 +29,8 @@ namespace UranoMCTC.Models
                 // Process-wide setting: every later HttpWebRequest and WCF call in the application
                 // also uses TLS 1.2 only.
                 ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12;
-                using (dettaglioAutoVeicoloClient.dettaglioAutoveicoloBaseClient c = new dettaglioAutoVeicoloClient.dettaglioAutoveicoloBaseClient())
+                dettaglioAutoVeicoloClient.dettaglioAutoveicoloBaseClient c = new dettaglioAutoVeicoloClient.dettaglioAutoveicoloBaseClient();
+                try
                 {
                     // The security header must be added inside this scope, because
                     // OutgoingMessageHeaders applies only to calls made on this channel while the
@@ -69,6 +70,10 @@ namespace UranoMCTC.Models
                             }
                         }
                     }
+                }
+                finally
+                {
+                    c.Chiudi();
                 }
             }
             catch (Exception ex)

@@ -62,7 +62,8 @@ namespace UranoMCTC.Models
                 // Process-wide setting: every later HttpWebRequest and WCF call in the application
                 // also uses TLS 1.2 only.
                 ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12;
-                using (dettaglioAutoveicoloComproprietariClient c = new dettaglioAutoveicoloComproprietariClient())
+                dettaglioAutoveicoloComproprietariClient c = new dettaglioAutoveicoloComproprietariClient();
+                try
                 {
                     // The security header must be added inside this scope, because
                     // OutgoingMessageHeaders applies only to calls made on this channel while the
@@ -224,6 +225,10 @@ namespace UranoMCTC.Models
                             }
                         }
                     }
+                }
+                finally
+                {
+                    c.Chiudi();
                 }
             }
             catch (Exception ex)

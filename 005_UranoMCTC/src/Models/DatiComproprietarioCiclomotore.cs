@@ -61,7 +61,8 @@ namespace UranoMCTC.Models
                 // Process-wide setting: every later HttpWebRequest and WCF call in the application
                 // also uses TLS 1.2 only.
                 ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12;
-                using (dettaglioCiclomotoreComproprietariClient c = new dettaglioCiclomotoreComproprietariClient())
+                dettaglioCiclomotoreComproprietariClient c = new dettaglioCiclomotoreComproprietariClient();
+                try
                 {
                     // The security header must be added inside this scope, because
                     // OutgoingMessageHeaders applies only to calls made on this channel while the
@@ -220,6 +221,10 @@ namespace UranoMCTC.Models
                             }
                         }
                     }
+                }
+                finally
+                {
+                    c.Chiudi();
                 }
             }
             catch (Exception ex)

@@ -156,9 +156,10 @@ namespace UranoMCTC.Models
                 // Imposto TSLv1.2
                 ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12;
 
-                // The using block disposes the proxy and closes its channel on both success and
-                // failure paths.
-                using (var client = new dettaglioMacchinaOperatriceClient())
+                // The channel is closed when the block ends, whether the call succeeded or threw,
+                // and aborted instead if it faulted.
+                var client = new dettaglioMacchinaOperatriceClient();
+                try
                 {
                     // The security header added below is attached only to calls issued while this
                     // scope is active, so the request must be made inside it.
@@ -341,6 +342,10 @@ namespace UranoMCTC.Models
                             }
                         }
                     }
+                }
+                finally
+                {
+                    client.Chiudi();
                 }
             }
             catch (Exception ex)

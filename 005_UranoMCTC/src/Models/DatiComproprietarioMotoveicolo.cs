@@ -63,7 +63,8 @@ namespace UranoMCTC.Models
                 // created.
                 System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Tls12;
 
-                using (dettaglioMotoveicoloCoClient.dettaglioMotoveicoloComproprietariClient proxy = new dettaglioMotoveicoloCoClient.dettaglioMotoveicoloComproprietariClient())
+                dettaglioMotoveicoloCoClient.dettaglioMotoveicoloComproprietariClient proxy = new dettaglioMotoveicoloCoClient.dettaglioMotoveicoloComproprietariClient();
+                try
                 {
                     // The header added below is attached only to calls made inside this scope.
                     // Moving the service call outside the scope would send it without credentials.
@@ -243,6 +244,10 @@ namespace UranoMCTC.Models
                             }
                         }
                     }
+                }
+                finally
+                {
+                    proxy.Chiudi();
                 }
             }
             catch (Exception ex)

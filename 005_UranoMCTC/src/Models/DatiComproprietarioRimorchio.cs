@@ -63,7 +63,8 @@ namespace UranoMCTC.Models
                 // opened.
                 System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Tls12;
 
-                using (dettaglioRimorchioCoClient.dettaglioRimorchioComproprietariClient proxy = new dettaglioRimorchioCoClient.dettaglioRimorchioComproprietariClient())
+                dettaglioRimorchioCoClient.dettaglioRimorchioComproprietariClient proxy = new dettaglioRimorchioCoClient.dettaglioRimorchioComproprietariClient();
+                try
                 {
                     // The credentials header applies only to calls made inside this scope. The
                     // service call has to stay within it.
@@ -241,6 +242,10 @@ namespace UranoMCTC.Models
                             }
                         }
                     }
+                }
+                finally
+                {
+                    proxy.Chiudi();
                 }
             }
             catch (Exception ex)

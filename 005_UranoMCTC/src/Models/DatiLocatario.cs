@@ -65,180 +65,187 @@ namespace UranoMCTC.Models
 
             // The operation context scope must stay open around the call, otherwise the security
             // header added below would not go out with the request.
-            using (dettaglioAutoveicoloLocatoClient dettaglioVeicoloLocato = new dettaglioAutoveicoloLocatoClient())
-            using (new OperationContextScope(dettaglioVeicoloLocato.InnerChannel))
+            dettaglioAutoveicoloLocatoClient dettaglioVeicoloLocato = new dettaglioAutoveicoloLocatoClient();
+            try
             {
-                // Credentials travel in this SOAP header; the login element of the request body is
-                // left empty.
-                OperationContext.Current.OutgoingMessageHeaders.Add(new SecurityHeader(Username, Password));
+                using (new OperationContextScope(dettaglioVeicoloLocato.InnerChannel))
+                {
+                    // Credentials travel in this SOAP header; the login element of the request body is
+                    // left empty.
+                    OperationContext.Current.OutgoingMessageHeaders.Add(new SecurityHeader(Username, Password));
 
-                TargaType targaType = new TargaType();
-                targaType.numeroTarga = Targa;
+                    TargaType targaType = new TargaType();
+                    targaType.numeroTarga = Targa;
 
-                DettaglioAutoveicoloLocatoType dettaglioAutoveicoloLocatoType = new DettaglioAutoveicoloLocatoType();
-                DettaglioAutoveicoloLocatoInputType dettaglioAutoveicoloLocatoInputType = new DettaglioAutoveicoloLocatoInputType();
+                    DettaglioAutoveicoloLocatoType dettaglioAutoveicoloLocatoType = new DettaglioAutoveicoloLocatoType();
+                    DettaglioAutoveicoloLocatoInputType dettaglioAutoveicoloLocatoInputType = new DettaglioAutoveicoloLocatoInputType();
 
-                dettaglioAutoveicoloLocatoInputType.Item = targaType;
-                dettaglioAutoveicoloLocatoType.login = new LoginType() { };
-                dettaglioAutoveicoloLocatoType.dettaglioAutoveicoloLocatoInput = dettaglioAutoveicoloLocatoInputType;
+                    dettaglioAutoveicoloLocatoInputType.Item = targaType;
+                    dettaglioAutoveicoloLocatoType.login = new LoginType() { };
+                    dettaglioAutoveicoloLocatoType.dettaglioAutoveicoloLocatoInput = dettaglioAutoveicoloLocatoInputType;
 
-                DettaglioAutoveicoloLocatoResponseType risposta = dettaglioVeicoloLocato.dettaglioAutoveicoloLocato(dettaglioAutoveicoloLocatoType);
+                    DettaglioAutoveicoloLocatoResponseType risposta = dettaglioVeicoloLocato.dettaglioAutoveicoloLocato(dettaglioAutoveicoloLocatoType);
 
 
 
-                ///Lettura Risposta
-                if (risposta.Items[0] != null)
-                    {
-                        // The response type is recognised by the last dot-separated segment of the
-                        // item's ToString, which for these generated types is the type name.
-                        if (NomeNodo(risposta.Items[0].ToString()) == "ErrorType")
+                    ///Lettura Risposta
+                    if (risposta.Items[0] != null)
                         {
-                            ErrorType ErroreRisposta = (ErrorType)risposta.Items[0];
-                            // Only the first code and description are kept when the service
-                            // returns several.
-                            CodiceErrore = ErroreRisposta.codiceErrore[0];
-                            DescrizioneErrore = ErroreRisposta.descrizioneErrore[0];
-                        }
-                        else
-                        {
-                            //Pulizia campi
-                            CodiceErrore = "";
-                            DescrizioneErrore = "";
-
-                            // The renter is read from item 4 of the response and from the first
-                            // entry of the renter list only; further renters are ignored.
-                            DatiProprietarioVeicoloLocatoType datiProprietario
-                                = ((ListaLocatariType)risposta.Items[4]).locatari[0].locatari;
-
-                            if (datiProprietario.Item != null)
+                            // The response type is recognised by the last dot-separated segment of the
+                            // item's ToString, which for these generated types is the type name.
+                            if (NomeNodo(risposta.Items[0].ToString()) == "ErrorType")
                             {
-                                if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaFisicaVeicoloLocatoType")
+                                ErrorType ErroreRisposta = (ErrorType)risposta.Items[0];
+                                // Only the first code and description are kept when the service
+                                // returns several.
+                                CodiceErrore = ErroreRisposta.codiceErrore[0];
+                                DescrizioneErrore = ErroreRisposta.descrizioneErrore[0];
+                            }
+                            else
+                            {
+                                //Pulizia campi
+                                CodiceErrore = "";
+                                DescrizioneErrore = "";
+
+                                // The renter is read from item 4 of the response and from the first
+                                // entry of the renter list only; further renters are ignored.
+                                DatiProprietarioVeicoloLocatoType datiProprietario
+                                    = ((ListaLocatariType)risposta.Items[4]).locatari[0].locatari;
+
+                                if (datiProprietario.Item != null)
                                 {
-                                    PersonaFisicaVeicoloLocatoType datapersonafisica = (PersonaFisicaVeicoloLocatoType)datiProprietario.Item;
-
-                                    Cognome = datapersonafisica.anagrafica.cognome;
-                                    Nome = datapersonafisica.anagrafica.nome;
-
-                                    // A four-character value is taken as a birth year alone, so
-                                    // "1975" becomes "01/01/1975"; anything else goes through
-                                    // Convert.ToDateTime and the current culture.
-                                    if(datapersonafisica.anagrafica.Item.ToString().Length == 4)
+                                    if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaFisicaVeicoloLocatoType")
                                     {
-                                        DataNascita = "01/01/" + datapersonafisica.anagrafica.Item.ToString();
-                                    }
-                                    else
-                                    {
-                                        DataNascita = Convert.ToDateTime(datapersonafisica.anagrafica.Item).ToString("dd/MM/yyyy");
-                                    }
+                                        PersonaFisicaVeicoloLocatoType datapersonafisica = (PersonaFisicaVeicoloLocatoType)datiProprietario.Item;
 
-                                    CodiceFiscale = datapersonafisica.anagrafica.codiceFiscale;
-                                    // Sex is derived only for a 16-character fiscal code;
-                                    // positions 9-10 hold the birth day, which is above 40 for
-                                    // women, so "45" gives F and "12" gives M. A shorter code
-                                    // leaves Sesso empty.
-                                    if (datapersonafisica.anagrafica.codiceFiscale.Length == 16)
-                                    {
-                                        if (datapersonafisica.anagrafica.codiceFiscale.GiornoNascita() > 40)
+                                        Cognome = datapersonafisica.anagrafica.cognome;
+                                        Nome = datapersonafisica.anagrafica.nome;
+
+                                        // A four-character value is taken as a birth year alone, so
+                                        // "1975" becomes "01/01/1975"; anything else goes through
+                                        // Convert.ToDateTime and the current culture.
+                                        if(datapersonafisica.anagrafica.Item.ToString().Length == 4)
                                         {
-                                            Sesso = "F";
+                                            DataNascita = "01/01/" + datapersonafisica.anagrafica.Item.ToString();
                                         }
                                         else
                                         {
-                                            Sesso = "M";
+                                            DataNascita = Convert.ToDateTime(datapersonafisica.anagrafica.Item).ToString("dd/MM/yyyy");
                                         }
-                                    }
 
-                                    // The type of the birth place item decides which fields are
-                                    // filled; any other type leaves all birth place fields empty.
-                                    if (NomeNodo(datapersonafisica.anagrafica.luogoNascita.Item.ToString()) == "LuogoItalianoOutputType")
+                                        CodiceFiscale = datapersonafisica.anagrafica.codiceFiscale;
+                                        // Sex is derived only for a 16-character fiscal code;
+                                        // positions 9-10 hold the birth day, which is above 40 for
+                                        // women, so "45" gives F and "12" gives M. A shorter code
+                                        // leaves Sesso empty.
+                                        if (datapersonafisica.anagrafica.codiceFiscale.Length == 16)
+                                        {
+                                            if (datapersonafisica.anagrafica.codiceFiscale.GiornoNascita() > 40)
+                                            {
+                                                Sesso = "F";
+                                            }
+                                            else
+                                            {
+                                                Sesso = "M";
+                                            }
+                                        }
+
+                                        // The type of the birth place item decides which fields are
+                                        // filled; any other type leaves all birth place fields empty.
+                                        if (NomeNodo(datapersonafisica.anagrafica.luogoNascita.Item.ToString()) == "LuogoItalianoOutputType")
+                                        {
+                                            LuogoItalianoOutputType luogoItalianoOutputType = (LuogoItalianoOutputType)datapersonafisica.anagrafica.luogoNascita.Item;
+
+                                            ComuneNascita = luogoItalianoOutputType.descrizioneComune;
+                                            ProvinciaNascita = luogoItalianoOutputType.siglaProvincia;
+
+                                            StatoNascita = "";
+                                            CAPNascita = "";
+                                            CodiceCatastaleNascita = "";
+                                            LocalitaEsteraNascita = "";
+                                            CodISTATNascita = "";
+
+                                        }
+                                        else if (NomeNodo(datapersonafisica.anagrafica.luogoNascita.Item.ToString()) == "LuogoEsteroOutputType")
+                                        {
+                                            LuogoEsteroOutputType luogoEsteroOutputType = (LuogoEsteroOutputType)datapersonafisica.anagrafica.luogoNascita.Item;
+
+                                            ComuneNascita = "";
+                                            ProvinciaNascita = "";
+                                            StatoNascita = luogoEsteroOutputType.codiceInternazionaleEstero;
+                                            CAPNascita = "";
+                                            CodiceCatastaleNascita = "";
+                                            LocalitaEsteraNascita = luogoEsteroOutputType.localitaEstera;
+                                            CodISTATNascita = "";
+                                        }
+
+                                        // Residence items are read by position, in the order the service
+                                        // sends them: the province at 0 and the town at 1, or the foreign
+                                        // place alone at 0.
+                                        if (datapersonafisica.ItemsElementName.Contains(ItemsChoiceType.comuneResidenza))
+                                        {
+                                            ComuneResidenza = datapersonafisica.Items[1].ToString();
+                                            ProvinciaResidenza = datapersonafisica.Items[0].ToString();
+
+                                            StatoResidenza = "";
+                                            CapResidenza = "";
+                                            CodiceCatastaleResidenza = "";
+
+                                        }
+                                        else if (datapersonafisica.ItemsElementName.Contains(ItemsChoiceType.datiResidenzaEstera))
+                                        {
+                                            LuogoEsteroOutputType residenzaEstero = (LuogoEsteroOutputType)datapersonafisica.Items[0];
+
+                                            LocalitaEsteraResidenza = residenzaEstero.localitaEstera;
+                                            StatoResidenza = residenzaEstero.codiceInternazionaleEstero;
+                                        }
+
+                                        // Set for every natural person, whichever residence branch
+                                        // ran.
+                                        IndirizzoResidenza = datapersonafisica.indirizzoResidenza;
+                                    }
+                                    else if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaGiuridicaVeicoloLocatoType")
                                     {
-                                        LuogoItalianoOutputType luogoItalianoOutputType = (LuogoItalianoOutputType)datapersonafisica.anagrafica.luogoNascita.Item;
+                                        PersonaGiuridicaVeicoloLocatoType datapersonaGiuridica = (PersonaGiuridicaVeicoloLocatoType)datiProprietario.Item;
 
-                                        ComuneNascita = luogoItalianoOutputType.descrizioneComune;
-                                        ProvinciaNascita = luogoItalianoOutputType.siglaProvincia;
+                                        // A company has no first name, so its name goes into Cognome
+                                        // and Nome stays empty.
+                                        Cognome = datapersonaGiuridica.denominazionePersonaGiuridica;
+                                        // For a company this holds either the fiscal code or the VAT
+                                        // number as returned.
+                                        CodiceFiscale = datapersonaGiuridica.codiceFiscalePartitaIVA;
 
-                                        StatoNascita = "";
-                                        CAPNascita = "";
-                                        CodiceCatastaleNascita = "";
-                                        LocalitaEsteraNascita = "";
-                                        CodISTATNascita = "";
 
+                                        // A company's place of seat is written into the residence
+                                        // fields.
+                                        if (NomeNodo(datapersonaGiuridica.Item.ToString()) == "LuogoItalianoOutputType")
+                                        {
+                                            LuogoItalianoOutputType luogoItalianoOutputType = (LuogoItalianoOutputType)datapersonaGiuridica.Item;
+
+                                            ComuneResidenza = luogoItalianoOutputType.descrizioneComune;
+                                            ProvinciaResidenza = luogoItalianoOutputType.siglaProvincia;
+
+                                        }
+                                        else if (NomeNodo(datapersonaGiuridica.Item.ToString()) == "LuogoEsteroOutputType")
+                                        {
+                                            LuogoEsteroOutputType luogoEsteroOutputType = (LuogoEsteroOutputType)datapersonaGiuridica.Item;
+
+                                            LocalitaEsteraResidenza = luogoEsteroOutputType.localitaEstera;
+                                            StatoResidenza = luogoEsteroOutputType.codiceInternazionaleEstero;
+                                        }
+
+                                        IndirizzoResidenza = datapersonaGiuridica.indirizzo;
                                     }
-                                    else if (NomeNodo(datapersonafisica.anagrafica.luogoNascita.Item.ToString()) == "LuogoEsteroOutputType")
-                                    {
-                                        LuogoEsteroOutputType luogoEsteroOutputType = (LuogoEsteroOutputType)datapersonafisica.anagrafica.luogoNascita.Item;
-
-                                        ComuneNascita = "";
-                                        ProvinciaNascita = "";
-                                        StatoNascita = luogoEsteroOutputType.codiceInternazionaleEstero;
-                                        CAPNascita = "";
-                                        CodiceCatastaleNascita = "";
-                                        LocalitaEsteraNascita = luogoEsteroOutputType.localitaEstera;
-                                        CodISTATNascita = "";
-                                    }
-
-                                    // Residence items are read by position, in the order the service
-                                    // sends them: the province at 0 and the town at 1, or the foreign
-                                    // place alone at 0.
-                                    if (datapersonafisica.ItemsElementName.Contains(ItemsChoiceType.comuneResidenza))
-                                    {
-                                        ComuneResidenza = datapersonafisica.Items[1].ToString();
-                                        ProvinciaResidenza = datapersonafisica.Items[0].ToString();
-
-                                        StatoResidenza = "";
-                                        CapResidenza = "";
-                                        CodiceCatastaleResidenza = "";
-
-                                    }
-                                    else if (datapersonafisica.ItemsElementName.Contains(ItemsChoiceType.datiResidenzaEstera))
-                                    {
-                                        LuogoEsteroOutputType residenzaEstero = (LuogoEsteroOutputType)datapersonafisica.Items[0];
-
-                                        LocalitaEsteraResidenza = residenzaEstero.localitaEstera;
-                                        StatoResidenza = residenzaEstero.codiceInternazionaleEstero;
-                                    }
-
-                                    // Set for every natural person, whichever residence branch
-                                    // ran.
-                                    IndirizzoResidenza = datapersonafisica.indirizzoResidenza;
-                                }
-                                else if (NomeNodo(datiProprietario.Item.ToString()) == "PersonaGiuridicaVeicoloLocatoType")
-                                {
-                                    PersonaGiuridicaVeicoloLocatoType datapersonaGiuridica = (PersonaGiuridicaVeicoloLocatoType)datiProprietario.Item;
-
-                                    // A company has no first name, so its name goes into Cognome
-                                    // and Nome stays empty.
-                                    Cognome = datapersonaGiuridica.denominazionePersonaGiuridica;
-                                    // For a company this holds either the fiscal code or the VAT
-                                    // number as returned.
-                                    CodiceFiscale = datapersonaGiuridica.codiceFiscalePartitaIVA;
-
-
-                                    // A company's place of seat is written into the residence
-                                    // fields.
-                                    if (NomeNodo(datapersonaGiuridica.Item.ToString()) == "LuogoItalianoOutputType")
-                                    {
-                                        LuogoItalianoOutputType luogoItalianoOutputType = (LuogoItalianoOutputType)datapersonaGiuridica.Item;
-
-                                        ComuneResidenza = luogoItalianoOutputType.descrizioneComune;
-                                        ProvinciaResidenza = luogoItalianoOutputType.siglaProvincia;
-
-                                    }
-                                    else if (NomeNodo(datapersonaGiuridica.Item.ToString()) == "LuogoEsteroOutputType")
-                                    {
-                                        LuogoEsteroOutputType luogoEsteroOutputType = (LuogoEsteroOutputType)datapersonaGiuridica.Item;
-
-                                        LocalitaEsteraResidenza = luogoEsteroOutputType.localitaEstera;
-                                        StatoResidenza = luogoEsteroOutputType.codiceInternazionaleEstero;
-                                    }
-
-                                    IndirizzoResidenza = datapersonaGiuridica.indirizzo;
                                 }
                             }
                         }
-                    }
 
                 }
+            }
+            finally
+            {
+                dettaglioVeicoloLocato.Chiudi();
+            }
             }
             catch (Exception exception)
             {

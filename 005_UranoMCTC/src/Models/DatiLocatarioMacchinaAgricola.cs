@@ -102,8 +102,8 @@ namespace UranoMCTC.Models
                 ServicePointManager.ServerCertificateValidationCallback +=
                     (sender, certificate, chain, sslPolicyErrors) => sslPolicyErrors == SslPolicyErrors.None;
 
-                using (dettaglioMacchinaAgricolaLocataClient client =
-                       new dettaglioMacchinaAgricolaLocataClient())
+                dettaglioMacchinaAgricolaLocataClient client = new dettaglioMacchinaAgricolaLocataClient();
+                try
                 {
                     #region Intestazione credenziali
 
@@ -322,6 +322,10 @@ namespace UranoMCTC.Models
                     }
 
                     #endregion
+                }
+                finally
+                {
+                    client.Chiudi();
                 }
 
                 #endregion

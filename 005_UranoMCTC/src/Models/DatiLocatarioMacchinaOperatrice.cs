@@ -101,8 +101,8 @@ namespace UranoMCTC.Models
                 ServicePointManager.ServerCertificateValidationCallback +=
                     (sender, certificate, chain, sslPolicyErrors) => sslPolicyErrors == SslPolicyErrors.None;
 
-                using (dettaglioMacchinaOperatriceLocataClient client =
-                       new dettaglioMacchinaOperatriceLocataClient())
+                dettaglioMacchinaOperatriceLocataClient client = new dettaglioMacchinaOperatriceLocataClient();
+                try
                 {
                     #region Intestazione credenziali
 
@@ -306,6 +306,10 @@ namespace UranoMCTC.Models
                         }
                     }
                     #endregion
+                }
+                finally
+                {
+                    client.Chiudi();
                 }
                 #endregion
             }

@@ -60,7 +60,8 @@ namespace UranoMCTC.Models
                 // other HTTP connection the application opens after this call.
                 ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12;
 
-                using (var dc = new dettaglioMotoveicoloLocatarioClient.dettaglioMotoveicoloLocatoClient())
+                var dc = new dettaglioMotoveicoloLocatarioClient.dettaglioMotoveicoloLocatoClient();
+                try
                 {
                     // The scope makes OperationContext.Current refer to this channel, so the
                     // header added next goes only on calls made inside it.
@@ -224,6 +225,10 @@ namespace UranoMCTC.Models
 
 
                     }
+                }
+                finally
+                {
+                    dc.Chiudi();
                 }
 
             }

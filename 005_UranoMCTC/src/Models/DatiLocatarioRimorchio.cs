@@ -59,7 +59,8 @@ namespace UranoMCTC.Models
                 // connections.
                 ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12;
 
-                using (var dc = new dettaglioRimorchioLocatarioClient.dettaglioRimorchioLocatoClient())
+                var dc = new dettaglioRimorchioLocatarioClient.dettaglioRimorchioLocatoClient();
+                try
                 {
                     using (new OperationContextScope(dc.InnerChannel))
                     {
@@ -213,6 +214,10 @@ namespace UranoMCTC.Models
 
 
                     }
+                }
+                finally
+                {
+                    dc.Chiudi();
                 }
 
             }

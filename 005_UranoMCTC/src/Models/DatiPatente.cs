@@ -44,7 +44,8 @@ namespace UranoMCTC.Models
                 // HttpWebRequest-based call made by the process after this point.
                 ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12;
 
-                using (var client = new dettaglioPatenteBaseClient())
+                var client = new dettaglioPatenteBaseClient();
+                try
                 {
                     // The custom header is attached to the current operation context, so it is
                     // sent only with calls made inside this scope, including the retry below.
@@ -170,6 +171,10 @@ namespace UranoMCTC.Models
                             }
                         }
                     }
+                }
+                finally
+                {
+                    client.Chiudi();
                 }
             }
             catch (Exception e)
