@@ -134,7 +134,7 @@ def veicolo(op, richiesta):
         return [E("dettaglioMacchinaOperatriceOutput", E("macchinaOperatrice", T("tipoVeicolo", modello)), dati_proprietario)]
     nome = op[len("dettaglio"):-len("Comproprietari")].replace("Autoveicolo", "Veicolo")
     if op == "dettaglioCiclomotoreComproprietari":
-        dati = [E("datiCiclomotore", T("numeroTarga", targa)), E("datiAggiuntiviCiclomotore", T("modello", modello)), dati_proprietario]
+        dati = [E("datiCiclomotore", T("numeroTarga", targa)), E("datiAggiuntiviCiclomotore", T("modello", modello)) if modello else None, dati_proprietario]
     else:
         dati = [E("datiVeicolo", T("modelloVeicolo", modello)), dati_proprietario]
     allegato = T("pdf", base64.b64encode(pdf(targa, tipo, modello)).decode()) if testo(richiesta, "pdf") == "true" else None

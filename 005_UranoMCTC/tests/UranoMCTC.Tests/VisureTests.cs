@@ -55,7 +55,7 @@ namespace UranoMCTC.Tests
             config.Root.Add(servizi);
             config.Save(Path.Combine(cartella, "UranoMCTC.exe.config"));
             var riga = "/LAUNCH_TOKEN_PLACEHOLDER|" + s.UrlApi + ";operatore;segreta;urano;urano2024|";
-            LogVisure = Avvia(riga + "VISURE|AB123CD;AUTOVEICOLO§X1234Y;CICLOMOTORE§ZZ999ZZ;MOTOVEICOLO§XA123BC;RIMORCHIO");
+            LogVisure = Avvia(riga + "VISURE|AB123CD;AUTOVEICOLO§X1234Y;CICLOMOTORE§ZZ999ZZ;MOTOVEICOLO§XA123BC;RIMORCHIO§Y5678Z;CICLOMOTORE§CD67890;MOTOVEICOLO");
             LogPdf = Avvia(riga + "VISUREPDF|AB12345;MOTOVEICOLO|QQ000QQ;RIMORCHIO");
             Inviate = JArray.Parse(File.ReadAllText(Path.Combine(s.Api, "Visure.json")));
         }
@@ -126,6 +126,13 @@ namespace UranoMCTC.Tests
         }
 
         [Fact]
+        public void AMopedWithoutAdditionalData_IsSentWithoutItsModel()
+        {
+            Assert.Equal("", (string)v.Di("Y5678Z")["Modello"]);
+            Assert.Equal("ROSSI", (string)v.Di("Y5678Z")["Cognome"]);
+        }
+
+        [Fact]
         public void AnUnknownPlate_LogsItsError_AndTheNextOneGoesOn()
         {
             Assert.Contains("ZZ999ZZ - VEI01: Veicolo MOTOVEICOLO con targa ZZ999ZZ non presente in archivio", v.LogVisure);
@@ -148,6 +155,7 @@ namespace UranoMCTC.Tests
         {
             Assert.Equal("F", (string)v.Di("XA123BC")["SessoLocatario"]);
             Assert.Equal("M", (string)v.Di("X1234Y")["Sesso"]);
+            Assert.Equal("F", (string)v.Di("CD67890")["Sesso"]);
         }
 
         [Fact]
