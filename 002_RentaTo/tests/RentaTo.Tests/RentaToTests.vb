@@ -53,7 +53,7 @@ End Module
 
 Public Class Lavori
     <Fact>
-    Public Sub J1_DaCartellaSiClient_FinisceSenzaFinestre()
+    Public Sub DaCartellaSiClient_FinisceSenzaFinestre()
         Dim app = NuovaCartella("SiClient")
         CopiaProgramma(app)
         Avvia(app, "")
@@ -63,7 +63,7 @@ Public Class Lavori
     <Theory>
     <InlineData("NO")>
     <InlineData("SI")>
-    Public Sub J1_ConInfoTalvazo_CreaLaCartellaClient(terminalServer As String)
+    Public Sub ConInfoTalvazo_CreaLaCartellaClient(terminalServer As String)
         Dim radice = NuovaCartella()
         Dim app = Directory.CreateDirectory(Path.Combine(radice, "Prog")).FullName
         CopiaProgramma(app)
@@ -76,7 +76,7 @@ Public Class Lavori
     End Sub
 
     <Fact>
-    Public Sub J2_UpdateDiretto_AggiornaUniscePeldeRelConfigERiavvia()
+    Public Sub UpdateDiretto_AggiornaUniscePeldeRelConfigERiavvia()
         Dim radice = NuovaCartella()
         Dim app = Directory.CreateDirectory(Path.Combine(radice, "SiClient")).FullName
         Dim inst = Path.Combine(radice, "inst")
@@ -120,7 +120,7 @@ Public Class Lavori
     End Sub
 
     <Fact>
-    Public Sub J2_SenzaAggiornamenti_ChiudiChiude()
+    Public Sub SenzaAggiornamenti_ChiudiChiude()
         ModRentaTo.PercorsoSiClient = NuovaCartella()
         ModRentaTo.CommandDiLancio = "/UpdateDiretto|PeldeRel|" & NuovaCartella()
         Dim f As New FrmUpdateDiretto()

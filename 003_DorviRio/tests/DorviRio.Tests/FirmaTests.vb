@@ -16,9 +16,9 @@ Public Class FirmaTests
         Return Text.Encoding.UTF8.GetString(m.ToArray())
     End Function
 
-    ' J5 and J6: the one qualified certificate of the user's store is read and signs a .p7m in place.
+    ' The one qualified certificate of the user's store is read and signs a .p7m in place.
     <Fact>
-    Public Sub J5_J6_ReadAndSignWithTheStoreCertificate()
+    Public Sub ReadAndSignWithTheStoreCertificate()
         Dim d As String = Certs.NewFolder()
         Dim cert As X509Certificate2 = Certs.Make(d, "firma", Certs.Qualificato & "/serialNumber=TINIT-RSSMRA80A01H501U")
         Certs.Run("certmgr", "-add -c -p prova My """ & Path.Combine(d, "firma.pfx") & """")
@@ -59,9 +59,9 @@ Public Class FirmaTests
         End Try
     End Sub
 
-    ' J9: the DigitalSign program reads the card, signs with the PIN and says whether it is active.
+    ' The DigitalSign program reads the card, signs with the PIN and says whether it is active.
     <Fact>
-    Public Sub J9_DigitalSignReadsSignsAndIsActive()
+    Public Sub DigitalSignReadsSignsAndIsActive()
         Dim d As String = Certs.NewFolder()
         Dim cert As X509Certificate2 = Certs.Make(d, "card", "/CN=BIANCHI LUCA")
         Environment.SetEnvironmentVariable("CCYPHER_DIGEST_CARD", d)
@@ -118,9 +118,9 @@ Public Class FirmaRemotaTests
         Return doc
     End Function
 
-    ' J7 with the OTP, and J8: a session is opened, signs without OTP, and is closed.
+    ' Signs with the OTP; and a session is opened, signs without OTP, and is closed.
     <Fact>
-    Public Sub J7_J8_SignWithOtpAndInASession()
+    Public Sub SignWithOtpAndInASession()
         Dim doc As String = Documento()
         Dim fr As New GartevexFirmaRemota()
         Assert.Equal(doc & ".p7m|1|", fr.FirmaRemota_FirmaFile(doc, doc & ".p7m", Utente, Password, Otp, "", "", True))

@@ -49,9 +49,9 @@ Public Class FrmMainTests
         Assert.Equal({"2", "", "0", Rifiuto}, File.ReadAllLines(Path.Combine(d, "DorviRioResult.ini")))
     End Sub
 
-    ' J1: without an instruction file the form stays open and shows its test button.
+    ' Without an instruction file the form stays open and shows its test button.
     <Fact>
-    Public Sub J1_WithoutIni_ShowsTheTestButton()
+    Public Sub WithoutIni_ShowsTheTestButton()
         Using f As New frmMain
             f.Show()
             Dim fine As Date = Now.AddSeconds(10)
@@ -62,7 +62,7 @@ Public Class FrmMainTests
         End Using
     End Sub
 
-    ' J1-J4: every card call ends in the engine's licence refusal, in each caller's format.
+    ' Every card call ends in the engine's licence refusal, in each caller's format.
     <Fact>
     Public Sub Elmenia_AnswersTheLicenceRefusal()
         Dim lbl As New Label
@@ -75,9 +75,9 @@ Public Class FrmMainTests
         Assert.Equal("0|" & Rifiuto, e.Elmenia_VerificaPIN("12345678", lbl))
     End Sub
 
-    ' J3 as PeldeRel runs it: DorviRio40.exe in the client folder, DorviRio.ini in, DorviRioResult.ini out.
+    ' As PeldeRel runs it: DorviRio40.exe in the client folder, DorviRio.ini in, DorviRioResult.ini out.
     <Fact>
-    Public Sub J3_FromDorviRio40_WritesTheRefusalForPeldeRel()
+    Public Sub FromDorviRio40_WritesTheRefusalForPeldeRel()
         Dim d As String = Certs.NewFolder()
         For Each p As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
             If p.EndsWith(".dll") Or Path.GetFileName(p).StartsWith("DorviRio40.exe") Then File.Copy(p, Path.Combine(d, Path.GetFileName(p)))

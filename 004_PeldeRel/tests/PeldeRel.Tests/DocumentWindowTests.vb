@@ -99,7 +99,7 @@ End Module
 Public Class FinestraDocumento
 
     <Fact>
-    Public Sub J1_J2_LancioApreIlDocumentoEAvvisaIlServer()
+    Public Sub LancioApreIlDocumentoEAvvisaIlServer()
         Using s As New ServerDocumenti(), p As New Programma()
             Assert.Contains("COMUNICAZIONE OK", p.Invia(Cripta(s.Lancio("OLIMPO", "S2", 200, "Delibera.doc"))))
             Dim lavoro = Path.Combine(p.SiClient, "OLIMPOLavoroTmp", "Delibera.doc")
@@ -111,7 +111,7 @@ Public Class FinestraDocumento
     End Sub
 
     <Fact>
-    Public Sub J1_J4_UnaSchedaPerDocumento_LaChiusuraRiportaIlFileEToglieLaScheda()
+    Public Sub UnaSchedaPerDocumento_LaChiusuraRiportaIlFileEToglieLaScheda()
         Using s As New ServerDocumenti()
             Dim main = s.Principale(s.Lancio("OLIMPO", "S2", 200, "Delibera.doc"))
             main.ApriNuovaGestioneDoc(s.Lancio("OLIMPO", "S2", 200, "Delibera.doc"))
@@ -128,21 +128,21 @@ Public Class FinestraDocumento
     End Sub
 
     <Fact>
-    Public Sub J3_SalvataggioOlimpo_DataDelDocumentoSulServer()
+    Public Sub SalvataggioOlimpo_DataDelDocumentoSulServer()
         Using s As New ServerDocumenti()
-            Dim main = s.Principale(s.Lancio("OLIMPO", "S2", 200, "Delibera.doc"))
+            s.Principale(s.Lancio("OLIMPO", "S2", 200, "Delibera.doc"))
             Dim f = FormMenuWord(0)
             ' Word has changed the document.
             CType(Leggi(f, "ClsOffice"), TalveTo.ClsGartevexOffice).wrd_SetDocSaved(False)
             Chiama(f, "CmdSalva_Click", Nothing, Nothing)
             Assert.Matches("Data=\d\d/\d\d/\d{4} ", File.ReadAllText(Path.Combine(s.Dati, "200", "documento.ini")))
-            main.Close()
+            f.Close()
             Attendi()
         End Using
     End Sub
 
     <Fact>
-    Public Sub J2_ListaFile_NomePercorsoIdDestinatariStato_VisibileTranneVenere()
+    Public Sub ListaFile_NomePercorsoIdDestinatariStato_VisibileTranneVenere()
         Using s As New ServerDocumenti()
             Dim main = s.Principale(s.Lancio("OLIMPO", "S2", 100, "Atto.doc"))
             Dim f = FormMenuWord(0)
@@ -160,7 +160,7 @@ Public Class FinestraDocumento
     End Sub
 
     <Fact>
-    Public Sub J5_FileIncollato_RegistratoCaricatoERicaricato()
+    Public Sub FileIncollato_RegistratoCaricatoERicaricato()
         Using s As New ServerDocumenti()
             Dim f = s.Finestra("VENERE", 200)
             Dim nuovo = Path.Combine(NuovaCartella(), "Nota.txt")
@@ -173,7 +173,7 @@ Public Class FinestraDocumento
     End Sub
 
     <Fact>
-    Public Sub J5_EliminaFile_TolteDalServerERiselezionato()
+    Public Sub EliminaFile_TolteDalServerERiselezionato()
         Using s As New ServerDocumenti()
             Dim f = s.Finestra("OLIMPO", 100)
             Chiama(f, "CaricaListaFile", 100L)
@@ -185,7 +185,7 @@ Public Class FinestraDocumento
     End Sub
 
     <Fact>
-    Public Sub J5_TipoDiFileNonAccettato_RifiutatoSenzaInserirlo()
+    Public Sub TipoDiFileNonAccettato_RifiutatoSenzaInserirlo()
         Using s As New ServerDocumenti(), Chiusore As New Windows.Forms.Timer With {.Interval = 500}
             Dim f = s.Finestra("OLIMPO", 200)
             Dim nuovo = Path.Combine(NuovaCartella(), "Programma.exe")
@@ -206,7 +206,7 @@ Public Class FinestraDocumento
     End Sub
 
     <Fact>
-    Public Sub J6_DocumentiDelProcesso_RiportaUnFileNelDocumento()
+    Public Sub DocumentiDelProcesso_RiportaUnFileNelDocumento()
         Using s As New ServerDocumenti()
             Dim f = s.Finestra("OLIMPO", 200)
             Chiama(f, "PopolaTVWDocProcessi")

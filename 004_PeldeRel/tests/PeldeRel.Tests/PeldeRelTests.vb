@@ -132,7 +132,7 @@ End Class
 
 Public Class Lavori
     <Fact>
-    Public Sub J1_Avvio_AscoltaSullaPortaECreaICollegamenti()
+    Public Sub Avvio_AscoltaSullaPortaECreaICollegamenti()
         Using p As New Programma()
             Assert.True(File.Exists(Path.Combine(p.Desktop, "PeldeRel.lnk")))
             Assert.True(File.Exists(Path.Combine(p.Avvio, "PeldeRel.lnk")))
@@ -141,7 +141,7 @@ Public Class Lavori
     End Sub
 
     <Fact>
-    Public Sub J2_MetodoDiFirma_SalvatoERiletto()
+    Public Sub MetodoDiFirma_SalvatoERiletto()
         PathSiClient = NuovaCartella()
         Assert.True(ScriviMetodoFirma(2, 1, 1, True))
         FirmaConElmeNia = False : FirmaConWindows = False : SmartCard_MemorizzaPin = False
@@ -153,7 +153,7 @@ Public Class Lavori
     End Sub
 
     <Fact>
-    Public Sub J3_ControlloAggiornamenti_FileMancanteChiedeAggiornamento()
+    Public Sub ControlloAggiornamenti_FileMancanteChiedeAggiornamento()
         PathSiClient = NuovaCartella()
         Using New ServerTesto(18931, "Nuovo.txt|01/01/2020|5" & vbCrLf)
             Assert.True(TestNuoviAggiornamenti())
@@ -162,7 +162,7 @@ Public Class Lavori
     End Sub
 
     <Fact>
-    Public Sub J4_StringaDiLancio_BuonaAccettataAlterataRifiutata()
+    Public Sub StringaDiLancio_BuonaAccettataAlterataRifiutata()
         ' One program each: the refused string leaves its message box open.
         Using p As New Programma()
             Assert.Contains("COMUNICAZIONE OK", p.Invia(Cripta(Lancio)))
@@ -177,7 +177,7 @@ Public Class Lavori
     End Sub
 
     <Fact>
-    Public Sub J5_StringaPuntiO_AvviaUranoMCTCCheAccedeAllaWebApi()
+    Public Sub StringaPuntiO_AvviaUranoMCTCCheAccedeAllaWebApi()
         Dim api = NuovaCartella(), portaApi = PortaLibera()
         Using s As New ServerDocumenti(), p As New Programma(),
               webApi = Process.Start(New ProcessStartInfo("python3", String.Format("""{0}"" --dati ""{1}"" --porta {2}", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "uranowebapi.py"), api, portaApi)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
