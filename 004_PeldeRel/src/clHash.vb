@@ -1,4 +1,4 @@
-' clHash: SHA-1 / SHA-256 of a file as upper-case hex text (CalcolaSHA1, ModPeldeRel.4.vb).
+' clHash: SHA-1 / SHA-256 of a file as upper-case hex text (CalcolaSHA1, ModPeldeRel.Servizi.vb).
 Imports System.Security.Cryptography
 
 Namespace Global.GartevexCrypt
