@@ -550,7 +550,7 @@ internal partial class Module1
 
     internal static unsafe void DestroyXmlReaderPtr(ATL.hi* self)
     {
-        eeu((ATL.hj*)self);
+        ReleaseXmlReaderComPtrBase((ATL.hj*)self);
     }
 
     /// <summary>
@@ -693,16 +693,16 @@ internal partial class Module1
 
     /// <summary>
     /// Reassigns only when the stored pointer differs. Assigning the same stream returns the
-    /// current pointer without going through dws.
+    /// current pointer without going through ComPtrAssign.
     /// </summary>
     internal static unsafe IStream* AssignStream(ATL.cb* self, IStream* lp)
     {
         IStream* result;
         if (ComPtrDiffers((ATL.cj*)self, lp)) {
-            result = (IStream*)dws((IUnknown**)self, (IUnknown*)lp);
+            result = (IStream*)ComPtrAssign((IUnknown**)self, (IUnknown*)lp);
         }
         else {
-            result = dxs((ATL.cj*)self);
+            result = GetStreamPtr((ATL.cj*)self);
         }
         return result;
     }

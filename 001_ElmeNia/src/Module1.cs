@@ -29,32 +29,32 @@ internal partial class Module1
         return lpw;
     }
 
-    internal static unsafe ATL.CAtlException* dwp(ATL.CAtlException* c, int hr)
+    internal static unsafe ATL.CAtlException* InitAtlException(ATL.CAtlException* c, int hr)
     {
         *(int*)c = hr;
         return c;
     }
 
-    internal static unsafe int dwr(ATL.CComCriticalSection* c)
+    internal static unsafe int TermCriticalSection(ATL.CComCriticalSection* c)
     {
         DeleteCriticalSection((_RTL_CRITICAL_SECTION*)c);
         return 0;
     }
 
-    internal static unsafe void dwt(ATL.bz* c)
+    internal static unsafe void DestroyUnknownPtr(ATL.bz* c)
     {
-        dxl((ATL.cf*)c);
+        ReleaseUnknownComPtrBase((ATL.cf*)c);
     }
 
-    internal static unsafe ATL.CAtlReleaseManagedClassFactories* dwv(
+    internal static unsafe ATL.CAtlReleaseManagedClassFactories* InitAtlReleaseManagedClassFactories(
       ATL.CAtlReleaseManagedClassFactories* c)
     {
         return c;
     }
 
-    internal static unsafe void dwz(ATL.cb* c)
+    internal static unsafe void DestroyStreamPtr(ATL.cb* c)
     {
-        dxr((ATL.cj*)c);
+        ReleaseStreamComPtrBase((ATL.cj*)c);
     }
 
     internal static unsafe void* @new(uint __unnamed000, void* _Where)
@@ -71,7 +71,7 @@ internal partial class Module1
         long num0 = (long)nSrcLen * 4L;
         int num2 = num0 <= (long)int.MaxValue ? 1 : 0;
         if (num2 == 0)
-            dwq(-2147467259);
+            AtlThrow(-2147467259);
         int num1 = (int)(num0 / 3L);
         if (((int)dwFlags & 1) == 0)
             num1 += nSrcLen % 3;
@@ -286,44 +286,44 @@ internal partial class Module1
         return num2;
     }
 
-    internal static unsafe ATL.bz* dxk(ATL.bz* c)
+    internal static unsafe ATL.bz* ConstructUnknownComPtr(ATL.bz* c)
     {
-        dxw((ATL.cf*)c);
+        ConstructUnknownComPtrBase((ATL.cf*)c);
         return c;
     }
 
-    internal static unsafe IUnknown* dxm(ATL.cf* c)
+    internal static unsafe IUnknown* GetUnknownPtr(ATL.cf* c)
     {
         return *(IUnknown**)c;
     }
 
-    internal static unsafe IUnknown** dxn(ATL.cf* c)
+    internal static unsafe IUnknown** GetUnknownAddress(ATL.cf* c)
     {
         return (IUnknown**)c;
     }
 
-    internal static unsafe IXmlWriter** dxo(ATL.cg* c)
+    internal static unsafe IXmlWriter** GetXmlWriterAddress(ATL.cg* c)
     {
         return (IXmlWriter**)c;
     }
 
-    internal static unsafe ATL.ci* dxp(ATL.cg* c)
+    internal static unsafe ATL.ci* GetXmlWriterNoAddRef(ATL.cg* c)
     {
         return *(ATL.ci**)c;
     }
 
-    internal static unsafe ATL.cb* dxq(ATL.cb* c)
+    internal static unsafe ATL.cb* ConstructStreamComPtr(ATL.cb* c)
     {
-        dxx((ATL.cj*)c);
+        ConstructStreamComPtrBase((ATL.cj*)c);
         return c;
     }
 
-    internal static unsafe IStream* dxs(ATL.cj* c)
+    internal static unsafe IStream* GetStreamPtr(ATL.cj* c)
     {
         return *(IStream**)c;
     }
 
-    internal static unsafe IStream** dxt(ATL.cj* c)
+    internal static unsafe IStream** GetStreamAddress(ATL.cj* c)
     {
         return (IStream**)c;
     }
@@ -333,13 +333,13 @@ internal partial class Module1
         return *(int*)c + (int)*(long*)((IntPtr)c + 8);
     }
 
-    internal static unsafe ATL.cf* dxw(ATL.cf* c)
+    internal static unsafe ATL.cf* ConstructUnknownComPtrBase(ATL.cf* c)
     {
         *(int*)c = 0;
         return c;
     }
 
-    internal static unsafe ATL.cj* dxx(ATL.cj* c)
+    internal static unsafe ATL.cj* ConstructStreamComPtrBase(ATL.cj* c)
     {
         *(int*)c = 0;
         return c;
@@ -523,9 +523,9 @@ internal partial class Module1
         dmtFree(*(int*) ((IntPtr)c + 152));
     }
 
-    internal static unsafe void dyi(ATL.ca* c)
+    internal static unsafe void DestroyXmlWriterPtr(ATL.ca* c)
     {
-        dyl((ATL.cg*)c);
+        ReleaseXmlWriterComPtrBase((ATL.cg*)c);
     }
 
     internal static void dmtCertIndex(int iIndex)
@@ -671,25 +671,25 @@ internal partial class Module1
         return num;
     }
 
-    internal static unsafe ATL.ca* dyk(ATL.ca* c)
+    internal static unsafe ATL.ca* ConstructXmlWriterComPtr(ATL.ca* c)
     {
-        dym((ATL.cg*)c);
+        ConstructXmlWriterComPtrBase((ATL.cg*)c);
         return c;
     }
 
-    internal static unsafe ATL.ca* dyk(ATL.ca* c, ATL.ca* lp)
+    internal static unsafe ATL.ca* CopyXmlWriterComPtr(ATL.ca* c, ATL.ca* lp)
     {
-        dym((ATL.cg*)c, *(int*)lp);
+        CopyXmlWriterComPtrBase((ATL.cg*)c, *(int*)lp);
         return c;
     }
 
-    internal static unsafe ATL.cb* dxq(ATL.cb* c, ATL.cb* lp)
+    internal static unsafe ATL.cb* CopyStreamComPtr(ATL.cb* c, ATL.cb* lp)
     {
-        dxx((ATL.cj*)c, *(int*)lp);
+        CopyStreamComPtrBase((ATL.cj*)c, *(int*)lp);
         return c;
     }
 
-    internal static unsafe ATL.cg* dym(ATL.cg* c)
+    internal static unsafe ATL.cg* ConstructXmlWriterComPtrBase(ATL.cg* c)
     {
         *(int*)c = 0;
         return c;

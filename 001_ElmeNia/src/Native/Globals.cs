@@ -45,7 +45,7 @@ namespace ElmeNia
         }
 
         // AtlThrow.
-        internal static void dwq(int hr)
+        internal static void AtlThrow(int hr)
         {
             throw new COMException(null, hr);
         }

@@ -96,19 +96,19 @@ namespace ElmeNia
             if (*slot != 0) Marshal.Release((System.IntPtr)(*slot));
         }
 
-        internal static void dxl(ATL.cf* c) { ReleasePtr((int*)c); }
-        internal static void dxr(ATL.cj* c) { ReleasePtr((int*)c); }
-        internal static void dyl(ATL.cg* c) { ReleasePtr((int*)c); }
-        internal static void eeu(ATL.hj* c) { ReleasePtr((int*)c); }
+        internal static void ReleaseUnknownComPtrBase(ATL.cf* c) { ReleasePtr((int*)c); }
+        internal static void ReleaseStreamComPtrBase(ATL.cj* c) { ReleasePtr((int*)c); }
+        internal static void ReleaseXmlWriterComPtrBase(ATL.cg* c) { ReleasePtr((int*)c); }
+        internal static void ReleaseXmlReaderComPtrBase(ATL.hj* c) { ReleasePtr((int*)c); }
 
-        internal static ATL.cg* dym(ATL.cg* c, int lp)
+        internal static ATL.cg* CopyXmlWriterComPtrBase(ATL.cg* c, int lp)
         {
             *(int*)c = lp;
             if (lp != 0) Marshal.AddRef((System.IntPtr)lp);
             return c;
         }
 
-        internal static ATL.cj* dxx(ATL.cj* c, int lp)
+        internal static ATL.cj* CopyStreamComPtrBase(ATL.cj* c, int lp)
         {
             *(int*)c = lp;
             if (lp != 0) Marshal.AddRef((System.IntPtr)lp);
@@ -116,7 +116,7 @@ namespace ElmeNia
         }
 
         // AtlComPtrAssign.
-        internal static IUnknown* dws(IUnknown** pp, IUnknown* lp)
+        internal static IUnknown* ComPtrAssign(IUnknown** pp, IUnknown* lp)
         {
             if (lp != null) Marshal.AddRef((System.IntPtr)lp);
             if (*pp != null) Marshal.Release((System.IntPtr)(*pp));
