@@ -464,23 +464,23 @@ internal partial class Module1
 
     internal static unsafe void SetFieldName(CMimeField* self, sbyte* pszName)
     {
-        ewc((std.cc*)self, pszName);
+        BasicStringAssign((std.cc*)self, pszName);
     }
 
     internal static unsafe sbyte* GetFieldName(CMimeField* self)
     {
-        sbyte* name = (sbyte*)ewd((std.cc*)self);
+        sbyte* name = (sbyte*)BasicStringData((std.cc*)self);
         return name;
     }
 
     internal static unsafe void SetFieldValue(CMimeField* self, sbyte* pszValue)
     {
-        ewc((std.cc*)((nint)self + 28), pszValue);
+        BasicStringAssign((std.cc*)((nint)self + 28), pszValue);
     }
 
     internal static unsafe void SetFieldCharset(CMimeField* self, sbyte* pszCharset)
     {
-        ewc((std.cc*)((nint)self + 56), pszCharset);
+        BasicStringAssign((std.cc*)((nint)self + 56), pszCharset);
     }
 
     internal static unsafe std.fz* GetFieldList(CMimeHeader* self)
@@ -495,9 +495,9 @@ internal partial class Module1
     /// </summary>
     internal static unsafe CMimeField* CopyField(CMimeField* self, CMimeField* other)
     {
-        ewc((std.cc*)self, (std.cc*)other);
-        ewc((std.cc*)((nint)self + 28), (std.cc*)((nint)other + 28));
-        ewc((std.cc*)((nint)self + 56), (std.cc*)((nint)other + 56));
+        BasicStringAssign((std.cc*)self, (std.cc*)other);
+        BasicStringAssign((std.cc*)((nint)self + 28), (std.cc*)((nint)other + 28));
+        BasicStringAssign((std.cc*)((nint)self + 56), (std.cc*)((nint)other + 56));
         CMimeField* result = self;
         return result;
     }

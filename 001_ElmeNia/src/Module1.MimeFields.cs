@@ -684,17 +684,17 @@ internal unsafe partial class Module1
     }
     internal static void FieldCodeSetCharset(CFieldCodeBase* codec, sbyte* pszCharset)
     {
-        ewc((std.cc*)((byte*)codec + 16), pszCharset);
+        BasicStringAssign((std.cc*)((byte*)codec + 16), pszCharset);
     }
     internal static sbyte* FieldCodeGetCharset(CFieldCodeBase* codec)
     {
         sbyte* charset;
-        charset = evf((std.cc*)((byte*)codec + 16));
+        charset = BasicStringCStr((std.cc*)((byte*)codec + 16));
         return charset;
     }
     internal static void FieldCodeDestruct(CFieldCodeBase* codec)
     {
-        eve((std.cc*)((byte*)codec + 16));
+        BasicStringFree((std.cc*)((byte*)codec + 16));
     }
     [return: MarshalAs(UnmanagedType.U1)]
     internal static bool IsNonAscii(byte ch)
@@ -716,14 +716,14 @@ internal unsafe partial class Module1
     }
     internal static sbyte* MimeFieldGetRawValue(CMimeField* field)
     {
-        sbyte* value = ewd((std.cc*)((byte*)field + 28));
+        sbyte* value = BasicStringData((std.cc*)((byte*)field + 28));
         return value;
     }
     internal static void MimeFieldDestruct(CMimeField* field)
     {
-        ewg((std.cc*)field);
-        ewg((std.cc*)((byte*)field + 28));
-        ewg((std.cc*)((byte*)field + 56));
+        BasicStringDestruct((std.cc*)field);
+        BasicStringDestruct((std.cc*)((byte*)field + 28));
+        BasicStringDestruct((std.cc*)((byte*)field + 56));
     }
     internal static sbyte* MimeHeaderGetFirstParameter(CMimeHeader* header)
     {
@@ -798,25 +798,25 @@ internal unsafe partial class Module1
         std.cc* value = (std.cc*)((byte*)field + 28);
         // Takes the value up to the first ';', dropping trailing characters accepted by ehq.
         // Without a ';' the whole value is copied.
-        uint position = ewo(value, 59, 0);
-        if ((int)position != *(int*)dwm)
+        uint position = BasicStringFind(value, 59, 0);
+        if ((int)position != *(int*)BasicStringNpos)
         {
-            while (position > 0 && ehq((byte)(*ewi(value, position - 1))))
+            while (position > 0 && ehq((byte)(*BasicStringAt(value, position - 1))))
                 position--;
-            ewf(strValue, evf(value), position);
+            BasicStringAssign(strValue, BasicStringCStr(value), position);
         }
         else
-            ewc(strValue, value);
+            BasicStringAssign(strValue, value);
     }
     internal static uint MimeFieldGetLength(CMimeField* field)
     {
         CFieldCodeBase* codec;
         // The extra 4 covers ": " after the name and CRLF after the value, matching what
         // MimeFieldStore writes.
-        uint length = ewj((std.cc*)field) + 4;
+        uint length = BasicStringLength((std.cc*)field) + 4;
         codec = emk(GetFieldName(field));
-        FieldCodeSetCharset(codec, evf((std.cc*)((byte*)field + 56)));
-        InitMimeCodeBase((CMimeCodeBase*)codec, evf((std.cc*)((byte*)field + 28)), ewj((std.cc*)((byte*)field + 28)), true);
+        FieldCodeSetCharset(codec, BasicStringCStr((std.cc*)((byte*)field + 56)));
+        InitMimeCodeBase((CMimeCodeBase*)codec, BasicStringCStr((std.cc*)((byte*)field + 28)), BasicStringLength((std.cc*)((byte*)field + 28)), true);
         length += dzx((CMimeCodeBase*)codec);
         if (codec != null)
             FieldCodeDelete(codec, 1);
@@ -833,7 +833,7 @@ internal unsafe partial class Module1
     internal static uint MimeFieldStore(CMimeField* field, sbyte* pszData, uint nMaxSize)
     {
         CFieldCodeBase* codec;
-        uint headerLength = ewj((std.cc*)field) + 4;
+        uint headerLength = BasicStringLength((std.cc*)field) + 4;
         uint encoded, stored;
         // Writes "name: encoded-value\r\n". If nMaxSize cannot hold the name and the 4 separator
         // bytes, nothing is written and 0 is returned. The encoder gets only the space left after
@@ -842,15 +842,15 @@ internal unsafe partial class Module1
             stored = 0;
         else
         {
-            strcpy(pszData, evf((std.cc*)field));
-            pszData = pszData + (int)ewj((std.cc*)field);
+            strcpy(pszData, BasicStringCStr((std.cc*)field));
+            pszData = pszData + (int)BasicStringLength((std.cc*)field);
             *pszData = 58;
             pszData++;
             *pszData = 32;
             pszData++;
             codec = emk(GetFieldName(field));
-            FieldCodeSetCharset(codec, evf((std.cc*)((byte*)field + 56)));
-            InitMimeCodeBase((CMimeCodeBase*)codec, evf((std.cc*)((byte*)field + 28)), ewj((std.cc*)((byte*)field + 28)), true);
+            FieldCodeSetCharset(codec, BasicStringCStr((std.cc*)((byte*)field + 56)));
+            InitMimeCodeBase((CMimeCodeBase*)codec, BasicStringCStr((std.cc*)((byte*)field + 28)), BasicStringLength((std.cc*)((byte*)field + 28)), true);
             encoded = dzy((CMimeCodeBase*)codec, (byte*)pszData, nMaxSize - headerLength);
             if (codec != null)
                 FieldCodeDelete(codec, 1);
@@ -867,7 +867,7 @@ internal unsafe partial class Module1
     internal static bool MimeFieldFindParameter(CMimeField* field, sbyte* pszAttr, int* nPos, int* nSize)
     {
         // Scanning starts after the first ';', so the main value is never treated as a parameter.
-        sbyte* position = exf(ewd((std.cc*)((byte*)field + 28)), 59);
+        sbyte* position = exf(BasicStringData((std.cc*)((byte*)field + 28)), 59);
         sbyte* end, name;
         int attributeLength = (int)strlen(pszAttr);
         while (position != null)
@@ -899,7 +899,7 @@ internal unsafe partial class Module1
                 // into the parameter.
                 if (ehq((byte)name[attributeLength]) || name[attributeLength] == 61)
                 {
-                    *nPos = (int)(position - ewd((std.cc*)((byte*)field + 28)));
+                    *nPos = (int)(position - BasicStringData((std.cc*)((byte*)field + 28)));
                     *nSize = (int)(end - position);
                     return true;
                 }
@@ -929,7 +929,7 @@ internal unsafe partial class Module1
     {
         int* fields = (int*)body;
         if (fields[8] != 0)
-            ewf(strText, (sbyte*)fields[8], (uint)fields[9]);
+            BasicStringAssign(strText, (sbyte*)fields[8], (uint)fields[9]);
         uint length = (uint)fields[9];
         return length;
     }

@@ -95,9 +95,9 @@ internal partial class Module1
         return _mkgmtime64(_Tm);
     }
 
-    internal static unsafe sbyte* dxh(std.logic_error* c)
+    internal static unsafe sbyte* LogicErrorWhat(std.logic_error* c)
     {
-        return evf((std.cc*)((IntPtr)c + 12));
+        return BasicStringCStr((std.cc*)((IntPtr)c + 12));
     }
 
     [return: MarshalAs(UnmanagedType.U1)]

@@ -768,13 +768,13 @@ namespace ElmeNia
 
         internal unsafe static int StreamOutputCallback(void* pvArg, byte* pbData, uint cbData, int fFinal)
         {
-            if ((m_callbackFile != null) && evz(m_callbackFile))
+            if ((m_callbackFile != null) && IsOutputFileOpen(m_callbackFile))
             {
-                evw((std.cl*)m_callbackFile, (sbyte*)pbData, (int)cbData);
+                WriteFileStream((std.cl*)m_callbackFile, (sbyte*)pbData, (int)cbData);
                 if (fFinal != 0)
                 {
-                    evx((std.cl*)m_callbackFile);
-                    ewb(m_callbackFile);
+                    FlushFileStream((std.cl*)m_callbackFile);
+                    CloseOutputFile(m_callbackFile);
                 };
             };
             return (1);
@@ -795,7 +795,7 @@ namespace ElmeNia
             dmtLastError = 0;
             dmtDimatekLastError = 0;
 
-            if (!evk(InputStream))
+            if (!IsInputFileOpen(InputStream))
             {
                 dmtDimatekLastError = -1;
             }
@@ -807,7 +807,7 @@ namespace ElmeNia
                 if (pb != null)
                 {
                     bool fFailed = false;
-                    evg((std.cd*)InputStream, (sbyte*)pb, (int)cb);
+                    ReadFileStream((std.cd*)InputStream, (sbyte*)pb, (int)cb);
                     while (cbTotalBytes > 0)
                     {
                         if (CryptMsgUpdate(hMsg, pb, cb, (cbTotalBytes <= cb) ? 1 : 0) == 0)
@@ -837,7 +837,7 @@ namespace ElmeNia
                                 break;
                             };
                             // additinal checking to keep reading
-                            evg((std.cd*)InputStream, (sbyte*)pb, (int)cb);
+                            ReadFileStream((std.cd*)InputStream, (sbyte*)pb, (int)cb);
                         };
                     };
                     if (!fFailed)

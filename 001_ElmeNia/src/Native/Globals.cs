@@ -30,7 +30,7 @@ namespace ElmeNia
         internal static DateTime dhf;
 
         // std::string::npos, read through a pointer.
-        internal static readonly uint* dwm = NewNpos();
+        internal static readonly uint* BasicStringNpos = NewNpos();
 
         private static uint* NewNpos()
         {

@@ -35,7 +35,7 @@ namespace ElmeNia
             for (std.gl._Node* node = (std.gl._Node*)*(int*)GlNodeLeft(head); node != head; node = (std.gl._Node*)*(int*)GlNodeLeft(node))
             {
                 CMimeField* field = GetNodeField(node);
-                if (ewj((std.cc*)field) == strlen(name) && _strnicmp(GetFieldName(field), name, strlen(name)) == 0)
+                if (BasicStringLength((std.cc*)field) == strlen(name) && _strnicmp(GetFieldName(field), name, strlen(name)) == 0)
                     return field;
             }
             return null;

@@ -10,31 +10,31 @@ namespace ElmeNia
         private static readonly sbyte* s_empty = (sbyte*)Marshal.StringToHGlobalAnsi("");
 
         // std.cc (28 bytes): 4 heap buffer, 20 size, 24 capacity.
-        internal static sbyte* evf(std.cc* s)
+        internal static sbyte* BasicStringCStr(std.cc* s)
         {
             sbyte* p = *(sbyte**)((byte*)s + 4);
             if (p == null) return s_empty;
             return p;
         }
 
-        internal static sbyte* ewd(std.cc* s) { return evf(s); }
-        internal static uint ewj(std.cc* s) { return *(uint*)((byte*)s + 20); }
-        internal static sbyte* ewi(std.cc* s, uint index) { return evf(s) + index; }
+        internal static sbyte* BasicStringData(std.cc* s) { return BasicStringCStr(s); }
+        internal static uint BasicStringLength(std.cc* s) { return *(uint*)((byte*)s + 20); }
+        internal static sbyte* BasicStringAt(std.cc* s, uint index) { return BasicStringCStr(s) + index; }
 
-        internal static void ewf(std.cc* s, sbyte* text, uint count)
+        internal static void BasicStringAssign(std.cc* s, sbyte* text, uint count)
         {
             sbyte* p = (sbyte*)@new(count + 1);
             memcpy(p, text, count);
-            eve(s);
+            BasicStringFree(s);
             *(sbyte**)((byte*)s + 4) = p;
             *(uint*)((byte*)s + 20) = count;
             *(uint*)((byte*)s + 24) = count;
         }
 
-        internal static void ewc(std.cc* s, sbyte* text) { ewf(s, text, strlen(text)); }
-        internal static void ewc(std.cc* s, std.cc* other) { ewf(s, evf(other), ewj(other)); }
+        internal static void BasicStringAssign(std.cc* s, sbyte* text) { BasicStringAssign(s, text, strlen(text)); }
+        internal static void BasicStringAssign(std.cc* s, std.cc* other) { BasicStringAssign(s, BasicStringCStr(other), BasicStringLength(other)); }
 
-        internal static void eve(std.cc* s)
+        internal static void BasicStringFree(std.cc* s)
         {
             free(*(sbyte**)((byte*)s + 4));
             *(sbyte**)((byte*)s + 4) = null;
@@ -42,14 +42,14 @@ namespace ElmeNia
             *(uint*)((byte*)s + 24) = 0;
         }
 
-        internal static void ewg(std.cc* s) { eve(s); }
+        internal static void BasicStringDestruct(std.cc* s) { BasicStringFree(s); }
 
         // find(ch, offset): the index, or npos.
-        internal static uint ewo(std.cc* s, int ch, uint offset)
+        internal static uint BasicStringFind(std.cc* s, int ch, uint offset)
         {
-            for (uint i = offset; i < ewj(s); i++)
-                if (evf(s)[i] == (sbyte)ch) return i;
-            return *dwm;
+            for (uint i = offset; i < BasicStringLength(s); i++)
+                if (BasicStringCStr(s)[i] == (sbyte)ch) return i;
+            return *BasicStringNpos;
         }
 
         // File streams: the slot at 0 holds the number of an open file in this table.
@@ -61,26 +61,26 @@ namespace ElmeNia
             return slot != null && s_files.TryGetValue(*slot, out file) ? file : null;
         }
 
-        internal static bool evk(std.ce* s) { return StreamOf((int*)s) != null; }
-        internal static bool evz(std.cl* s) { return StreamOf((int*)s) != null; }
+        internal static bool IsInputFileOpen(std.ce* s) { return StreamOf((int*)s) != null; }
+        internal static bool IsOutputFileOpen(std.cl* s) { return StreamOf((int*)s) != null; }
 
-        internal static void evg(std.cd* s, sbyte* buffer, int count)
+        internal static void ReadFileStream(std.cd* s, sbyte* buffer, int count)
         {
             byte[] data = new byte[count];
             int read = StreamOf((int*)s).Read(data, 0, count);
             Marshal.Copy(data, 0, (System.IntPtr)buffer, read);
         }
 
-        internal static void evw(std.cl* s, sbyte* buffer, int count)
+        internal static void WriteFileStream(std.cl* s, sbyte* buffer, int count)
         {
             byte[] data = new byte[count];
             Marshal.Copy((System.IntPtr)buffer, data, 0, count);
             StreamOf((int*)s).Write(data, 0, count);
         }
 
-        internal static void evx(std.cl* s) { StreamOf((int*)s).Flush(); }
+        internal static void FlushFileStream(std.cl* s) { StreamOf((int*)s).Flush(); }
 
-        internal static void ewb(std.cl* s)
+        internal static void CloseOutputFile(std.cl* s)
         {
             StreamOf((int*)s).Dispose();
             s_files.Remove(*(int*)s);
