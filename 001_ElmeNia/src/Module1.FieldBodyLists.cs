@@ -37,7 +37,7 @@ internal partial class Module1
 
     internal static unsafe std.gl._Node* AllocateFieldNode(std.gu* self, uint _Count)
     {
-        std.gl._Node* node = (std.gl._Node*)ecj(_Count, 0U);
+        std.gl._Node* node = (std.gl._Node*)AllocateFieldNodeMemory(_Count, 0U);
         return node;
     }
 
@@ -83,7 +83,7 @@ internal partial class Module1
 
     internal static unsafe std.gm._Node* AllocateBodyNode(std.gw* self, uint _Count)
     {
-        std.gm._Node* node = (std.gm._Node*)ecn(_Count, 0U);
+        std.gm._Node* node = (std.gm._Node*)AllocateBodyNodeMemory(_Count, 0U);
         return node;
     }
 
@@ -109,7 +109,7 @@ internal partial class Module1
 
     internal static unsafe std._Aux_cont* AllocateAuxCont(std.gt* self, uint _Count)
     {
-        std._Aux_cont* cont = (std._Aux_cont*)ecw(_Count, 0U);
+        std._Aux_cont* cont = (std._Aux_cont*)AllocateAuxContMemory(_Count, 0U);
         return cont;
     }
 
@@ -675,7 +675,7 @@ internal partial class Module1
                 result = null;
             }
             else {
-                sbyte* buffer = (sbyte*)evo(size);
+                sbyte* buffer = (sbyte*)NewBuffer(size);
                 dzy(codec, (byte*)buffer, size);
                 delete((void*)codec);
                 *(int*)DecodedDataDim = (int)size;

@@ -743,7 +743,7 @@ internal unsafe partial class Module1
         MimeBodyFreeBuffer(body);
         int* fields = (int*)body;
         bool allocated;
-        byte* buffer = (byte*)evo(nBufSize);
+        byte* buffer = (byte*)NewBuffer(nBufSize);
         fields[8] = (int)buffer;
         if (fields[8] == 0)
             allocated = false;
@@ -757,7 +757,7 @@ internal unsafe partial class Module1
     internal static void MimeBodyFreeBuffer(CMimeBody* body)
     {
         int* fields = (int*)body;
-        evn((void*)fields[8]);
+        DeleteBuffer((void*)fields[8]);
         fields[8] = 0;
         fields[9] = 0;
     }
@@ -867,7 +867,7 @@ internal unsafe partial class Module1
     internal static bool MimeFieldFindParameter(CMimeField* field, sbyte* pszAttr, int* nPos, int* nSize)
     {
         // Scanning starts after the first ';', so the main value is never treated as a parameter.
-        sbyte* position = exf(BasicStringData((std.cc*)((byte*)field + 28)), 59);
+        sbyte* position = CrtStrchr(BasicStringData((std.cc*)((byte*)field + 28)), 59);
         sbyte* end, name;
         int attributeLength = (int)strlen(pszAttr);
         while (position != null)
@@ -875,7 +875,7 @@ internal unsafe partial class Module1
             while (ehq((byte)(*position)) || *position == 59)
                 position++;
             name = position;
-            position = exf(position, 61);
+            position = CrtStrchr(position, 61);
             if (position == null)
                 break;
             position++;
@@ -883,7 +883,7 @@ internal unsafe partial class Module1
             // A quoted value includes its quotes in the returned span. If the closing quote is
             // missing, the value is read as an unquoted token.
             if (*position == 34)
-                end = exf(position + 1, 34);
+                end = CrtStrchr(position + 1, 34);
             if (end == null)
             {
                 end = position;

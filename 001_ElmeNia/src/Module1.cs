@@ -7,7 +7,7 @@ internal partial class Module1
 {
     internal static unsafe sbyte* strchr(sbyte* _Str, int _Ch)
     {
-        return exf(_Str, _Ch);
+        return CrtStrchr(_Str, _Ch);
     }
 
     internal static uint dwo()

@@ -729,7 +729,7 @@ namespace ElmeNia
 
         internal unsafe static sbyte* strstr(sbyte* _Str, sbyte* _SubStr)
         {
-            return (exg(_Str, _SubStr));
+            return (CrtStrstr(_Str, _SubStr));
         }
 
         // #pragma mark dmtSetTimeOut
@@ -937,7 +937,7 @@ namespace ElmeNia
         internal unsafe static void InitMimeBodyPart(CMIMEBODYPART* c, sbyte* Boundary)
         {
             if (*(int*)c != 0)
-            { evn(*(int*)c); };
+            { DeleteBuffer(*(int*)c); };
             *(int*)c = 0;
             *(int*)((byte*)c + 4) = 0;
             StdStringAssign((CSTDSTRING*)((byte*)c + 8), Boundary);
@@ -951,7 +951,7 @@ namespace ElmeNia
         internal unsafe static sbyte* CopyMimeBodyPartBuffer(CMIMEBODYPART* c, uint* BufferDim)
         {
             *BufferDim = *(uint*)((byte*)c + 4);
-            sbyte* ret = (sbyte*)evo(*(uint*)BufferDim);
+            sbyte* ret = (sbyte*)NewBuffer(*(uint*)BufferDim);
             memcpy(ret, *(sbyte**)c, *(uint*)BufferDim);
             return ret;
         }
@@ -984,12 +984,12 @@ namespace ElmeNia
 
         internal unsafe static void DestroyGl(std.gl* c)
         {
-            eaz((std.gn*)c);
+            DestroyGn((std.gn*)c);
         }
 
         internal unsafe static void DestroyGm(std.gm* c)
         {
-            ebf((std.go*)c);
+            DestroyGo((std.go*)c);
         }
 
         internal unsafe static void DestroyTreeFz(std.fz* c)

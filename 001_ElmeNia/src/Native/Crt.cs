@@ -26,15 +26,15 @@ namespace ElmeNia
 
         internal static void delete(void* p) { free(p); }
 
-        internal static void* evo(uint size) { return @new(size); }
-        internal static void evn(void* p) { free(p); }
-        internal static void evn(int p) { free((void*)p); }
+        internal static void* NewBuffer(uint size) { return @new(size); }
+        internal static void DeleteBuffer(void* p) { free(p); }
+        internal static void DeleteBuffer(int p) { free((void*)p); }
         internal static void dmtFree(int pObj) { dmtFree((void*)pObj); }
 
         // std::allocator<T>::allocate for list nodes (92 and 12 bytes) and the 4-byte _Aux_cont.
-        internal static void* ecj(uint count, uint hint) { return @new(count * (uint)sizeof(std.gl._Node)); }
-        internal static void* ecn(uint count, uint hint) { return @new(count * (uint)sizeof(std.gm._Node)); }
-        internal static void* ecw(uint count, uint hint) { return @new(count * (uint)sizeof(std._Aux_cont)); }
+        internal static void* AllocateFieldNodeMemory(uint count, uint hint) { return @new(count * (uint)sizeof(std.gl._Node)); }
+        internal static void* AllocateBodyNodeMemory(uint count, uint hint) { return @new(count * (uint)sizeof(std.gm._Node)); }
+        internal static void* AllocateAuxContMemory(uint count, uint hint) { return @new(count * (uint)sizeof(std._Aux_cont)); }
 
         internal static void* memcpy(void* dest, void* src, uint count)
         {
@@ -79,7 +79,7 @@ namespace ElmeNia
             return 0;
         }
 
-        internal static sbyte* exf(sbyte* s, int ch)
+        internal static sbyte* CrtStrchr(sbyte* s, int ch)
         {
             for (; ; s++)
             {
@@ -88,7 +88,7 @@ namespace ElmeNia
             }
         }
 
-        internal static sbyte* exg(sbyte* s, sbyte* sub)
+        internal static sbyte* CrtStrstr(sbyte* s, sbyte* sub)
         {
             uint n = strlen(sub);
             for (; ; s++)

@@ -102,7 +102,7 @@ namespace ElmeNia
         // Destructs a body part: its buffer and its boundary string.
         internal static void eab(CMIMEBODYPART* part)
         {
-            evn(*(int*)part);
+            DeleteBuffer(*(int*)part);
             *(int*)part = 0;
             StdStringDestruct((CSTDSTRING*)((byte*)part + 8));
         }

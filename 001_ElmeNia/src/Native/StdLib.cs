@@ -87,8 +87,8 @@ namespace ElmeNia
         }
 
         // List bases: the container base holds nothing of its own.
-        internal static void eaz(std.gn* c) { DestroyContainerBaseAux((std._Container_base_aux*)c); }
-        internal static void ebf(std.go* c) { DestroyContainerBaseAux((std._Container_base_aux*)c); }
+        internal static void DestroyGn(std.gn* c) { DestroyContainerBaseAux((std._Container_base_aux*)c); }
+        internal static void DestroyGo(std.go* c) { DestroyContainerBaseAux((std._Container_base_aux*)c); }
 
         // ATL CComPtr: the interface pointer at 0, reference counted.
         private static void ReleasePtr(int* slot)
