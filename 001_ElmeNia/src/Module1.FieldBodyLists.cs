@@ -504,23 +504,23 @@ internal partial class Module1
 
     internal static unsafe void SetContentTypeHeader(CMimeHeader* self, sbyte* pszValue, sbyte* pszCharset)
     {
-        edu(self, edj(), pszValue, pszCharset);
+        MimeHeaderSetFieldValue(self, ContentTypeFieldName(), pszValue, pszCharset);
     }
 
     internal static unsafe void SetTransferEncodingHeader(CMimeHeader* self, sbyte* pszValue)
     {
         // A transfer-encoding header takes no charset, so null is passed.
-        edu(self, edk(), pszValue, (sbyte*)0L);
+        MimeHeaderSetFieldValue(self, TransferEncodingFieldName(), pszValue, (sbyte*)0L);
     }
 
     internal static unsafe void SetDispositionHeader(CMimeHeader* self, sbyte* pszValue, sbyte* pszCharset)
     {
-        edu(self, edm(), pszValue, pszCharset);
+        MimeHeaderSetFieldValue(self, DispositionFieldName(), pszValue, pszCharset);
     }
 
     internal static unsafe void SetDescriptionHeader(CMimeHeader* self, sbyte* pszValue, sbyte* pszCharset)
     {
-        edu(self, edl(), pszValue, pszCharset);
+        MimeHeaderSetFieldValue(self, DescriptionFieldName(), pszValue, pszCharset);
     }
 
     /// <summary>
@@ -543,8 +543,8 @@ internal partial class Module1
     [return: MarshalAs(UnmanagedType.U1)]
     internal static unsafe bool IsText(CMimeBody* self)
     {
-        // eiu returning 0 is what classes the body as text.
-        bool isText = eiu((CMimeHeader*)self) == 0U;
+        // MimeHeaderGetMediaType returning 0 is what classes the body as text.
+        bool isText = MimeHeaderGetMediaType((CMimeHeader*)self) == 0U;
         return isText;
     }
 
@@ -640,11 +640,11 @@ internal partial class Module1
     }
 
     /// <summary>
-    /// Bit 1 of flags decides whether the part is freed after eab runs.
+    /// Bit 1 of flags decides whether the part is freed after DestructBodyPart runs.
     /// </summary>
     internal static unsafe void* DeleteBodyPart(CMIMEBODYPART* part, uint flags)
     {
-        eab(part);
+        DestructBodyPart(part);
         if ((flags & 1U) != 0U) {
             delete((void*)part);
         }
@@ -661,13 +661,13 @@ internal partial class Module1
     {
         uint size;
         sbyte* result;
-        CMimeCodeBase* codec = emi(Encoding);
+        CMimeCodeBase* codec = CreateCodeObject(Encoding);
         if (codec == null) {
             result = null;
         }
         else {
             InitMimeCodeBase(codec, (sbyte*)Data, DataDim, false);
-            size = dzx(codec);
+            size = CodecGetOutputLength(codec);
             // When the decoded size is 0, the function returns null instead of allocating an empty
             // buffer.
             if (size == 0U) {
@@ -676,7 +676,7 @@ internal partial class Module1
             }
             else {
                 sbyte* buffer = (sbyte*)NewBuffer(size);
-                dzy(codec, (byte*)buffer, size);
+                CodecGetOutput(codec, (byte*)buffer, size);
                 delete((void*)codec);
                 *(int*)DecodedDataDim = (int)size;
                 result = buffer;
@@ -971,7 +971,7 @@ internal partial class Module1
 
     internal static unsafe void ConstructField(std.gf* self, CMimeField* _Ptr, CMimeField* _Val)
     {
-        efn(_Ptr, _Val);
+        CopyConstructField(_Ptr, _Val);
     }
 
     /// <summary>
@@ -1078,14 +1078,14 @@ internal partial class Module1
                 break;
             case enumTraceTarget.ttWindow:
                 *(int*)((nint)self + 276) = (int)target;
-                ege(self);
+                CreateTraceWindow(self);
                 break;
             case enumTraceTarget.ttFileAndWindow:
                 *(int*)((nint)self + 276) = (int)target;
                 if (pszFile != null) {
                     CopyTracePath((sbyte*)((nint)self + 12), pszFile);
                 }
-                ege(self);
+                CreateTraceWindow(self);
                 break;
         }
         *(bool*)((nint)self + 280) = true;

@@ -657,7 +657,7 @@ internal unsafe partial class Module1
             if (*(current + strlen(current) + 1) == 0)
                 break;
             current = current + strlen(current) + 1;
-            ehj(str);
+            StdStringAppendNewLine(str);
             count++;
         }
         return count;
@@ -706,10 +706,10 @@ internal unsafe partial class Module1
     internal static bool IsTokenChar(byte ch)
     {
         // Non-ASCII bytes always count as token characters. ASCII space, control characters and
-        // bytes rejected by ehr do not.
+        // bytes rejected by IsTSpecial do not.
         if (!IsNonAscii(ch))
         {
-            if (ch <= 32 || ehr(ch))
+            if (ch <= 32 || IsTSpecial(ch))
                 return false;
         }
         return true;
@@ -727,12 +727,12 @@ internal unsafe partial class Module1
     }
     internal static sbyte* MimeHeaderGetFirstParameter(CMimeHeader* header)
     {
-        sbyte* value = ehz(header, edj());
+        sbyte* value = MimeHeaderGetFieldValue(header, ContentTypeFieldName());
         return value;
     }
     internal static sbyte* MimeHeaderGetSecondParameter(CMimeHeader* header)
     {
-        sbyte* value = ehz(header, edk());
+        sbyte* value = MimeHeaderGetFieldValue(header, TransferEncodingFieldName());
         return value;
     }
     [return: MarshalAs(UnmanagedType.U1)]
@@ -796,12 +796,12 @@ internal unsafe partial class Module1
     internal static void MimeFieldGetMainValue(CMimeField* field, std.cc* strValue)
     {
         std.cc* value = (std.cc*)((byte*)field + 28);
-        // Takes the value up to the first ';', dropping trailing characters accepted by ehq.
+        // Takes the value up to the first ';', dropping trailing characters accepted by IsLinearWhiteSpace.
         // Without a ';' the whole value is copied.
         uint position = BasicStringFind(value, 59, 0);
         if ((int)position != *(int*)BasicStringNpos)
         {
-            while (position > 0 && ehq((byte)(*BasicStringAt(value, position - 1))))
+            while (position > 0 && IsLinearWhiteSpace((byte)(*BasicStringAt(value, position - 1))))
                 position--;
             BasicStringAssign(strValue, BasicStringCStr(value), position);
         }
@@ -814,10 +814,10 @@ internal unsafe partial class Module1
         // The extra 4 covers ": " after the name and CRLF after the value, matching what
         // MimeFieldStore writes.
         uint length = BasicStringLength((std.cc*)field) + 4;
-        codec = emk(GetFieldName(field));
+        codec = CreateFieldCodeObject(GetFieldName(field));
         FieldCodeSetCharset(codec, BasicStringCStr((std.cc*)((byte*)field + 56)));
         InitMimeCodeBase((CMimeCodeBase*)codec, BasicStringCStr((std.cc*)((byte*)field + 28)), BasicStringLength((std.cc*)((byte*)field + 28)), true);
-        length += dzx((CMimeCodeBase*)codec);
+        length += CodecGetOutputLength((CMimeCodeBase*)codec);
         if (codec != null)
             FieldCodeDelete(codec, 1);
         return length;
@@ -848,10 +848,10 @@ internal unsafe partial class Module1
             pszData++;
             *pszData = 32;
             pszData++;
-            codec = emk(GetFieldName(field));
+            codec = CreateFieldCodeObject(GetFieldName(field));
             FieldCodeSetCharset(codec, BasicStringCStr((std.cc*)((byte*)field + 56)));
             InitMimeCodeBase((CMimeCodeBase*)codec, BasicStringCStr((std.cc*)((byte*)field + 28)), BasicStringLength((std.cc*)((byte*)field + 28)), true);
-            encoded = dzy((CMimeCodeBase*)codec, (byte*)pszData, nMaxSize - headerLength);
+            encoded = CodecGetOutput((CMimeCodeBase*)codec, (byte*)pszData, nMaxSize - headerLength);
             if (codec != null)
                 FieldCodeDelete(codec, 1);
             pszData = pszData + (int)encoded;
@@ -872,7 +872,7 @@ internal unsafe partial class Module1
         int attributeLength = (int)strlen(pszAttr);
         while (position != null)
         {
-            while (ehq((byte)(*position)) || *position == 59)
+            while (IsLinearWhiteSpace((byte)(*position)) || *position == 59)
                 position++;
             name = position;
             position = CrtStrchr(position, 61);
@@ -894,10 +894,10 @@ internal unsafe partial class Module1
                 end++;
             if (_memicmp(pszAttr, name, (uint)attributeLength) == 0)
             {
-                // The attribute must be followed by a character accepted by ehq or by '='. This
+                // The attribute must be followed by a character accepted by IsLinearWhiteSpace or by '='. This
                 // keeps "name" from matching "filename". nPos is an offset into the raw value, not
                 // into the parameter.
-                if (ehq((byte)name[attributeLength]) || name[attributeLength] == 61)
+                if (IsLinearWhiteSpace((byte)name[attributeLength]) || name[attributeLength] == 61)
                 {
                     *nPos = (int)(position - BasicStringData((std.cc*)((byte*)field + 28)));
                     *nSize = (int)(end - position);

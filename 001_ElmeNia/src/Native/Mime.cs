@@ -13,19 +13,19 @@ namespace ElmeNia
         private static readonly sbyte* s_Disposition = (sbyte*)Marshal.StringToHGlobalAnsi("Content-Disposition");
         private static readonly sbyte* s_NewLine = (sbyte*)Marshal.StringToHGlobalAnsi("\r\n");
 
-        internal static sbyte* edj() { return s_ContentType; }
-        internal static sbyte* edk() { return s_TransferEncoding; }
-        internal static sbyte* edl() { return s_Description; }
-        internal static sbyte* edm() { return s_Disposition; }
+        internal static sbyte* ContentTypeFieldName() { return s_ContentType; }
+        internal static sbyte* TransferEncodingFieldName() { return s_TransferEncoding; }
+        internal static sbyte* DescriptionFieldName() { return s_Description; }
+        internal static sbyte* DispositionFieldName() { return s_Disposition; }
 
         // Puts a line break between the strings of a multi-string.
-        internal static void ehj(CSTDSTRING* str) { StdStringAppend(str, s_NewLine); }
+        internal static void StdStringAppendNewLine(CSTDSTRING* str) { StdStringAppend(str, s_NewLine); }
 
         // Linear white space.
-        internal static bool ehq(byte ch) { return ch == 32 || ch == 9 || ch == 13 || ch == 10; }
+        internal static bool IsLinearWhiteSpace(byte ch) { return ch == 32 || ch == 9 || ch == 13 || ch == 10; }
 
         // The MIME tspecials.
-        internal static bool ehr(byte ch) { return ch != 0 && "()<>@,;:\\\"/[]?=".IndexOf((char)ch) >= 0; }
+        internal static bool IsTSpecial(byte ch) { return ch != 0 && "()<>@,;:\\\"/[]?=".IndexOf((char)ch) >= 0; }
 
         // The field of that name in the header's list, or null.
         private static CMimeField* FindField(CMimeHeader* header, sbyte* name)
@@ -42,14 +42,14 @@ namespace ElmeNia
         }
 
         // GetFieldValue: the value of the named field, or null.
-        internal static sbyte* ehz(CMimeHeader* header, sbyte* name)
+        internal static sbyte* MimeHeaderGetFieldValue(CMimeHeader* header, sbyte* name)
         {
             CMimeField* field = FindField(header, name);
             return field == null ? null : MimeFieldGetRawValue(field);
         }
 
         // SetFieldValue: sets the named field, appending it to the list when absent.
-        internal static void edu(CMimeHeader* header, sbyte* name, sbyte* value, sbyte* charset)
+        internal static void MimeHeaderSetFieldValue(CMimeHeader* header, sbyte* name, sbyte* value, sbyte* charset)
         {
             CMimeField* field = FindField(header, name);
             if (field == null)
@@ -82,9 +82,9 @@ namespace ElmeNia
 
         // GetMediaType: 0 text (also when no Content-Type is set), then image, audio, video,
         // application, multipart, message; 7 for any other.
-        internal static uint eiu(CMimeHeader* header)
+        internal static uint MimeHeaderGetMediaType(CMimeHeader* header)
         {
-            sbyte* type = ehz(header, edj());
+            sbyte* type = MimeHeaderGetFieldValue(header, ContentTypeFieldName());
             if (type == null) return 0;
             string value = new string(type).TrimStart();
             for (int i = 0; i < s_mediaTypes.Length; i++)
@@ -93,14 +93,14 @@ namespace ElmeNia
         }
 
         // Copy-constructs a field in place.
-        internal static void efn(CMimeField* dest, CMimeField* src)
+        internal static void CopyConstructField(CMimeField* dest, CMimeField* src)
         {
             memset(dest, 0, (uint)sizeof(CMimeField));
             CopyField(dest, src);
         }
 
         // Destructs a body part: its buffer and its boundary string.
-        internal static void eab(CMIMEBODYPART* part)
+        internal static void DestructBodyPart(CMIMEBODYPART* part)
         {
             DeleteBuffer(*(int*)part);
             *(int*)part = 0;
@@ -111,7 +111,7 @@ namespace ElmeNia
         private const int CodePlain = 0, CodeBase64 = 1, CodeField = 2;
 
         // CreateCodeObject for a Content-Transfer-Encoding; null for one it does not know.
-        internal static CMimeCodeBase* emi(sbyte* encoding)
+        internal static CMimeCodeBase* CreateCodeObject(sbyte* encoding)
         {
             string name = encoding == null ? "" : new string(encoding).Trim().ToLowerInvariant();
             if (name == "base64")
@@ -127,7 +127,7 @@ namespace ElmeNia
         }
 
         // CreateFieldCodeObject: one codec serves every field name.
-        internal static CFieldCodeBase* emk(sbyte* fieldName)
+        internal static CFieldCodeBase* CreateFieldCodeObject(sbyte* fieldName)
         {
             CFieldCodeBase* codec = (CFieldCodeBase*)@new((uint)sizeof(CFieldCodeBase));
             *(int*)codec = CodeField;
@@ -162,10 +162,10 @@ namespace ElmeNia
         }
 
         // GetOutputLength.
-        internal static uint dzx(CMimeCodeBase* codec) { return (uint)CodecOutput(codec).Length; }
+        internal static uint CodecGetOutputLength(CMimeCodeBase* codec) { return (uint)CodecOutput(codec).Length; }
 
         // GetOutput: copies at most nMaxSize bytes and returns how many.
-        internal static uint dzy(CMimeCodeBase* codec, byte* output, uint nMaxSize)
+        internal static uint CodecGetOutput(CMimeCodeBase* codec, byte* output, uint nMaxSize)
         {
             byte[] data = CodecOutput(codec);
             int count = (int)Math.Min((uint)data.Length, nMaxSize);
@@ -174,6 +174,6 @@ namespace ElmeNia
         }
 
         // The trace window is a Windows window: not opened here, the trace keeps to its file.
-        internal static void ege(CTraceMaker* self) { }
+        internal static void CreateTraceWindow(CTraceMaker* self) { }
     }
 }
