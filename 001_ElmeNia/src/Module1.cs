@@ -66,7 +66,7 @@ internal partial class Module1
     {
     }
 
-    internal static int dxa(int nSrcLen, uint dwFlags)
+    internal static int Base64EncodeGetRequiredLength(int nSrcLen, uint dwFlags)
     {
         long num0 = (long)nSrcLen * 4L;
         int num2 = num0 <= (long)int.MaxValue ? 1 : 0;
@@ -328,7 +328,7 @@ internal partial class Module1
         return (IStream**)c;
     }
 
-    internal static unsafe int dxv(std.ck* c)
+    internal static unsafe int StreamPositionOffset(std.ck* c)
     {
         return *(int*)c + (int)*(long*)((IntPtr)c + 8);
     }
@@ -359,12 +359,12 @@ internal partial class Module1
         return lpa;
     }
 
-    internal static int dxz(int nSrcLen)
+    internal static int Base64DecodeGetRequiredLength(int nSrcLen)
     {
         return nSrcLen;
     }
 
-    internal static int dya(uint ch)
+    internal static int DecodeBase64Char(uint ch)
     {
         checked
         {
@@ -392,7 +392,7 @@ internal partial class Module1
         return -1;
     }
 
-    internal static unsafe int dyb(sbyte* szSrc, int nSrcLen, byte* pbDest, int* pnDestLen)
+    internal static unsafe int Base64Decode(sbyte* szSrc, int nSrcLen, byte* pbDest, int* pnDestLen)
     {
         if (szSrc == null || pnDestLen == null)
             return 0;
@@ -408,7 +408,7 @@ internal partial class Module1
             {
                 sbyte src = *szSrc;
                 ++szSrc;
-                int num6 = dya((uint)src);
+                int num6 = DecodeBase64Char((uint)src);
                 if (num6 == -1)
                 {
                     --num5;
@@ -444,12 +444,12 @@ internal partial class Module1
         return _mkgmtime64(_Tm);
     }
 
-    internal static unsafe int dyd(a.ek* _Dest, sbyte* _Source)
+    internal static unsafe int AppendToFixedBuffer(a.ek* _Dest, sbyte* _Source)
     {
         return (int) strcat_s((sbyte*) _Dest, 1000UL, _Source);
     }
 
-    internal static unsafe void dyf(DMTOBJ* c)
+    internal static unsafe void InitDmtObj(DMTOBJ* c)
     {
         *(int*) c = 1;
         *(int*) ((IntPtr)c + 4) = 0;
@@ -488,7 +488,7 @@ internal partial class Module1
         uint num3 = 0;
     }
 
-    internal static unsafe void dyg(DMTOBJ* c)
+    internal static unsafe void FreeDmtObj(DMTOBJ* c)
     {
         *(int*) c = 0;
         if (*(int*) ((IntPtr)c + 2216) != 0)
@@ -511,7 +511,7 @@ internal partial class Module1
         }
     }
 
-    internal static unsafe void dyh(DMTOBJ* c)
+    internal static unsafe void FreeDmtObjBuffers(DMTOBJ* c)
     {
         *(int*) c = 0;
         if (*(int*) ((IntPtr)c + 2216) != 0)

@@ -202,22 +202,22 @@ namespace ElmeNia
         internal unsafe static void InitSignedInfo(DIMATEK_SIGNED_INFO* c)
         {
             *(int*)((byte*)c + 0) = (int)dmtAlloc(48);
-            dyt((DIMATEK_CERTIFICATE_INFO*)*(int*)((byte*)c + 0));
+            InitCertificateInfo((DIMATEK_CERTIFICATE_INFO*)*(int*)((byte*)c + 0));
             *(int*)((byte*)c + 4) = (int)dmtAlloc(32);
-            dyv((DIMATEK_TIMESTAMP*)*(int*)((byte*)c + 4));
+            InitTimestamp((DIMATEK_TIMESTAMP*)*(int*)((byte*)c + 4));
         }
 
         internal unsafe static void FreeSignedInfo(DIMATEK_SIGNED_INFO* c)
         {
             if (*(int*)((byte*)c + 0) != 0)
             {
-                dyu((DIMATEK_CERTIFICATE_INFO*)*(int*)((byte*)c + 0));
+                FreeCertificateInfo((DIMATEK_CERTIFICATE_INFO*)*(int*)((byte*)c + 0));
                 dmtFree((void*)*(int*)((byte*)c + 0));
                 *(int*)((byte*)c + 0) = 0;
             };
             if (*(int*)((byte*)c + 4) != 0)
             {
-                dyw((DIMATEK_TIMESTAMP*)*(int*)((byte*)c + 4));
+                FreeTimestamp((DIMATEK_TIMESTAMP*)*(int*)((byte*)c + 4));
                 dmtFree((void*)*(int*)((byte*)c + 4));
                 *(int*)((byte*)c + 4) = 0;
             };
@@ -623,12 +623,12 @@ namespace ElmeNia
         {
             if (gpDimatekCertificateInfo != null)
             {
-                dyu(gpDimatekCertificateInfo);
+                FreeCertificateInfo(gpDimatekCertificateInfo);
                 dmtFree((void*)gpDimatekCertificateInfo);
                 gpDimatekCertificateInfo = null;
             };
             gpDimatekCertificateInfo = (DIMATEK_CERTIFICATE_INFO*)dmtAlloc(48);
-            dyt(gpDimatekCertificateInfo);
+            InitCertificateInfo(gpDimatekCertificateInfo);
             return 0;
         }
 
@@ -636,12 +636,12 @@ namespace ElmeNia
         {
             if (gpDimatekTimestamp != null)
             {
-                dyw(gpDimatekTimestamp);
+                FreeTimestamp(gpDimatekTimestamp);
                 dmtFree((void*)gpDimatekTimestamp);
                 gpDimatekTimestamp = null;
             };
             gpDimatekTimestamp = (DIMATEK_TIMESTAMP*)dmtAlloc(32);
-            dyv(gpDimatekTimestamp);
+            InitTimestamp(gpDimatekTimestamp);
             return 0;
         }
 

@@ -89,9 +89,9 @@ namespace ElmeNia
 
         // DIMATEK_CERTIFICATE_INFO and DIMATEK_TIMESTAMP: nothing in the library fills them, so
         // initialising and freeing both clear them.
-        internal static void dyt(DIMATEK_CERTIFICATE_INFO* c) { memset(c, 0, (uint)sizeof(DIMATEK_CERTIFICATE_INFO)); }
-        internal static void dyu(DIMATEK_CERTIFICATE_INFO* c) { memset(c, 0, (uint)sizeof(DIMATEK_CERTIFICATE_INFO)); }
-        internal static void dyv(DIMATEK_TIMESTAMP* c) { memset(c, 0, (uint)sizeof(DIMATEK_TIMESTAMP)); }
-        internal static void dyw(DIMATEK_TIMESTAMP* c) { memset(c, 0, (uint)sizeof(DIMATEK_TIMESTAMP)); }
+        internal static void InitCertificateInfo(DIMATEK_CERTIFICATE_INFO* c) { memset(c, 0, (uint)sizeof(DIMATEK_CERTIFICATE_INFO)); }
+        internal static void FreeCertificateInfo(DIMATEK_CERTIFICATE_INFO* c) { memset(c, 0, (uint)sizeof(DIMATEK_CERTIFICATE_INFO)); }
+        internal static void InitTimestamp(DIMATEK_TIMESTAMP* c) { memset(c, 0, (uint)sizeof(DIMATEK_TIMESTAMP)); }
+        internal static void FreeTimestamp(DIMATEK_TIMESTAMP* c) { memset(c, 0, (uint)sizeof(DIMATEK_TIMESTAMP)); }
     }
 }

@@ -146,10 +146,10 @@ namespace ElmeNia
                     if (encoding)
                         return Encoding.ASCII.GetBytes(Convert.ToBase64String(input,
                             *(bool*)((byte*)codec + 16) ? Base64FormattingOptions.InsertLineBreaks : Base64FormattingOptions.None));
-                    int size = dxz(input.Length);
+                    int size = Base64DecodeGetRequiredLength(input.Length);
                     byte[] decoded = new byte[size];
                     fixed (byte* src = input, dest = decoded)
-                        dyb((sbyte*)src, input.Length, dest, &size);
+                        Base64Decode((sbyte*)src, input.Length, dest, &size);
                     Array.Resize(ref decoded, size);
                     return decoded;
                 case CodeField:
