@@ -355,14 +355,12 @@ internal partial class Module1
             FreeLibrary((HINSTANCE__*)*(int*)((nint)objData + 12));
             *(int*)((nint)objData + 12) = 0;
         }
-        int c = 0;
-        return c;
+        return 0;
     }
 
     internal static unsafe int CompareString(uint Locale, uint dwCmpFlags, sbyte* lpString1, int cchCount1, sbyte* lpString2, int cchCount2)
     {
-        int c = CompareStringA(Locale, dwCmpFlags, lpString1, cchCount1, lpString2, cchCount2);
-        return c;
+        return CompareStringA(Locale, dwCmpFlags, lpString1, cchCount1, lpString2, cchCount2);
     }
 
     /// <summary>
@@ -993,14 +991,12 @@ internal partial class Module1
 
     internal static unsafe int DeleteFile(sbyte* lpFileName)
     {
-        int c = DeleteFileA(lpFileName);
-        return c;
+        return DeleteFileA(lpFileName);
     }
 
     internal static unsafe int SendMessage(HWND__* hWnd, uint Msg, uint wParam, int lParam)
     {
-        int c = SendMessageA(hWnd, Msg, wParam, lParam);
-        return c;
+        return SendMessageA(hWnd, Msg, wParam, lParam);
     }
 
     internal static unsafe tm* LocalTime(long* _Time)
@@ -1102,14 +1098,12 @@ internal partial class Module1
 
     internal static unsafe uint FormatMessage(uint dwFlags, void* lpSource, uint dwMessageId, uint dwLanguageId, sbyte* lpBuffer, uint nSize, sbyte** Arguments)
     {
-        uint c = FormatMessageA(dwFlags, lpSource, dwMessageId, dwLanguageId, lpBuffer, nSize, Arguments);
-        return c;
+        return FormatMessageA(dwFlags, lpSource, dwMessageId, dwLanguageId, lpBuffer, nSize, Arguments);
     }
 
     internal static unsafe int GetClassName(HWND__* hWnd, sbyte* lpClassName, int nMaxCount)
     {
-        int c = GetClassNameA(hWnd, lpClassName, nMaxCount);
-        return c;
+        return GetClassNameA(hWnd, lpClassName, nMaxCount);
     }
 
     /// <summary>

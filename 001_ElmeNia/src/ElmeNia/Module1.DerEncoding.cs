@@ -770,10 +770,10 @@ namespace ElmeNia
         {
             if ((m_callbackFile != null) && IsOutputFileOpen(m_callbackFile))
             {
-                WriteFileStream((std.cl*)m_callbackFile, (sbyte*)pbData, (int)cbData);
+                WriteFileStream(m_callbackFile, (sbyte*)pbData, (int)cbData);
                 if (fFinal != 0)
                 {
-                    FlushFileStream((std.cl*)m_callbackFile);
+                    FlushFileStream(m_callbackFile);
                     CloseOutputFile(m_callbackFile);
                 };
             };
@@ -951,8 +951,8 @@ namespace ElmeNia
         internal unsafe static sbyte* CopyMimeBodyPartBuffer(CMIMEBODYPART* c, uint* BufferDim)
         {
             *BufferDim = *(uint*)((byte*)c + 4);
-            sbyte* ret = (sbyte*)NewBuffer(*(uint*)BufferDim);
-            memcpy(ret, *(sbyte**)c, *(uint*)BufferDim);
+            sbyte* ret = (sbyte*)NewBuffer(*BufferDim);
+            memcpy(ret, *(sbyte**)c, *BufferDim);
             return ret;
         }
 
