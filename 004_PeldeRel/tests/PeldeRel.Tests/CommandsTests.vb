@@ -41,6 +41,7 @@ Public Class CommandsTests
     Private Shared WithEvents Chiudi As New Timer With {.Interval = 300}
     ''' <summary>What to do in a dialog the window opens, by the dialog's class, once.</summary>
     Private Shared ReadOnly Azioni As New Dictionary(Of String, Action(Of Form))
+    Private Shared ReadOnly Visti As New HashSet(Of Form)
     ''' <summary>Message boxes are answered Yes (OK) instead of closed.</summary>
     Private Shared RispondiSi As Boolean
     Private Shared ReadOnly Dati As String = Path.Combine(Path.GetTempPath(), "PeldeRelComandi" & Process.GetCurrentProcess().Id)
@@ -97,6 +98,9 @@ Public Class CommandsTests
             If RispondiSi Then Finestra.DialogResult = DialogResult.Yes Else Finestra.Close()
         Next
         For Each Finestra As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Azioni.ContainsKey(x.GetType().Name)).ToList()
+            ' From the tick after the one that first sees it: under Mono a tick can come while
+            ' ShowDialog still maps the window, before its loop runs, and a Close then is lost.
+            If Visti.Add(Finestra) Then Continue For
             Dim Nome As String = Finestra.GetType().Name
             Dim Azione As Action(Of Form) = Azioni(Nome)
             Azioni.Remove(Nome)
