@@ -130,7 +130,9 @@ Public Class SigningTests
                 AddHandler Orologio.Tick, Sub()
                                               For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
                                                   Dim Pin As FrmPinSmartCard = TryCast(f, FrmPinSmartCard)
-                                                  If Pin Is Nothing OrElse Not Pin.Visible OrElse Pin.Tag IsNot Nothing Then Continue For
+                                                  If Pin Is Nothing OrElse Not Pin.Visible OrElse "risposto".Equals(Pin.Tag) Then Continue For
+                                                  ' From the tick after the one that first sees it, as CommandsTests does (a Close while Mono still maps the window is lost).
+                                                  If Pin.Tag Is Nothing Then Pin.Tag = "visto" : Continue For
                                                   Pin.Tag = "risposto"
                                                   Richieste.Add(Pin.ErroreCredenziali)
                                                   Pin.TxtUserFR.Text = "FRMUTENTE01"
