@@ -145,7 +145,8 @@ Errore:
 
         Dim Indice As Integer
 
-        Dim ElencoFile(99, 2) As String
+        Dim ElencoFile(LstAggiornamenti.Items.Count - 1, 2) As String
+        Dim RigaLista(LstAggiornamenti.Items.Count - 1) As Integer
 
         Dim MioUrl As String
 
@@ -175,7 +176,7 @@ Errore:
             End If
         Next Indice
 
-        For Indice = 0 To 99
+        For Indice = 0 To ElencoFile.GetUpperBound(0)
             ElencoFile(Indice, 0) = ""
             ElencoFile(Indice, 1) = ""
             ElencoFile(Indice, 2) = ""
@@ -188,6 +189,7 @@ Errore:
 
 
                 LstAggiornamenti.Items(Indice).Selected = True
+                RigaLista(Rec) = Indice
                 ElencoFile(Rec, 0) = LstAggiornamenti.Items(Indice).Text
                 ElencoFile(Rec, 1) = My.Settings.IndirizzoUpdate & UpdateDirettoProcedura & "/" & LstAggiornamenti.Items(Indice).Text
                 ElencoFile(Rec, 1) = ElencoFile(Rec, 1).Replace("\", "/")
@@ -203,10 +205,10 @@ Errore:
 
         For Indice = 0 To Rec - 1
             PrgBar1.Value = Indice
-            If Indice > 0 Then LstAggiornamenti.Items(Indice - 1).Selected = False
+            If Indice > 0 Then LstAggiornamenti.Items(RigaLista(Indice - 1)).Selected = False
 
-            LstAggiornamenti.Items(Indice).Selected = True
-            LstAggiornamenti.Items(Indice).EnsureVisible()
+            LstAggiornamenti.Items(RigaLista(Indice)).Selected = True
+            LstAggiornamenti.Items(RigaLista(Indice)).EnsureVisible()
 
             MioUrl = ElencoFile(Indice, 1)
             MieInfoFile = ElencoFile(Indice, 0)
@@ -236,10 +238,10 @@ Errore:
         PrgBar1.Value = PrgBar1.Minimum
         For Indice = 0 To Rec - 1
             PrgBar1.Value = Indice
-            If Indice > 0 Then LstAggiornamenti.Items(Indice - 1).Selected = False
+            If Indice > 0 Then LstAggiornamenti.Items(RigaLista(Indice - 1)).Selected = False
 
-            LstAggiornamenti.Items(Indice).Selected = True
-            LstAggiornamenti.Items(Indice).EnsureVisible()
+            LstAggiornamenti.Items(RigaLista(Indice)).Selected = True
+            LstAggiornamenti.Items(RigaLista(Indice)).EnsureVisible()
 
             MieInfoFile = ElencoFile(Indice, 0)
             PnlDettagli.Text = "Dettagli Aggiornamento Talvazo: " & MieInfoFile
@@ -428,7 +430,7 @@ Errore:
                                     End Select
                                     SiTrovato = False
                                     For Each NodoScrittoFiglio2 In NodoScrittoFiglio.ChildNodes
-                                        If UCase(Trim(Nodo_App_Settings.ChildNodes(i).Attributes("key").InnerText)) = UCase(Trim(NodoScrittoFiglio2.Attributes("key").InnerText)) Then
+                                        If NodoScrittoFiglio2.NodeType = XmlNodeType.Element AndAlso UCase(Trim(Nodo_App_Settings.ChildNodes(i).Attributes("key").InnerText)) = UCase(Trim(NodoScrittoFiglio2.Attributes("key").InnerText)) Then
                                             SiTrovato = True
                                             NodoScrittoFiglio2.Attributes("value").InnerText = Valore
                                             Exit For
