@@ -144,7 +144,8 @@ errori:
             If Not Directory.Exists(PercorsoSiClient) Then
                 Do
                     Risposta = InputBox("INSERIRE IL PERCORSO DELLA CARTELLA SICLIENT:", ProcPerMsg, PercorsoSiClient)
-                Loop Until InStr(Risposta, "\SICLIENT") <> 0
+                Loop Until InStr(UCase(Risposta), "\SICLIENT") <> 0 Or Risposta = ""
+                If Risposta = "" Then Exit Sub
                 PercorsoSiClient = Risposta
                 CreazioneSiclient()
             End If
