@@ -100,6 +100,10 @@ Public Class frmMain
             Loop
             fsin.Close()
 
+            If File.Exists(PercorsoSiclient & "\DorviRioResult.ini") Then
+                Kill(PercorsoSiclient & "\DorviRioResult.ini")
+            End If
+
         End If
 
 
