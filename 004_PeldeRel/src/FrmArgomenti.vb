@@ -154,7 +154,8 @@ Public Class FrmArgomenti
                         Else
                             ' From the second rename on, the previous number is swapped for the
                             ' next one.
-                            PathDocumento = Replace(PathDocumento, "(" & Indice - 1 & ")", "(" & Indice & ")")
+                            Dim IntPos As Integer = InStrRev(PathDocumento, "(" & Indice - 1 & ")")
+                            PathDocumento = Mid(PathDocumento, 1, IntPos - 1) & "(" & Indice & ")" & Mid(PathDocumento, IntPos + Len("(" & Indice - 1 & ")"))
                         End If
                     Else
                         MsgBox("ATTENZIONE: Impossibile scaricare il file '" & NomeFileDaPercorso(PathDocumento, False) & "'" & vbCr & vbCr & "Questo file risulta già aperto su questo PC" & "; chiudere tutte le istanze di word e riprovare ad aprire il file dalla procedura Web!", vbQuestion + vbCritical + vbMsgBoxSetForeground, ProcPerMsg)
@@ -165,10 +166,10 @@ Public Class FrmArgomenti
             ' Salva il nuovo file
             Try
                 FunzioneTrace = "Salvataggio File '" & PathDocumento & "'"
-                Dim stream As FileStream = New FileStream(PathDocumento, FileMode.Create, FileAccess.ReadWrite)
-                ' The bytes are written as returned by the service. Nothing here decrypts them.
-                stream.Write(DocumentoCrypt, 0, DocumentoCrypt.Length)
-                stream.Close()
+                Using stream As FileStream = New FileStream(PathDocumento, FileMode.Create, FileAccess.ReadWrite)
+                    ' The bytes are written as returned by the service. Nothing here decrypts them.
+                    stream.Write(DocumentoCrypt, 0, DocumentoCrypt.Length)
+                End Using
             Catch ex As Exception
                 Cursor.Current = System.Windows.Forms.Cursors.Default
                 ScriviLogErrori(ex.Message, Err.Number, FunzioneTrace)
