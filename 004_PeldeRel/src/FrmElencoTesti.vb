@@ -185,18 +185,19 @@ Public Class FrmElencoTesti
                         If c <= 0 Then c = Len(PathTmp) + 1
                         PathTmp = Mid(PathTmp, 1, c - 1) & "(" & indice & ")" & Mid(PathTmp, c)
                     Else
-                        ' Replace swaps every occurrence of the previous suffix in the whole path,
-                        ' not just the last one.
-                        PathTmp = Replace(PathTmp, "(" & indice - 1 & ")", "(" & indice & ")", , -1)
+                        ' Only the last occurrence of the previous suffix, the one in the file name,
+                        ' is swapped.
+                        c = InStrRev(PathTmp, "(" & indice - 1 & ")")
+                        PathTmp = Mid(PathTmp, 1, c - 1) & "(" & indice & ")" & Mid(PathTmp, c + Len("(" & indice - 1 & ")"))
                     End If
                 End Try
             Loop
 
             Try
                 StrWhere = "Salvataggio File '" & PathTmp & "'"
-                Dim FsDb As New FileStream(PathTmp, FileMode.Create, FileAccess.ReadWrite)
-                FsDb.Write(Risultato, 0, Risultato.Length)
-                FsDb.Close()
+                Using FsDb As New FileStream(PathTmp, FileMode.Create, FileAccess.ReadWrite)
+                    FsDb.Write(Risultato, 0, Risultato.Length)
+                End Using
             Catch EX As Exception
                 Cursor.Current = Cursors.Default
                 ScriviLogErrori(EX.Message, Err.Number, StrWhere)
