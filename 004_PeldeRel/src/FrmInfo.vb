@@ -322,10 +322,11 @@ Public Class FrmInfo
                 Do While n > 0
                     ' Decoded as ASCII, so any non-ASCII byte becomes '?' before decryption.
                     StringaArrivo += System.Text.Encoding.ASCII.GetString(Buffer, 0, n)
-                    ' More data is read only when a full 1025-byte block arrived. For example, a
-                    ' 1300-byte request reads 1025 and then 275; any shorter read is taken as the
-                    ' end of the request.
-                    If n < Buffer.Length Then Exit Do
+                    ' A "GET " request is read until the blank line that ends its headers, so one
+                    ' split over several segments is read in several passes. Any other request
+                    ' ends at the first read shorter than the 1025-byte block.
+                    If InStr(StringaArrivo, vbCrLf & vbCrLf) > 0 Then Exit Do
+                    If n < Buffer.Length AndAlso UCase(Mid(StringaArrivo, 1, 4)) <> "GET " Then Exit Do
                     Try
                         n = NS.Read(Buffer, 0, Buffer.Length)
                     Catch Err1 As Exception
@@ -436,8 +437,9 @@ Public Class FrmInfo
                             FormTestiBase.Show()
                         Else
                             MsgBox("Attenzione!" & vbCrLf & vbCrLf & "E' già stata aperta una sessione di firma, prima di firmare altri documenti occorre chiudere la sessione precedente!", MsgBoxStyle.Exclamation, "Gestione Testi Talvazo")
-                            FormTestiBase.BringToFront()
-                            FormTestiBase.Activate()
+                            For Each Aperta As Form In Application.OpenForms
+                                If TypeOf Aperta Is frmFirmaEsterna Then Aperta.BringToFront() : Aperta.Activate() : Exit For
+                            Next
                         End If
 
                     Else
@@ -538,6 +540,7 @@ Public Class FrmInfo
                 NoEvento = False
 
                 MsgBox("Impossibile trovare la cartella per l'esecuzione automatica", MsgBoxStyle.Exclamation, ProcPerMsg)
+                Exit Sub
             End If
 
 
