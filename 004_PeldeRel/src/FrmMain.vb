@@ -85,7 +85,7 @@ Public Class FrmMain
             End If
             'cerco a sx del parametro X
             Inizio = InStr(Stringa, "456!", CompareMethod.Text)
-            Fine = InStr(Stringa, "!654", CompareMethod.Text)
+            Fine = InStr(Inizio + 4, Stringa, "!654", CompareMethod.Text)
             Antipage = ""
             If Inizio > 0 And Fine > 0 Then
                 Antipage = Mid(Stringa, Inizio + 4, Fine - Inizio - 4)
@@ -93,20 +93,20 @@ Public Class FrmMain
             End If
 
             'ricerco PUsr
-            Inizio = InStr(pParametri, "PUsr!", CompareMethod.Text)
-            Fine = InStr(Inizio + 1, pParametri, "!PUsr", CompareMethod.Text)
+            Inizio = InStr(Stringa, "PUsr!", CompareMethod.Text)
+            Fine = InStr(Inizio + 1, Stringa, "!PUsr", CompareMethod.Text)
             IdentificativoClientePunti = ""
             If Inizio > 0 AndAlso Fine > 0 Then
-                IdentificativoClientePunti = Mid(pParametri, Inizio + 5, Fine - Inizio - 5)
+                IdentificativoClientePunti = Mid(Stringa, Inizio + 5, Fine - Inizio - 5)
                 Stringa = Mid(Stringa, 1, Inizio - 1) & Mid(Stringa, Fine + 5)
             End If
 
             'ricerco PBase64
-            Inizio = InStr(pParametri, "PB64!", CompareMethod.Text)
-            Fine = InStr(Inizio + 1, pParametri, "!PB64", CompareMethod.Text)
+            Inizio = InStr(Stringa, "PB64!", CompareMethod.Text)
+            Fine = InStr(Inizio + 1, Stringa, "!PB64", CompareMethod.Text)
             FileBase64 = ""
             If Inizio > 0 AndAlso Fine > 0 Then
-                FileBase64 = Mid(pParametri, Inizio + 5, Fine - Inizio - 5)
+                FileBase64 = Mid(Stringa, Inizio + 5, Fine - Inizio - 5)
                 Stringa = Mid(Stringa, 1, Inizio - 1) & Mid(Stringa, Fine + 5)
             End If
 
@@ -281,7 +281,7 @@ Public Class FrmMain
                     End If
                 End If
 
-                If UBound(Parametriform) >= 16 And Parametriform(1).Trim.ToUpper = "OLIMPO" Then
+                If UBound(Parametriform) >= 17 And Parametriform(1).Trim.ToUpper = "OLIMPO" Then
                     FormMenuWord(Indice - 1).StringaDatiProtocollo = Parametriform(17)
                 End If
 
@@ -612,7 +612,8 @@ Public Class FrmMain
             End Select
 
             Handle = DirectCast(Instanza, Bitmap).GetHicon
-            Me.Icon = Icon.FromHandle(Handle)
+            Me.Icon = DirectCast(Icon.FromHandle(Handle).Clone(), Icon)
+            DestroyIcon(Handle)
 
         Catch ex As Exception
             ScriviLogErrori(ex.Message, Err.Number, "CambioIconaTaskBar", True)

@@ -3,6 +3,7 @@
    into libWinApi.so; each program's app.config maps the Windows names here with Mono <dllmap>
    entries. Strings arrive as ANSI (UTF-8) char buffers, as Mono marshals them. */
 #include <ctype.h>
+#include <dlfcn.h>
 #include <pwd.h>
 #include <stdint.h>
 #include <stdlib.h>
@@ -67,6 +68,18 @@ intptr_t FindWindow(const char *class_name, const char *window_name)
 int32_t SetForegroundWindow(intptr_t hwnd)
 {
     return hwnd != 0;
+}
+
+/* user32: frees the icon handle that Bitmap.GetHicon gave. Under Mono that handle is a libgdiplus
+   image, so the image is disposed. */
+int32_t DestroyIcon(intptr_t icon)
+{
+    void *gdiplus = dlopen("libgdiplus.so.0", RTLD_LAZY | RTLD_NOLOAD);
+    int32_t (*dispose)(void *) = gdiplus ? (int32_t (*)(void *))dlsym(gdiplus, "GdipDisposeImage") : NULL;
+    int32_t done = icon != 0 && dispose != NULL && dispose((void *)icon) == 0;
+    if (gdiplus)
+        dlclose(gdiplus);
+    return done;
 }
 
 void keybd_event(uint8_t vk, uint8_t scan, uint32_t flags, uintptr_t extra)
