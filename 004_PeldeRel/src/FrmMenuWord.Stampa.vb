@@ -240,7 +240,7 @@ Partial Public Class FrmMenuWord
                     ' period, both ends included. For example, with a start on day 1, an end on
                     ' day 15 and today on day 10, both DateDiff values are 9 and 5. On day 16 the
                     ' second value is -1, so the wording stays "è stata pubblicata".
-                    If VarType(NuovoValorecampo01) <> vbNull And VarType(NuovoValorecampo02) <> vbNull Then
+                    If NuovoValorecampo01 IsNot Nothing AndAlso NuovoValorecampo02 IsNot Nothing Then
                         If DateDiff("d", NuovoValorecampo01, Date.Today) >= 0 And DateDiff("d", Date.Today, NuovoValorecampo02) >= 0 Then
                             Messaggio = "è in corso di pubblicazione"
                         End If
