@@ -225,7 +225,7 @@ Partial Public Class FrmMenuWord
                 Case 1 'Copia
                     stValoreCampoCopia = "Copia"
                     stValoreFrasePubb = "è stata pubblicata"
-                    If VarType(varData_Da) <> vbNull And VarType(varData_A) <> vbNull Then
+                    If Not varData_Da Is Nothing And Not varData_A Is Nothing Then
                         ' Today counts as inside the window on both end days. For example, a start
                         ' 3 days ago and an end 2 days ahead give differences of 3 and 2, both >=
                         ' 0, so the sentence becomes "in corso".
