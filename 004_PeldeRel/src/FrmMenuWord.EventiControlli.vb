@@ -386,7 +386,7 @@ Partial Public Class FrmMenuWord
     ''' Node tags are "File" followed by a number, so Mid from position 5 yields the id: "File123"
     ''' gives 123. In multi-select mode only children and grandchildren of the root nodes are read;
     ''' checked root nodes are ignored. Any exception, such as a non-numeric tag or no selected
-    ''' node, ends the loop silently, leaving earlier files already added.
+    ''' node, ends the loop and is reported, leaving earlier files already added.
     ''' </summary>
     Private Sub CmdRiportaFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdRiportaFile.Click
         Dim ncen As Long = 0
@@ -424,7 +424,7 @@ Partial Public Class FrmMenuWord
             End If
 
         Catch ex As Exception
-
+            VisualizzaErrori(Me.Name, "CmdRiportaFile_Click", 0, "")
         End Try
     End Sub
 
