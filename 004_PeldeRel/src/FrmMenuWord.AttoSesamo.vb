@@ -211,6 +211,15 @@ Partial Public Class FrmMenuWord
 
         Catch Errore As Exception
             VisualizzaErrori(Me.Name, "CmdStampa_Click", 0, "")
+            If TipoProcedura = "SELENE" Then
+                Try
+                    'RIPRISTINA LA STAMPANTE PREDEFINITA RILEVATA ALL'AVVIO DEL PROGRAMMA
+                    If UCase(GestioneStampante.DefaultPrinterName()) <> UCase(StampantePredefinitaAvvio) And StampantePredefinitaAvvio <> "" Then
+                        GestioneStampante.SetDefaultPrinter(StampantePredefinitaAvvio)
+                    End If
+                Catch
+                End Try
+            End If
         End Try
     End Sub
 
