@@ -126,9 +126,11 @@ Partial Public Class FrmMenuWord
                     End Try
 
                     s = "Salvataggio File '" & System.Windows.Forms.Application.StartupPath & "\siscsiopeplus.exe'"
-                    Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\siscsiopeplus.exe", System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                    myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
-                    myFilePlugin.Close()
+                    If Not IsNothing(BytePlugin) Then
+                        Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\siscsiopeplus.exe", System.IO.FileMode.Create, System.IO.FileAccess.Write)
+                        myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
+                        myFilePlugin.Close()
+                    End If
 
                 Catch ex As Exception
                     Call ScriviLogErrori(ex.Message, Err.Number, s, True)
@@ -142,6 +144,7 @@ Partial Public Class FrmMenuWord
 
                 Try
 
+                    BytePlugin = Nothing
                     s = "Lancio Routine 'ScaricaFileFirmaXadesNetdll' da WebService"
                     Try
                         Comando = ModSecureWebService.CreaXml("SCARICAFILEFIRMAXADESNETDLL", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
@@ -155,9 +158,11 @@ Partial Public Class FrmMenuWord
                     End Try
 
                     s = "Salvataggio File '" & System.Windows.Forms.Application.StartupPath & "\FirmaXadesNet.dll'"
-                    Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\FirmaXadesNet.dll", System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                    myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
-                    myFilePlugin.Close()
+                    If Not IsNothing(BytePlugin) Then
+                        Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\FirmaXadesNet.dll", System.IO.FileMode.Create, System.IO.FileAccess.Write)
+                        myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
+                        myFilePlugin.Close()
+                    End If
 
                 Catch ex As Exception
                     Call ScriviLogErrori(ex.Message, Err.Number, s, True)
@@ -170,6 +175,7 @@ Partial Public Class FrmMenuWord
             If Dir(System.Windows.Forms.Application.StartupPath & "\Microsoft.Xades.dll") = "" Then
 
                 Try
+                    BytePlugin = Nothing
                     s = "Lancio Routine 'ScaricaFileMicrosoftXadesdll' da WebService"
                     Try
                         Comando = ModSecureWebService.CreaXml("SCARICAFILEMICROSOFTXADESDLL", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
@@ -183,9 +189,11 @@ Partial Public Class FrmMenuWord
                     End Try
 
                     s = "Salvataggio File '" & System.Windows.Forms.Application.StartupPath & "\Microsoft.Xades.dll'"
-                    Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\Microsoft.Xades.dll", System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                    myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
-                    myFilePlugin.Close()
+                    If Not IsNothing(BytePlugin) Then
+                        Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\Microsoft.Xades.dll", System.IO.FileMode.Create, System.IO.FileAccess.Write)
+                        myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
+                        myFilePlugin.Close()
+                    End If
 
                 Catch ex As Exception
                     Call ScriviLogErrori(ex.Message, Err.Number, s, True)
@@ -195,6 +203,7 @@ Partial Public Class FrmMenuWord
 
             Try
 
+                BytePlugin = Nothing
                 s = "Lancio Routine 'ScaricaFileSiopePlusxslt' da WebService"
                 Try
                     Comando = ModSecureWebService.CreaXml("SCARICAFILESIOPEPLUSXSLT", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
@@ -208,9 +217,11 @@ Partial Public Class FrmMenuWord
                 End Try
 
                 s = "Salvataggio File '" & System.Windows.Forms.Application.StartupPath & "\SiopePlus.xslt'"
-                Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\SiopePlus.xslt", System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
-                myFilePlugin.Close()
+                If Not IsNothing(BytePlugin) Then
+                    Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\SiopePlus.xslt", System.IO.FileMode.Create, System.IO.FileAccess.Write)
+                    myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
+                    myFilePlugin.Close()
+                End If
 
                 s = "Test Esistenza '" & System.Windows.Forms.Application.StartupPath & "\SiopePlus.xslt'"
                 If Dir(System.Windows.Forms.Application.StartupPath & "\SiopePlus.xslt") <> "" Then
