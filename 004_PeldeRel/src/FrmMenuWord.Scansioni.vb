@@ -78,6 +78,8 @@ Partial Public Class FrmMenuWord
             End If
         Catch ex As Exception
             VisualizzaErrori(Me.Name, "btnCaricaScansioni_Click", 0, MioErrLocFunzione)
+        Finally
+            If NomeFileScan IsNot Nothing Then NomeFileScan.Close()
         End Try
     End Sub
 
@@ -111,6 +113,7 @@ Partial Public Class FrmMenuWord
                     MioErrLocFunzione = "Lancio Routine 'InsertNewDoc' WebService"
 
                     Dim StrInput As String
+                    TestoRisp = ""
                     Try
                         ' Only the file name, without its folder, is sent. The trailing empty
                         ' strings fill the unused request fields.
@@ -123,6 +126,8 @@ Partial Public Class FrmMenuWord
                     Catch ex As Exception
                         If DateDiff("d", Now.Date, "01/03/2022") >= 0 Then
                             TestoRisp = MioOggWebServ.InsertNewDoc(IDSessionLogin, 0, NomeFileDaPercorso(MioPathFile, False), "A", 0, Trim(CodEnte), Trim(CodAmbiente), Val(IDDocumento))
+                        Else
+                            ErroreInUpload = True
                         End If
                     End Try
 
@@ -253,6 +258,7 @@ Partial Public Class FrmMenuWord
                             FileCopy(MioPathFile, CartellaUploadati & "\" & NomeFileDaPercorso(MioPathFile, False))
                             Kill(MioPathFile)
                         Catch ex As Exception
+                            Call VisualizzaErrori(Me.Name, "btnUploadScansioniMultiple_Click", 0, "Spostamento File '" & MioPathFile & "'")
                         End Try
                     Else
                         ListFileDoc.Items(I).ImageKey = "Ko"
@@ -313,7 +319,7 @@ Partial Public Class FrmMenuWord
     Public Function ClipboardAreFilesCopied() As Boolean
         Dim isCopied As Boolean = False
         Dim files As New StringCollection
-        If Clipboard.GetFileDropList IsNot Nothing Then
+        If Clipboard.GetFileDropList IsNot Nothing AndAlso Clipboard.GetFileDropList.Count > 0 Then
             isCopied = True
         End If
         Return isCopied
@@ -407,7 +413,7 @@ Partial Public Class FrmMenuWord
                         ' The stream is rewound so the browser reads the saved XML from the start.
                         myMemoryStream.Position = 0
                         MioErrLocFunzione = "Visualizzazione File '" & MioNomeFile & "'"
-                        Me.WebBrowser1.DocumentStream = CType(myMemoryStream, Stream)
+                        Me.WebBrowser1.DocumentStream = New MemoryStream(myMemoryStream.ToArray())
                         System.Windows.Forms.Application.DoEvents()
                         myXmlReader.Close()
                         myXmlReader = Nothing
