@@ -179,7 +179,9 @@ Partial Public Class FrmMenuWord
                         LocDoInsert = True
                     End If
 
-                    ClsOffice.wrd_InsertFormField(LocNomeCampo, Nothing, True)
+                    If LocDoInsert = True Then
+                        ClsOffice.wrd_InsertFormField(LocNomeCampo, LocValoreDafault, True)
+                    End If
 
                 ElseIf InStr(LocNomeCampo, "TestoVisibile") Then
 
@@ -372,12 +374,14 @@ Errore:
 
         ' Word is quit for .DOC and .RTF files and Excel for .XLS files. This happens before all
         ' files are closed and the list is reloaded from IDDocumento.
-        If UCase(EstensioneFile(LstFile.SelectedItems(0).SubItems(1).Text)) = ".DOC" Or UCase(EstensioneFile(LstFile.SelectedItems(0).SubItems(1).Text)) = ".RTF" Then
-            QuitWord()
-        End If
+        If LstFile.SelectedItems.Count > 0 Then
+            If UCase(EstensioneFile(LstFile.SelectedItems(0).SubItems(1).Text)) = ".DOC" Or UCase(EstensioneFile(LstFile.SelectedItems(0).SubItems(1).Text)) = ".RTF" Then
+                QuitWord()
+            End If
 
-        If UCase(EstensioneFile(LstFile.SelectedItems(0).SubItems(1).Text)) = ".XLS" Then
-            QuitExcel()
+            If UCase(EstensioneFile(LstFile.SelectedItems(0).SubItems(1).Text)) = ".XLS" Then
+                QuitExcel()
+            End If
         End If
 
         ChiudiTuttiFile()
