@@ -66,6 +66,8 @@ Partial Public Class FrmMenuWord
                                     LstFile.Items(Riga).EnsureVisible()
                                     DocPresente = True
                                     Exit For
+                                Else
+                                    LstFile.Items(Riga).Selected = False
                                 End If
                             End If
                         Next
@@ -111,8 +113,8 @@ Partial Public Class FrmMenuWord
                     cmdChiudiAnteprima.Visible = False
                 End If
             End If
-            ' The controls disabled and the panel narrowed at the start are restored only on this
-            ' path.
+            ' The controls disabled and the panel narrowed at the start are restored here, and also
+            ' in the Catch on error.
             SonoInApriGestioneFile = False
             ApriGestioneFile = True
             PnlComandiRight.Enabled = True
@@ -377,8 +379,13 @@ Partial Public Class FrmMenuWord
             End If
             Me.Cursor = Cursors.Default
         Catch ex As Exception
-            ' The UI is not re-enabled here; only the error and Posizione are reported.
+            ' The UI is re-enabled here, then the error and Posizione are reported.
             ApriGestioneFile = False
+            SonoInApriGestioneFile = False
+            PnlComandiRight.Enabled = True
+            CmdDocFasDig.Enabled = True
+            PnlFile.Width = 140
+            Me.Cursor = Cursors.Default
             VisualizzaErrori(Me.Name, "ApriGestioneFile", 0, Posizione)
         End Try
     End Function
