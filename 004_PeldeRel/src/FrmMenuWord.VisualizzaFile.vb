@@ -32,6 +32,7 @@ Partial Public Class FrmMenuWord
                 Cursor = Cursors.Default
             End If
         Catch ex As Exception
+            Cursor = Cursors.Default
             VisualizzaErrori(Me.Name, "ListFile_DblClick", 0, "")
         End Try
     End Sub
@@ -340,7 +341,7 @@ RipWordOTTIMO:
                         'Dimensioni massime della schermata è la form stessa
                         MioRisultato = ClsOffice.xls_ShowApplication(VB6.PixelsToTwipsX(Me.Width), VB6.PixelsToTwipsY(Me.Height), False, True, True, 0, CBool(False), CBool(False))
                     Catch ex As Exception
-                        ClsOffice.xls_ShowApplication(VB6.PixelsToTwipsX(300), VB6.PixelsToTwipsY(300), False, CBool(True), True, 0, False, False)
+                        MioRisultato = ClsOffice.xls_ShowApplication(VB6.PixelsToTwipsX(300), VB6.PixelsToTwipsY(300), False, CBool(True), True, 0, False, False)
                     End Try
                     PrimoMsgBox = "Documento Excel : Fatto xls_ShowApplication"
 
