@@ -39,7 +39,7 @@ Partial Public Class FrmMenuWord
 
                 ' Read once, before any document is closed; the later Sesamo saves test this
                 ' captured value, not the state after closing.
-                ModificheNonSalvate = ClsOffice.wrd_IsDocSaved
+                ModificheNonSalvate = Not ClsOffice.wrd_IsDocSaved
 
                 'Procedura Sesamo:
                 '--------------------------------------------------------------------------------------------
