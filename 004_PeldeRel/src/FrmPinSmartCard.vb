@@ -54,6 +54,9 @@ Public Class FrmPinSmartCard
                 TxtPswFR.Text = ""
                 FRPsw = ""
                 ErroreCredenziali = ""
+                ' Gives back the height the saved-credential layout took, as DisegnaForm subtracts
+                ' from the current height.
+                Me.Height = Me.Height + PnlSmartCard.Height + 195 - PnlFirmaRemota.Height
                 DisegnaForm()
             End If
         Catch ex As Exception
