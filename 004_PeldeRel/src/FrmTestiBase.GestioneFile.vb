@@ -176,6 +176,7 @@ Partial Public Class FrmTestiBase
             If Trim(PathFileAperto) <> "" Then Ris = True
         Catch ex As Exception
             Ris = False
+            Me.Cursor = Cursors.Default
             VisualizzaErrori(Me.Name, "ApriTestoBase", 0, DescOperazione)
         End Try
         Return Ris
@@ -213,7 +214,11 @@ Partial Public Class FrmTestiBase
             objBitMap = MyImg
             GHdlTask = objBitMap.GetHicon()
 
-            Me.Icon = Icon.FromHandle(GHdlTask)
+            Try
+                Me.Icon = CType(Icon.FromHandle(GHdlTask).Clone(), Icon)
+            Finally
+                DestroyIcon(GHdlTask)
+            End Try
         Catch ex As Exception
             ' Icon failures are only logged, so the form keeps its previous icon.
             ScriviLogErrori(ex.Message, Err.Number, "CambioIconaTaskBar", True, 0)
@@ -332,6 +337,9 @@ Partial Public Class FrmTestiBase
                             Msg = Msg & "; chiudere il file e provare a riaprirlo dalla procedura Web!"
                     End Select
                     MsgBox(Msg, MsgBoxStyle.Exclamation, ProcPerMsg)
+                    LstTestiBase.Enabled = True
+                    LstCampi.Enabled = True
+                    PnlCampi.Enabled = True
                     Return Ris
                 End If
             End If
@@ -370,8 +378,11 @@ Partial Public Class FrmTestiBase
                 TipoAccesso = "SaveFile"
                 ' FileMode.Create truncates any file left at this path.
                 Dim MyFileWriter = New FileStream(PathFile, FileMode.Create, FileAccess.ReadWrite)
-                MyFileWriter.Write(ValRis, 0, ValRis.Length)
-                MyFileWriter.Close()
+                Try
+                    MyFileWriter.Write(ValRis, 0, ValRis.Length)
+                Finally
+                    MyFileWriter.Close()
+                End Try
                 DescOper = "Test Esistenza '" & PathFile & "'"
                 ' The path is returned only if the file can be found after writing.
                 If Dir(PathFile, FileAttribute.Normal) <> "" Then
@@ -390,6 +401,7 @@ Partial Public Class FrmTestiBase
             LstTestiBase.Enabled = True
             LstCampi.Enabled = True
             PnlCampi.Enabled = True
+            PnlAttesa.Visible = False
             Ris = ""
             ' TipoAccesso records how far the download got. Failures in the web call show a
             ' download message, while failures before or after it (such as SaveFile) go to the
