@@ -117,6 +117,8 @@ Partial Public Class FrmTestiBase
             Exit Sub
         Catch ex As Exception
             lblAttesaCaricamento.Text = "Accesso a gestione errori"
+            PnlAttesa.Visible = False
+            lblAttesaDett.Text = ""
             VisualizzaErrori(Me.Name, "VisualizzaFile", 0, MessaggioErr)
         End Try
     End Sub
