@@ -20,7 +20,7 @@ Partial Public Class FrmTestiBase
         Dim NomeCampo As String
         Try
             MsgErr = "Controllo Nome Campo Selezionato"
-            If Me.LstTestiBase.SelectedItems.Count = 0 Then Exit Sub
+            If Me.LstTestiBase.SelectedItems.Count = 0 OrElse Me.LstCampi.SelectedItems.Count = 0 Then Exit Sub
             Me.Cursor = Cursors.WaitCursor
             Application.DoEvents()
             If Trim(Me.LstCampi.SelectedItems(0).Text) = "" Then
@@ -137,7 +137,7 @@ Partial Public Class FrmTestiBase
                                 Valore = FrmOmissis.ValoreCampo
                                 VisibileConValore = True
                             End If
-                            ClsOffice.wrd_InsertFormField(NomeCampo,, True)
+                            If VisibileConValore Then ClsOffice.wrd_InsertFormField(NomeCampo, Valore, True)
                         End If
                     ElseIf InStr(NomeCampo, "TestoVisibile", CompareMethod.Binary) Then
                         'Inserimento Campo Visibile
@@ -199,7 +199,6 @@ Partial Public Class FrmTestiBase
                                 ClsOffice.wrd_InsertFormFieldHiddenOO(ValoreDef, "VenereStOrig==1")
                                 If ClsOffice.wrd_HasFormFieldHiddenOO("VenereStOrig", "0") Then ClsOffice.wrd_SetHiddenToFormField(0, True)
                             Else
-                                ClsOffice.wrd_InsertFormField(NomeCampo, Valore, False)
                                 ClsOffice.wrd_MoveCursorRight()
                                 ' The closing field name is built from the upper-cased name, so
                                 ' the replacement always finds "OMISSIS_O". For example,
