@@ -83,16 +83,6 @@ Partial Public Class FrmTestiBase
             End If
 
             If TipoOffice = 2 Then
-                Campo = "Pare_Firma"
-            Else
-                Campo = ""
-            End If
-            ClsOffice.wrd_InsertFormField("Pare_Firma", Campo, False)
-            If TipoOffice = 1 Then
-                ClsOffice.wrd_MoveCursorRight()
-            End If
-
-            If TipoOffice = 2 Then
                 Campo = "Pare_Responsabile"
             Else
                 Campo = ""
@@ -102,6 +92,14 @@ Partial Public Class FrmTestiBase
             If TipoOffice = 1 Then
                 ClsOffice.wrd_MoveCursorRight()
             End If
+
+            If TipoOffice = 2 Then
+                Campo = "Pare_Firma"
+            Else
+                Campo = ""
+            End If
+            ClsOffice.wrd_InsertFormField("Pare_Firma", Campo, False)
+            ClsOffice.wrd_MoveCursorRight()
         Catch ex As Exception
             ' Sezione is updated before each phase so the error report names the phase that
             ' failed. The exception ends the method at once, and nothing here removes what was
