@@ -82,7 +82,7 @@ Partial Module ModPeldeRel
             End If
 
             WNumCOPosI = InStr(pParametri, "456!", CompareMethod.Text)
-            WNumCOPosF = InStr(WNumCOPosI + 1, pParametri, "!654", CompareMethod.Text)
+            WNumCOPosF = InStr(WNumCOPosI + 4, pParametri, "!654", CompareMethod.Text)
             WNumCOValore = ""
             If WNumCOPosI > 0 And WNumCOPosF > 0 Then
                 WNumCOValore = Mid(pParametri, WNumCOPosI + 4, WNumCOPosF - WNumCOPosI - 4)
@@ -303,9 +303,9 @@ Partial Module ModPeldeRel
                             pParametri = pParametri & WRiga(W)
                         End If
                         ' PUsr and PB64 values are appended to the end of fields 23 and 24 rather
-                        ' than replacing them, and only when field 1 holds the matching name.
+                        ' than replacing them, and only when field 2 holds the matching name.
                         ' Under FIRMAMASSIVA they are never written back.
-                        If UCase(Trim(WRiga(1))) = "PUNTII" Then
+                        If Trim(UCase(WRiga(2))) = "PUNTII" Then
                             If W = 23 Then
                                 If Trim(WNomefileValore) <> "" Then
                                     pParametri = pParametri & "PUsr!" & WNomefileValore & "!PUsr"
@@ -318,12 +318,12 @@ Partial Module ModPeldeRel
                                 End If
                             End If
                         End If
-                        If UCase(Trim(WRiga(1))) = "PUNTIO" Then
+                        If Trim(UCase(WRiga(2))) = "PUNTIO" Then
                             If W = 23 AndAlso Trim(WNomefileValore) <> "" Then
                                 pParametri = pParametri & "PUsr!" & WNomefileValore & "!PUsr"
                             End If
                         End If
-                        If UCase(Trim(WRiga(1))) = "VISURE" Then
+                        If Trim(UCase(WRiga(2))) = "VISURE" Then
                             If W = 23 Then
                                 If Trim(WNomefileValore) <> "" Then
                                     pParametri = pParametri & "PUsr!" & WNomefileValore & "!PUsr"
@@ -336,7 +336,7 @@ Partial Module ModPeldeRel
                                 End If
                             End If
                         End If
-                        If UCase(Trim(WRiga(1))) = "VISUREPDF" Then
+                        If Trim(UCase(WRiga(2))) = "VISUREPDF" Then
                             If W = 23 Then
                                 If Trim(WNomefileValore) <> "" Then
                                     pParametri = pParametri & "PUsr!" & WNomefileValore & "!PUsr"
@@ -442,7 +442,7 @@ Partial Module ModPeldeRel
             DimensioniFile = My.Computer.FileSystem.GetFileInfo(pPercorsoFile).Length
         Catch ex As Exception
             DimensioniFile = 0
-            VisualizzaErrori("ModPeldeRel", CStr(DimensioniFile))
+            VisualizzaErrori("ModPeldeRel", "DimensioniFile")
         End Try
     End Function
 
@@ -453,7 +453,7 @@ Partial Module ModPeldeRel
             FormattaDimensioneFile = FormattaDimensioneFile(DimensioniFile(pPercorsoFile))
         Catch ex As Exception
             FormattaDimensioneFile = ""
-            VisualizzaErrori("ModPeldeRel", FormattaDimensioneFile)
+            VisualizzaErrori("ModPeldeRel", "FormattaDimensioneFile")
         End Try
     End Function
 
@@ -473,7 +473,7 @@ Partial Module ModPeldeRel
             End If
         Catch ex As Exception
             FormattaDimensioneFile = ""
-            VisualizzaErrori("ModPeldeRel", FormattaDimensioneFile)
+            VisualizzaErrori("ModPeldeRel", "FormattaDimensioneFile")
         End Try
     End Function
 
