@@ -24,6 +24,9 @@ Partial Module ModPeldeRel
                     ConteggioProc = ConteggioProc + 1
                 End If
             Next
+            If Dir(Application.StartupPath & "\PeldeRel.exe.config") = "" AndAlso Dir(Application.StartupPath & "\PeldeRel_exe_config.xml") <> "" Then
+                FileCopy(Application.StartupPath & "\PeldeRel_exe_config.xml", Application.StartupPath & "\PeldeRel.exe.config")
+            End If
             ' The single-instance check runs only when NumPortaDefault is 8888 or 8887. The count
             ' includes this process itself, so more than one match means another copy is running.
             If (Trim(ConfigurationSettings.AppSettings("NumPortaDefault")) = "8888" Or Trim(ConfigurationSettings.AppSettings("NumPortaDefault")) = "8887") AndAlso ConteggioProc > 1 Then
@@ -35,9 +38,6 @@ Partial Module ModPeldeRel
             ' is missing. An existing config is never overwritten.
             If Dir(Application.StartupPath & "\RentaTo.exe.config") = "" AndAlso Dir(Application.StartupPath & "\RentaTo_exe_config.xml") <> "" Then
                 FileCopy(Application.StartupPath & "\RentaTo_exe_config.xml", Application.StartupPath & "\RentaTo.exe.config")
-            End If
-            If Dir(Application.StartupPath & "\PeldeRel.exe.config") = "" AndAlso Dir(Application.StartupPath & "\PeldeRel_exe_config.xml") <> "" Then
-                FileCopy(Application.StartupPath & "\PeldeRel_exe_config.xml", Application.StartupPath & "\PeldeRel.exe.config")
             End If
 
             'DataBase
