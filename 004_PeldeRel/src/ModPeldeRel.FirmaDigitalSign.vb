@@ -253,6 +253,7 @@ Partial Module ModPeldeRel
                     Application.DoEvents()
                     ' Waits at most 180 seconds for signing.
                     ApriDorviRio.WaitForExit(180000)
+                    ApriDorviRio.Dispose()
                 Finally
                     '-- ELIMINAZIONE DORVIRIO.INI CONTENENTE IL PIN
                     If IO.File.Exists(PathDorviRioCrypt & "\" & "DorviRio.ini") = True Then
@@ -351,7 +352,7 @@ ControlloFileFirmato:
 
                     ' The result starts with "1" on success. The rest is a list of entries
                     ' separated by "§", each with fields separated by "|".
-                    Dim Firmatari As String = LeggiFirmatariFile(NomeFileOut, "")
+                    Dim Firmatari As String = LeggiFirmatariFile(sFileFirmato, "")
                     Dim CodiceFiscaleFirmatarioLetto As String = ""
                     Dim i As Integer
 
@@ -381,7 +382,7 @@ ControlloFileFirmato:
                             TextStato.Text = "Testo Non Firmato Correttamente..."
                             Application.DoEvents()
                             '-- FIRMA FALLITA
-                            Call ScriviLogErrori("Testo non firmato correttamente: Firmatario non trovato o non corrispondente alla SmartCard", MioErrore & " CertNome: " & SmartCard_CertNome & " - " & Firmatari & " - ", True, True, 0)
+                            Call ScriviLogErrori("Testo non firmato correttamente: Firmatario non trovato o non corrispondente alla SmartCard", "", MioErrore & " CertNome: " & SmartCard_CertNome & " - " & Firmatari & " - ", True, 0)
 
                             MioRitorno = "0" & "TESTO NON FIRMATO CORRETTAMENTE!"
                         Else
@@ -396,7 +397,7 @@ ControlloFileFirmato:
                             SmartCard_LastOraFirma = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
                         End If
 
-                        TextStato.Text = ""
+                        If CodiceFiscaleFirmatarioLetto <> "" Then TextStato.Text = ""
 
                     End If
 
@@ -405,7 +406,7 @@ ControlloFileFirmato:
                 Else
                     TextStato.Text = "Documento Firmato non trovato"
                     Application.DoEvents()
-                    Call ScriviLogErrori("Errore: File '" & sFileFirmato & "' non trovato!", MioErrore, True, True, 0)
+                    Call ScriviLogErrori("Errore: File '" & sFileFirmato & "' non trovato!", "", MioErrore, True, 0)
                     MioRitorno = "0" & "File '" & sFileFirmato & "' non trovato!"
                 End If
 
