@@ -167,6 +167,9 @@ Partial Module ModPeldeRel
             ProcName = "Firma Elmenia - Firma Digitale Tramite DorviRio40"
             TextStato.Text = "Firma Documento in Corso..."
             System.Windows.Forms.Application.DoEvents()
+            If System.IO.File.Exists(WSPaths & "\DorviRioResult.ini") Then
+                System.IO.File.Delete(WSPaths & "\DorviRioResult.ini")
+            End If
             ' The tool reads this file by line position. The order is header, working folder, mode
             ' "2", input, output, PIN, certificate name, serial, CSP, then "S" or "N" for the time
             ' reference.
@@ -192,6 +195,11 @@ Partial Module ModPeldeRel
             System.Windows.Forms.Application.DoEvents()
             ' The signing run is allowed up to 3 minutes.
             processStart2.WaitForExit(180000)
+            processStart2.Dispose()
+            Try
+                System.IO.File.Delete(WSPaths & "\DorviRio.ini")
+            Catch ex As Exception
+            End Try
 
             ProcName = "Firma Elmenia - Lettura esito DorviRio40"
             If System.IO.File.Exists(WSPaths & "\DorviRioResult.ini") Then
@@ -290,7 +298,7 @@ Da_Non_Firmare:
                     If NomeFirmatario = "" Then
                         TextStato.Text = "Testo Non Firmato Correttamente..."
                         System.Windows.Forms.Application.DoEvents()
-                        ScriviLogErrori("Testo non firmato correttamente: Firmatario non trovato o non corrispondente alla SmartCard", ProcName, True, True, 0)
+                        ScriviLogErrori("Testo non firmato correttamente: Firmatario non trovato o non corrispondente alla SmartCard", "", ProcName, True, 0)
                         Risposta = "0TESTO NON FIRMATO CORRETTAMENTE!"
                     Else
                         TextStato.Text = "Controllo Effettuato Correttamente"
@@ -299,11 +307,13 @@ Da_Non_Firmare:
                         ' Updated only after a verified signature.
                         SmartCard_LastOraFirma = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
                     End If
-                    TextStato.Text = ""
+                    If NomeFirmatario <> "" Then
+                        TextStato.Text = ""
+                    End If
                 Else
                     TextStato.Text = "Documento Firmato non trovato"
                     System.Windows.Forms.Application.DoEvents()
-                    ScriviLogErrori("Errore: File '" & NomeFile_Res & "' non trovato!", ProcName, True, True, 0)
+                    ScriviLogErrori("Errore: File '" & NomeFile_Res & "' non trovato!", "", ProcName, True, 0)
                     Risposta = "0File '" & NomeFile_Res & "' non trovato!"
                 End If
             End If
