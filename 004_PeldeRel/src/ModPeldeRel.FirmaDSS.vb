@@ -242,6 +242,10 @@ Partial Module ModPeldeRel
             Application.DoEvents()
             ' Waits at most 180 s before reading the result file.
             MioDorviRio.WaitForExit(180000)
+            MioDorviRio.Dispose()
+            If File.Exists(PathSign & "\DorviRio.ini") = True Then
+                File.Delete(PathSign & "\DorviRio.ini")
+            End If
 
             LogProcedura = "Firma Windows - Lettura esito DorviRio40"
 
@@ -332,7 +336,7 @@ EndOfSubSkipExit:
                     Dim SingoloFirmatario() As String
                     Dim PezzoPerPezzo As String
 
-                    MioEsito = LeggiFirmatariFile(PathFileFirmato)
+                    MioEsito = LeggiFirmatariFile(MioNomeFileFirmatoRitorno)
 
                     PezzoPerPezzo = ""
                     If Mid(MioEsito, 1, 1) <> "1" Then
@@ -356,7 +360,7 @@ EndOfSubSkipExit:
                         If PezzoPerPezzo = "" Then
                             TextStato.Text = "Testo Non Firmato Correttamente..."
                             Application.DoEvents()
-                            ScriviLogErrori("Testo non firmato correttamente: Firmatario non trovato o non corrispondente alla SmartCard", LogProcedura, True, True, 0)
+                            ScriviLogErrori("Testo non firmato correttamente: Firmatario non trovato o non corrispondente alla SmartCard", "", LogProcedura, True, 0)
                             MiaRisposta = "0" & "TESTO NON FIRMATO CORRETTAMENTE!"
                         Else
                             TextStato.Text = "Controllo Effettuato Correttamente"
@@ -366,13 +370,13 @@ EndOfSubSkipExit:
                             SmartCard_LastOraFirma = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
                         End If
 
-                        TextStato.Text = ""
+                        If PezzoPerPezzo <> "" Then TextStato.Text = ""
 
                     End If
                 Else
                     TextStato.Text = "Documento Firmato non trovato"
                     Application.DoEvents()
-                    ScriviLogErrori("Errore: File '" & MioNomeFileFirmatoRitorno & "' non trovato!", LogProcedura, True, True, 0)
+                    ScriviLogErrori("Errore: File '" & MioNomeFileFirmatoRitorno & "' non trovato!", "", LogProcedura, True, 0)
                     MiaRisposta = "0" & "File '" & MioNomeFileFirmatoRitorno & "' non trovato!"
                 End If
             Else
@@ -502,12 +506,11 @@ EndOfSub:
                                 MioFirmatario = Trim(Replace(MioSoggetto(i), "CN=", "", , , CompareMethod.Text))
                             ElseIf Mid(Trim(UCase(MioSoggetto(i))), 1, 13) = "SERIALNUMBER=" Then
                                 ' The length test keeps the Mid start at 1 or above. The start
-                                ' comes from the untrimmed length, so an element that follows ", "
-                                ' yields its last 16 characters. For example, "
-                                ' SERIALNUMBER=TINIT-" plus a 16-character code is 36 chars and
-                                ' trims to 35, and Mid from 20 returns just the code.
-                                If Len(MioSoggetto(i)) > 16 Then
-                                    MioCf = Mid(Trim(UCase(MioSoggetto(i))), Len(MioSoggetto(i)) - 16)
+                                ' comes from the trimmed length, so the element yields its last
+                                ' 16 characters. For example, " SERIALNUMBER=TINIT-" plus a
+                                ' 16-character code trims to 35, and Mid from 20 returns just the code.
+                                If Len(Trim(MioSoggetto(i))) > 16 Then
+                                    MioCf = Mid(Trim(UCase(MioSoggetto(i))), Len(Trim(MioSoggetto(i))) - 15)
                                 End If
                             End If
 
