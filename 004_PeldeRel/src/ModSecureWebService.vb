@@ -92,7 +92,7 @@ Module ModSecureWebService
                 If Not IsNumeric(Car) Then
                     If InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz0 -_.,;:|!%/\()+*=?$#", Car) = 0 Then
                         ' Contiene un carattere strano
-                        StrPulita = Left(StrPulita, cont - 1) & "&#" & Asc(Car) & ";" & Mid(StrPulita, cont + 1)
+                        StrPulita = Left(StrPulita, cont - 1) & "&#" & AscW(Car) & ";" & Mid(StrPulita, cont + 1)
                         ' Steps past the inserted "&#" so the "&" is not encoded again. The loop
                         ' then increments once more, and the digits and ";" that follow are left
                         ' unchanged.
