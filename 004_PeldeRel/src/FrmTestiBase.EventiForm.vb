@@ -432,6 +432,7 @@ Partial Public Class FrmTestiBase
             If Me.PnlExcel.Visible = True Then
                 If TipoOffice = 2 Then
                     MyErr = "Chiusura Fogli di calcolo OpenOffice"
+                    FileEnum = ClsOffice.ObjExcelApp.getComponents.createEnumeration
                     Do While FileEnum.hasMoreElements()
                         CurrentFoglio = FileEnum.nextElement()
                         If CloseExcelDoc(CurrentFoglio) = False Then
@@ -451,13 +452,13 @@ Partial Public Class FrmTestiBase
                     End If
 
                     MyErr = "Chiusura Documenti Excel"
-                    For Each CurrentFoglio In ClsOffice.ObjExcelApp.Workbooks
-                        If CloseExcelDoc(CurrentFoglio) = False Then
+                    For i As Integer = ClsOffice.ObjExcelApp.Workbooks.Count To 1 Step -1
+                        If CloseExcelDoc(ClsOffice.ObjExcelApp.Workbooks(i)) = False Then
                             ClsOffice.ObjExcelApp.ScreenUpdating = True
                             ChiudiTuttiFile = False
                             Exit Function
                         End If
-                    Next CurrentFoglio
+                    Next i
 
                 End If
             End If
