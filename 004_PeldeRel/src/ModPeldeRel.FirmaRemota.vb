@@ -210,6 +210,7 @@ RichiestaCredenziali:
                         ' goes on and reads whatever result file exists. Without one, nothing sets
                         ' the signed name and the call returns "0".
                         myProcessSessione.WaitForExit(180000)
+                        myProcessSessione.Dispose()
 
                         '*** Lettura Output DorviRio40
                         WriteDebug_LastStep = "Firma Remota - Lettura esito DorviRio40"
@@ -263,7 +264,7 @@ RichiestaCredenziali:
 
                                                     ' pSmartCard_Errore carries a short reason back to
                                                     ' the caller, besides the log entry.
-                                                    ScriviLogErrori("Sessione Firma Remota non Aperta: " & LinRet, WriteDebug_LastStep, True, True, 0)
+                                                    ScriviLogErrori("Sessione Firma Remota non Aperta: " & LinRet, "", WriteDebug_LastStep, True, 0)
                                                     pSmartCard_Errore = "Sessione Firma Remota non Aperta"
 
                                                     GoTo ContinueNewCredentials
@@ -336,6 +337,7 @@ RichiestaCredenziali:
             Dim myProcessSign As System.Diagnostics.Process = System.Diagnostics.Process.Start(IO.Path.Combine(PathSiClient, "DorviRio", "DorviRio40.exe"))
             Application.DoEvents()
             myProcessSign.WaitForExit(180000)
+            myProcessSign.Dispose()
 
             '*** Lettura Output DorviRio40
             WriteDebug_LastStep = "Firma Remota - Lettura esito DorviRio40"
@@ -418,6 +420,8 @@ RichiestaCredenziali:
 
 ContinueNewCredentials:
 
+            If File.Exists(DorviRio40_Path & "\DorviRio.ini") Then File.Delete(DorviRio40_Path & "\DorviRio.ini")
+
             WriteDebug_LastStep = "Firma Remota - Test Esistenza File Firmato"
 
             '*** Verifica Esistenza File
@@ -430,7 +434,7 @@ ContinueNewCredentials:
                     Application.DoEvents()
                     System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
-                    Dim AllFirmatariFile As String = LeggiFirmatariFile(NomeFileOut, "")
+                    Dim AllFirmatariFile As String = LeggiFirmatariFile(MyNomeFileFirmatoOut, "")
                     Dim MyMaxFirmatariFile As String = ""
 
                     If Mid(AllFirmatariFile, 1, 1) <> "1" Then
@@ -458,7 +462,7 @@ ContinueNewCredentials:
                         If MyMaxFirmatariFile = "" Then
                             TextStato.Text = "Testo Non Firmato Correttamente..."
                             Application.DoEvents()
-                            ScriviLogErrori("Testo non firmato correttamente: Firmatario non trovato", WriteDebug_LastStep, True, True, 0)
+                            ScriviLogErrori("Testo non firmato correttamente: Firmatario non trovato", "", WriteDebug_LastStep, True, 0)
                             RetFuction = "0" & "TESTO NON FIRMATO CORRETTAMENTE!"
                         Else
                             TextStato.Text = "Controllo Effettuato Correttamente..."
@@ -468,7 +472,7 @@ ContinueNewCredentials:
                             SmartCard_LastOraFirma = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
                         End If
 
-                        TextStato.Text = ""
+                        If MyMaxFirmatariFile <> "" Then TextStato.Text = ""
 
                     End If
 
