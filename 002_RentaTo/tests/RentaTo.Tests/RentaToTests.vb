@@ -86,7 +86,7 @@ Public Class Lavori
         Scrivi(Path.Combine(srv, "New.dll"), "nuovo")
         Scrivi(Path.Combine(srv, "Old.dll"), "aggiornato")
         Scrivi(Path.Combine(srv, "Same.dll"), "server")
-        Scrivi(Path.Combine(srv, "PELDEREL_EXE_CONFIG.XML"), Config("NumPortaDefault=1", "NuovaChiave=n"))
+        Scrivi(Path.Combine(srv, "PELDEREL_EXE_CONFIG.XML"), Config("NumPortaDefault=1", "NuovaChiave=n").Replace("<appSettings>", "<appSettings><!-- chiavi -->"))
         Scrivi(Path.Combine(inst, "Old.dll"), "vecchio")
         File.SetLastWriteTime(Path.Combine(inst, "Old.dll"), New Date(2020, 1, 1))
         Scrivi(Path.Combine(inst, "Same.dll"), "mio")

@@ -112,12 +112,16 @@ Public Class Programma
         Return NetworkInformation.IPGlobalProperties.GetIPGlobalProperties().GetActiveTcpListeners()
     End Function
 
-    ' Sends a launch string as the browser does and returns the page PeldeRel answers with.
-    Public Function Invia(stringa As String) As String
-        Using c As New TcpClient("127.0.0.1", Porta)
+    ' Sends a launch string as the browser does and returns the page PeldeRel answers with; with
+    ' a pause, the request goes in two segments, its first ten bytes and then the rest.
+    Public Function Invia(stringa As String, Optional pausa As Integer = 0) As String
+        Using c As New TcpClient("127.0.0.1", Porta) With {.NoDelay = True}
             Dim s = c.GetStream()
             Dim richiesta = Encoding.ASCII.GetBytes("GET /" & stringa & " HTTP/1.1" & vbCrLf & "Host: 127.0.0.1" & vbCrLf & vbCrLf)
-            s.Write(richiesta, 0, richiesta.Length)
+            Dim primo = If(pausa > 0, 10, 0)
+            s.Write(richiesta, 0, primo)
+            Threading.Thread.Sleep(pausa)
+            s.Write(richiesta, primo, richiesta.Length - primo)
             s.ReadTimeout = 20000
             Return New StreamReader(s, Encoding.ASCII).ReadToEnd()
         End Using
@@ -167,6 +171,9 @@ Public Class Lavori
         Using p As New Programma()
             Assert.Contains("COMUNICAZIONE OK", p.Invia(Cripta(Lancio)))
         End Using
+        Using p As New Programma()
+            Assert.Contains("COMUNICAZIONE OK", p.Invia(Cripta(Lancio), 1500))
+        End Using
         Dim alterata = Cripta(Lancio).ToCharArray()
         alterata(20) = If(alterata(20) = "A"c, "B"c, "A"c)
         Using p As New Programma()
@@ -213,6 +220,8 @@ Public Class Regole
         Assert.Equal("0Nessun Parametro Ricevuto", TestaStringaParametri(" "))
         Assert.Equal("0ID Documento non valido", TestaStringaParametri(Lancio.Replace(";10;20;", ";0;20;")))
         Assert.Equal("0IDSessione non valido", TestaStringaParametri(Lancio.Replace("123!SESS1!321", "")))
+        ' A marked number whose digits begin with 654, the closing marker's digits.
+        Assert.StartsWith("1", TestaStringaParametri(Lancio.Replace(";x;x;x;x", ";x;x;x;456!654321!654")))
     End Sub
 
     <Fact>
