@@ -289,10 +289,10 @@ Public Class FrmInfo
         Dim ComandoRicevuto As String
         Dim n As Integer
         Dim cnt As Integer
-        Dim xx() As String
+        Dim CampiComando() As String
         Dim msgEsito As String
         Dim Ritorno As String = ""
-        Dim NonUsare As String = ""
+        Dim StringaRicevuta As String = ""
         Dim FormTestiBase As New frmFirmaEsterna
 
         Try
@@ -335,7 +335,7 @@ Public Class FrmInfo
                 Loop
 
                 ' The raw request is kept so it can be logged when decryption fails.
-                NonUsare = StringaArrivo
+                StringaRicevuta = StringaArrivo
 
                 'Formatto la stringa di arrivo eliminando eventuali caratteri aggiuntivi
                 cnt = InStr(UCase(StringaArrivo), " HTTP/", CompareMethod.Binary)
@@ -416,9 +416,9 @@ Public Class FrmInfo
                     ' The payload after the status character must have at least three
                     ' ';'-separated fields. The third field selects the action, compared trimmed
                     ' and case-insensitive.
-                    xx = Split(Mid(ComandoRicevuto, 2), ";")
+                    CampiComando = Split(Mid(ComandoRicevuto, 2), ";")
 
-                    If Trim(UCase(xx(2))) = "GESTIONETESTIBASE" Or Trim(UCase(xx(2))) = "GESTIONETESTOBASESINGOLO" Then
+                    If Trim(UCase(CampiComando(2))) = "GESTIONETESTIBASE" Or Trim(UCase(CampiComando(2))) = "GESTIONETESTOBASESINGOLO" Then
                         FrmTestiBase.Parametri = Mid(ComandoRicevuto, 2)
                         If FormGiàAperto("FrmTestiBase") = False Then
                             FrmTestiBase.Show()
@@ -427,7 +427,7 @@ Public Class FrmInfo
                             FrmTestiBase.Activate()
                         End If
 
-                    ElseIf Trim(UCase(xx(2))) = "FIRMAMASSIVA" Then
+                    ElseIf Trim(UCase(CampiComando(2))) = "FIRMAMASSIVA" Then
                         ' Only one bulk-signing session at a time. The check is by form name, so
                         ' it covers an already open instance rather than the one created for this
                         ' tick.
@@ -455,7 +455,7 @@ Public Class FrmInfo
                         End If
                     End If
                 Else
-                    ScriviLogErrori("Stringa Ricevuta: '" & NonUsare & "'", "", "", False, 0)
+                    ScriviLogErrori("Stringa Ricevuta: '" & StringaRicevuta & "'", "", "", False, 0)
                     ScriviLogErrori(Mid(ComandoRicevuto, 2), "", Ritorno, False, 0)
                     MsgBox(Mid(ComandoRicevuto, 2), MsgBoxStyle.Exclamation, "Gestione Testi Talvazo")
                 End If

@@ -466,8 +466,8 @@ EndOfSub:
                     ' second failure ends the loop through the outer Catch. On the last pass this
                     ' can leave Documento Base64-decoded.
                     If Errore = True Then
-                        Dim xxx As String = System.Text.Encoding.Default.GetString(Documento)
-                        If (IsBase64String(xxx)) Then Documento = Convert.FromBase64String(xxx)
+                        Dim TestoDocumento As String = System.Text.Encoding.Default.GetString(Documento)
+                        If (IsBase64String(TestoDocumento)) Then Documento = Convert.FromBase64String(TestoDocumento)
                         signedCms.Decode(Documento)
                     End If
 
