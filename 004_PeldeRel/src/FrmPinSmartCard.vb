@@ -74,9 +74,8 @@ Public Class FrmPinSmartCard
             FROTP = ""
             FirmaRemota = False
             AnnullaLogin = True
-            ' Hide, not Close, keeps the instance and its fields readable. FormClosing and its
-            ' resets do not run here.
-            ' Close ends ShowDialog as Hide does (the form stays for its caller to read); under Mono Hide left the caller disabled.
+            ' Close ends ShowDialog as Hide does (the form stays for its caller to read); under Mono
+            ' Hide left the caller disabled. FormClosing and its resets run here.
             Me.Close()
         Catch ex As Exception
             VisualizzaErrori("FrmPinSmartCard", "CmdAnnulla_Click", 0, "")
@@ -112,8 +111,8 @@ Public Class FrmPinSmartCard
                 End If
             End If
             AnnullaLogin = False
-            ' Hide keeps CodPin and the FR fields readable by the caller.
-            ' Close ends ShowDialog as Hide does (the form stays for its caller to read); under Mono Hide left the caller disabled.
+            ' Close ends ShowDialog as Hide does: CodPin and the FR fields stay readable by the caller.
+            ' Under Mono Hide left the caller disabled.
             Me.Close()
         Catch ex As Exception
             VisualizzaErrori("FrmPinSmartCard", "CmdConferma_Click", 0, "")
