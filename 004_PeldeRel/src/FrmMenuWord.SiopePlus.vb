@@ -128,7 +128,7 @@ Partial Public Class FrmMenuWord
                     s = "Salvataggio File '" & System.Windows.Forms.Application.StartupPath & "\siscsiopeplus.exe'"
                     If Not IsNothing(BytePlugin) Then
                         Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\siscsiopeplus.exe", System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                        myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
+                        myFilePlugin.Write(BytePlugin, 0, BytePlugin.Length)
                         myFilePlugin.Close()
                     End If
 
@@ -160,7 +160,7 @@ Partial Public Class FrmMenuWord
                     s = "Salvataggio File '" & System.Windows.Forms.Application.StartupPath & "\FirmaXadesNet.dll'"
                     If Not IsNothing(BytePlugin) Then
                         Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\FirmaXadesNet.dll", System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                        myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
+                        myFilePlugin.Write(BytePlugin, 0, BytePlugin.Length)
                         myFilePlugin.Close()
                     End If
 
@@ -191,7 +191,7 @@ Partial Public Class FrmMenuWord
                     s = "Salvataggio File '" & System.Windows.Forms.Application.StartupPath & "\Microsoft.Xades.dll'"
                     If Not IsNothing(BytePlugin) Then
                         Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\Microsoft.Xades.dll", System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                        myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
+                        myFilePlugin.Write(BytePlugin, 0, BytePlugin.Length)
                         myFilePlugin.Close()
                     End If
 
@@ -219,7 +219,7 @@ Partial Public Class FrmMenuWord
                 s = "Salvataggio File '" & System.Windows.Forms.Application.StartupPath & "\SiopePlus.xslt'"
                 If Not IsNothing(BytePlugin) Then
                     Dim myFilePlugin As New System.IO.FileStream(System.Windows.Forms.Application.StartupPath & "\SiopePlus.xslt", System.IO.FileMode.Create, System.IO.FileAccess.Write)
-                    myFilePlugin.Write(BytePlugin, 0, System.Convert.ToInt32(BytePlugin.Length))
+                    myFilePlugin.Write(BytePlugin, 0, BytePlugin.Length)
                     myFilePlugin.Close()
                 End If
 

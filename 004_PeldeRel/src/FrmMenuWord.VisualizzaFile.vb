@@ -156,12 +156,12 @@ DoppioLoop:
                     'Esegue Word con parametri Masimizzati
                     Try
                         'Dimensioni massime della schermata è la form stessa
-                        MioRisultato = ClsOffice.wrd_ShowApplication(VB6.PixelsToTwipsX(Me.Width), VB6.PixelsToTwipsY(Me.Height), True, True, True, PnlWord.Handle, CBool(False))
+                        MioRisultato = ClsOffice.wrd_ShowApplication(VB6.PixelsToTwipsX(Me.Width), VB6.PixelsToTwipsY(Me.Height), True, True, True, PnlWord.Handle, False)
                     Catch ex As Exception
                         'Esegue Word con parametri fissi
                         PrimoMsgBox = "Documento Word: Apertura Word con dimensioni fisse"
                         ' At 15 twips per pixel these fixed sizes are 1692 x 975 pixels.
-                        MioRisultato = ClsOffice.wrd_ShowApplication(25380, 14625, True, True, True, PnlWord.Handle, CBool(False))
+                        MioRisultato = ClsOffice.wrd_ShowApplication(25380, 14625, True, True, True, PnlWord.Handle, False)
 
                     End Try
                     '------------------------------
@@ -339,9 +339,9 @@ RipWordOTTIMO:
                     PrimoMsgBox = "Documento Excel: xls_ShowApplication"
                     Try
                         'Dimensioni massime della schermata è la form stessa
-                        MioRisultato = ClsOffice.xls_ShowApplication(VB6.PixelsToTwipsX(Me.Width), VB6.PixelsToTwipsY(Me.Height), False, True, True, 0, CBool(False), CBool(False))
+                        MioRisultato = ClsOffice.xls_ShowApplication(VB6.PixelsToTwipsX(Me.Width), VB6.PixelsToTwipsY(Me.Height), False, True, True, 0, False, False)
                     Catch ex As Exception
-                        MioRisultato = ClsOffice.xls_ShowApplication(VB6.PixelsToTwipsX(300), VB6.PixelsToTwipsY(300), False, CBool(True), True, 0, False, False)
+                        MioRisultato = ClsOffice.xls_ShowApplication(VB6.PixelsToTwipsX(300), VB6.PixelsToTwipsY(300), False, True, True, 0, False, False)
                     End Try
                     PrimoMsgBox = "Documento Excel : Fatto xls_ShowApplication"
 
