@@ -410,7 +410,6 @@ RichiestaCredenziali:
             End If
 
             WriteDebug_LastStep = "Firma Remota - Eliminazione eventuali DorviRioResult.ini"
-            If File.Exists(DorviRio40_Path & "\DorviRio.ini") Then File.Delete(DorviRio40_Path & "\DorviRio.ini")
             If File.Exists(DorviRio40_Path & "\DorviRioResult.ini") Then File.Delete(DorviRio40_Path & "\DorviRioResult.ini")
 
             TextStato.Text = "Firma Completata, Chiusura in Corso..."
