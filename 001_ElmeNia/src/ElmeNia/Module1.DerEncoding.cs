@@ -540,52 +540,58 @@ namespace ElmeNia
             return 2;
         }
 
-        internal unsafe static uint DecodeDigest(byte* pInputBuffer, _CRYPTOAPI_BLOB* pHash)
+        internal unsafe static uint DecodeDigest(byte* pInputBuffer, uint cbInputBuffer, _CRYPTOAPI_BLOB* pHash)
         {
             byte cntBytes;
-            if ((*pInputBuffer) == 0x04)
+            if (cbInputBuffer >= 2 && (*pInputBuffer) == 0x04)
             {
                 if ((*(pInputBuffer + 1) & 0x80) != 0)
                 {
                     cntBytes = (byte)((*(pInputBuffer + 1)) & 0x0F);
+                    if (cntBytes > cbInputBuffer - 2) return 0;
                     pHash->cbData = 0;
                     for (int i = 0; i < cntBytes; ++i)
                     {
                         pHash->cbData = pHash->cbData << 8;
                         pHash->cbData = (pHash->cbData | *(pInputBuffer + i + 2));
                     };
+                    if (pHash->cbData > cbInputBuffer - 2 - cntBytes) { pHash->cbData = 0; return 0; };
                     pHash->pbData = (byte*)dmtAlloc(pHash->cbData);
                     memcpy(pHash->pbData, (pInputBuffer + cntBytes + 2), pHash->cbData);
                 }
                 else
                 {
                     pHash->cbData = *(pInputBuffer + 1);
+                    if (pHash->cbData > cbInputBuffer - 2) { pHash->cbData = 0; return 0; };
                     pHash->pbData = (byte*)dmtAlloc(pHash->cbData);
                     memcpy(pHash->pbData, (pInputBuffer + 2), pHash->cbData);
                 };
             }; return 0;
         }
 
-        internal unsafe static int DecodeSetOf(byte* pInputBuffer, _CRYPTOAPI_BLOB* pOutputBuffer)
+        internal unsafe static int DecodeSetOf(byte* pInputBuffer, uint cbInputBuffer, _CRYPTOAPI_BLOB* pOutputBuffer)
         {
             byte cntBytes;
-            if ((*pInputBuffer) == 0x31)
+            if (cbInputBuffer >= 2 && (*pInputBuffer) == 0x31)
             {
                 if ((*(pInputBuffer + 1) & 0x80) != 0)
                 {
                     cntBytes = (byte)((*(pInputBuffer + 1)) & 0x0F);
+                    if (cntBytes > cbInputBuffer - 2) return 0;
                     pOutputBuffer->cbData = 0;
                     for (int i = 0; i < cntBytes; ++i)
                     {
                         pOutputBuffer->cbData = pOutputBuffer->cbData << 8;
                         pOutputBuffer->cbData = (pOutputBuffer->cbData | *(pInputBuffer + i + 2));
                     };
+                    if (pOutputBuffer->cbData > cbInputBuffer - 2 - cntBytes) { pOutputBuffer->cbData = 0; return 0; };
                     pOutputBuffer->pbData = (byte*)dmtAlloc(pOutputBuffer->cbData);
                     memcpy(pOutputBuffer->pbData, (pInputBuffer + cntBytes + 2), pOutputBuffer->cbData);
                 }
                 else
                 {
                     pOutputBuffer->cbData = *(pInputBuffer + 1);
+                    if (pOutputBuffer->cbData > cbInputBuffer - 2) { pOutputBuffer->cbData = 0; return 0; };
                     pOutputBuffer->pbData = (byte*)dmtAlloc(pOutputBuffer->cbData);
                     memcpy(pOutputBuffer->pbData, (pInputBuffer + 2), pOutputBuffer->cbData);
                 };
@@ -593,26 +599,29 @@ namespace ElmeNia
             return 0;
         }
 
-        internal unsafe static int DecodeOctetString(byte* pInputBuffer, _CRYPTOAPI_BLOB* pOutputBuffer)
+        internal unsafe static int DecodeOctetString(byte* pInputBuffer, uint cbInputBuffer, _CRYPTOAPI_BLOB* pOutputBuffer)
         {
             byte cntBytes;
-            if ((*pInputBuffer) == 0x04)
+            if (cbInputBuffer >= 2 && (*pInputBuffer) == 0x04)
             {
                 if ((*(pInputBuffer + 1) & 0x80) != 0)
                 {
                     cntBytes = (byte)((*(pInputBuffer + 1)) & 0x0F);
+                    if (cntBytes > cbInputBuffer - 2) return 0;
                     pOutputBuffer->cbData = 0;
                     for (int i = 0; i < cntBytes; ++i)
                     {
                         pOutputBuffer->cbData = pOutputBuffer->cbData << 8;
                         pOutputBuffer->cbData = (pOutputBuffer->cbData | *(pInputBuffer + i + 2));
                     };
+                    if (pOutputBuffer->cbData > cbInputBuffer - 2 - cntBytes) { pOutputBuffer->cbData = 0; return 0; };
                     pOutputBuffer->pbData = (byte*)dmtAlloc(pOutputBuffer->cbData);
                     memcpy(pOutputBuffer->pbData, (pInputBuffer + cntBytes + 2), pOutputBuffer->cbData);
                 }
                 else
                 {
                     pOutputBuffer->cbData = *(pInputBuffer + 1);
+                    if (pOutputBuffer->cbData > cbInputBuffer - 2) { pOutputBuffer->cbData = 0; return 0; };
                     pOutputBuffer->pbData = (byte*)dmtAlloc(pOutputBuffer->cbData);
                     memcpy(pOutputBuffer->pbData, (pInputBuffer + 2), pOutputBuffer->cbData);
                 };
