@@ -228,7 +228,7 @@ Partial Public Class FrmMenuWord
                     End If
                     If Val(Risposta) = 1 Then
                         Posizione = "Lancio Routine 'FirmaFile_SalvaInfoDB' da WebService"
-                        Risposta = ChiamaWebService("GartevexConnecting", CreaXml("FIRMAFILE_SALVAINFODB", IDSessionLogin, IDDocumento, IDFirmato, TipoTesto, NomeFileDaPercorso(PathFirmati(i), False), TestStringaPerXML(Mid(LeggiFirmatariFile(PathFirmati(i)), 2)), Trim(CodEnte), Trim(CodAmbiente)))
+                        Risposta = ChiamaWebService("GartevexConnecting", CreaXml("FIRMAFILE_SALVAINFODB", IDSessionLogin, IDDocumento, IDFirmato, TipoTesto, NomeFileDaPercorso(PathFirmati(i), False), Mid(LeggiFirmatariFile(PathFirmati(i)), 2), Trim(CodEnte), Trim(CodAmbiente)))
                     End If
                     If Val(Risposta) <> 1 Then MsgBox("ATTENZIONE: Registrazione della firma di '" & NomeFileDaPercorso(PathFirmati(i), False) & "' non riuscita." & vbCr & vbCr & Mid(Risposta, 3), MsgBoxStyle.Exclamation, ProcPerMsg)
                 End If

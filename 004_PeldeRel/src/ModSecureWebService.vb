@@ -8,8 +8,8 @@ Module ModSecureWebService
 
 #Region "Sicurezza WS"
     ''' <summary>
-    ''' Always emits all thirty Parametro elements in order, empty when omitted. Only pPar1 goes
-    ''' through TestStringaPerXML; the other parameters are inserted exactly as passed.
+    ''' Always emits all thirty Parametro elements in order, empty when omitted. Every parameter
+    ''' goes through TestStringaPerXML.
     ''' </summary>
     Public Function CreaXml(pFunzione As String, Optional pPar1 As String = "", Optional pPar2 As String = "",
                         Optional pPar3 As String = "", Optional pPar4 As String = "", Optional pPar5 As String = "",
@@ -29,35 +29,35 @@ Module ModSecureWebService
             "<PeldeRel>" &
             "<Parametro0>" & UCase(pFunzione) & "</Parametro0>" &
             "<Parametro1>" & TestStringaPerXML(pPar1) & "</Parametro1>" &
-            "<Parametro2>" & pPar2 & "</Parametro2>" &
-            "<Parametro3>" & pPar3 & "</Parametro3>" &
-            "<Parametro4>" & pPar4 & "</Parametro4>" &
-            "<Parametro5>" & pPar5 & "</Parametro5>" &
-            "<Parametro6>" & pPar6 & "</Parametro6>" &
-            "<Parametro7>" & pPar7 & "</Parametro7>" &
-            "<Parametro8>" & pPar8 & "</Parametro8>" &
-            "<Parametro9>" & pPar9 & "</Parametro9>" &
-            "<Parametro10>" & pPar10 & "</Parametro10>" &
-            "<Parametro11>" & pPar11 & "</Parametro11>" &
-            "<Parametro12>" & pPar12 & "</Parametro12>" &
-            "<Parametro13>" & pPar13 & "</Parametro13>" &
-            "<Parametro14>" & pPar14 & "</Parametro14>" &
-            "<Parametro15>" & pPar15 & "</Parametro15>" &
-            "<Parametro16>" & pPar16 & "</Parametro16>" &
-            "<Parametro17>" & pPar17 & "</Parametro17>" &
-            "<Parametro18>" & pPar18 & "</Parametro18>" &
-            "<Parametro19>" & pPar19 & "</Parametro19>" &
-            "<Parametro20>" & pPar20 & "</Parametro20>" &
-            "<Parametro21>" & pPar21 & "</Parametro21>" &
-            "<Parametro22>" & pPar22 & "</Parametro22>" &
-            "<Parametro23>" & pPar23 & "</Parametro23>" &
-            "<Parametro24>" & pPar24 & "</Parametro24>" &
-            "<Parametro25>" & pPar25 & "</Parametro25>" &
-            "<Parametro26>" & pPar26 & "</Parametro26>" &
-            "<Parametro27>" & pPar27 & "</Parametro27>" &
-            "<Parametro28>" & pPar28 & "</Parametro28>" &
-            "<Parametro29>" & pPar29 & "</Parametro29>" &
-            "<Parametro30>" & pPar30 & "</Parametro30>" &
+            "<Parametro2>" & TestStringaPerXML(pPar2) & "</Parametro2>" &
+            "<Parametro3>" & TestStringaPerXML(pPar3) & "</Parametro3>" &
+            "<Parametro4>" & TestStringaPerXML(pPar4) & "</Parametro4>" &
+            "<Parametro5>" & TestStringaPerXML(pPar5) & "</Parametro5>" &
+            "<Parametro6>" & TestStringaPerXML(pPar6) & "</Parametro6>" &
+            "<Parametro7>" & TestStringaPerXML(pPar7) & "</Parametro7>" &
+            "<Parametro8>" & TestStringaPerXML(pPar8) & "</Parametro8>" &
+            "<Parametro9>" & TestStringaPerXML(pPar9) & "</Parametro9>" &
+            "<Parametro10>" & TestStringaPerXML(pPar10) & "</Parametro10>" &
+            "<Parametro11>" & TestStringaPerXML(pPar11) & "</Parametro11>" &
+            "<Parametro12>" & TestStringaPerXML(pPar12) & "</Parametro12>" &
+            "<Parametro13>" & TestStringaPerXML(pPar13) & "</Parametro13>" &
+            "<Parametro14>" & TestStringaPerXML(pPar14) & "</Parametro14>" &
+            "<Parametro15>" & TestStringaPerXML(pPar15) & "</Parametro15>" &
+            "<Parametro16>" & TestStringaPerXML(pPar16) & "</Parametro16>" &
+            "<Parametro17>" & TestStringaPerXML(pPar17) & "</Parametro17>" &
+            "<Parametro18>" & TestStringaPerXML(pPar18) & "</Parametro18>" &
+            "<Parametro19>" & TestStringaPerXML(pPar19) & "</Parametro19>" &
+            "<Parametro20>" & TestStringaPerXML(pPar20) & "</Parametro20>" &
+            "<Parametro21>" & TestStringaPerXML(pPar21) & "</Parametro21>" &
+            "<Parametro22>" & TestStringaPerXML(pPar22) & "</Parametro22>" &
+            "<Parametro23>" & TestStringaPerXML(pPar23) & "</Parametro23>" &
+            "<Parametro24>" & TestStringaPerXML(pPar24) & "</Parametro24>" &
+            "<Parametro25>" & TestStringaPerXML(pPar25) & "</Parametro25>" &
+            "<Parametro26>" & TestStringaPerXML(pPar26) & "</Parametro26>" &
+            "<Parametro27>" & TestStringaPerXML(pPar27) & "</Parametro27>" &
+            "<Parametro28>" & TestStringaPerXML(pPar28) & "</Parametro28>" &
+            "<Parametro29>" & TestStringaPerXML(pPar29) & "</Parametro29>" &
+            "<Parametro30>" & TestStringaPerXML(pPar30) & "</Parametro30>" &
             "</PeldeRel>"
         Return MiaStr
     End Function

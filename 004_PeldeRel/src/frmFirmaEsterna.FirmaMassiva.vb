@@ -93,7 +93,7 @@ Partial Public Class frmFirmaEsterna
                 If Val(Risposta) = 1 Then
                     Posizione = "Lancio Routine 'FirmaFile_SalvaInfoDB' da WebService"
                     Risposta = ChiamaGartevexConnecting(TipoProcedura, LinkProceduraWEB, UserWs, PasswordWs, "GartevexConnecting",
-                        CreaXml("FIRMAFILE_SALVAINFODB", IDSessionLogin, 0, Val(Riga.SubItems(3).Text), Riga.SubItems(4).Text, NomeFileDaPercorso(PathFirmato, False), TestStringaPerXML(Mid(LeggiFirmatariFile(PathFirmato), 2)), CodEnte, CodAmbiente))
+                        CreaXml("FIRMAFILE_SALVAINFODB", IDSessionLogin, 0, Val(Riga.SubItems(3).Text), Riga.SubItems(4).Text, NomeFileDaPercorso(PathFirmato, False), Mid(LeggiFirmatariFile(PathFirmato), 2), CodEnte, CodAmbiente))
                 End If
                 If Val(Risposta) <> 1 Then
                     MsgBox("Attenzione!" & vbCrLf & "Invio del file firmato '" & NomeFileDaPercorso(PathFirmato, False) & "' non riuscito." & vbCrLf & Mid(Risposta, 3), MsgBoxStyle.Exclamation, ProcPerMsg)

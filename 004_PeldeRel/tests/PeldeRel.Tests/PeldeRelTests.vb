@@ -234,8 +234,11 @@ Public Class Regole
 
     <Fact>
     Public Sub CreaXml_ParametriNellOrdine()
-        Dim x = CreaXml("apri", "a<b", "2")
+        Dim x = CreaXml("apri", "a<b", "2", "Rossi & Figli <srl>")
         Assert.StartsWith("<?xml version=""1.0"" encoding=""UTF-8""?><PeldeRel><Parametro0>APRI</Parametro0><Parametro1>a&#60;b</Parametro1><Parametro2>2</Parametro2>", x)
+        Dim Documento As New XmlDocument()
+        Documento.LoadXml(x)
+        Assert.Equal("Rossi & Figli <srl>", Documento.DocumentElement("Parametro3").InnerText)
         Assert.EndsWith("<Parametro30></Parametro30></PeldeRel>", x)
     End Sub
 
