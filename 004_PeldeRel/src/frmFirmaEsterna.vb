@@ -843,7 +843,8 @@ EsciForm:
     End Sub
 
     ''' <summary>
-    ''' Closing without Conferma asks the user first, and answering No cancels the close.
+    ''' Closing without Conferma asks the user first, and answering No cancels the close and
+    ''' keeps the signing data and temporary files.
     ''' </summary>
     Private Sub frmFirmaEsterna_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
@@ -852,6 +853,7 @@ EsciForm:
                           Chr(13) & Chr(10) & "Si vuole uscire comunque?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, ProcPerMsg) = MsgBoxResult.No Then
 
                     e.Cancel = True
+                    Exit Sub
                 End If
             End If
 
@@ -1155,9 +1157,12 @@ EsciSenzaFirma:
                     dlgOpen.ShowDialog()
                     If dlgOpen.FileName <> "" Then
                         'Copio il file facendogli sovrascrivere quello precedentemente selezionato
-                        If File.Exists(FilePathFirmatoFile) Then : File.Delete(FilePathFirmatoFile)
+                        ' A file chosen at the expected path itself is already in place.
+                        If UCase(Path.GetFullPath(dlgOpen.FileName)) <> UCase(Path.GetFullPath(FilePathFirmatoFile)) Then
+                            If File.Exists(FilePathFirmatoFile) Then : File.Delete(FilePathFirmatoFile)
+                            End If
+                            File.Copy(dlgOpen.FileName, FilePathFirmatoFile)
                         End If
-                        File.Copy(dlgOpen.FileName, FilePathFirmatoFile)
                         ' For rows whose path already ends in .p7m, import mode makes
                         ' ControllaFileFirmati compare against the load-time date instead of the
                         ' entry time.
@@ -1191,9 +1196,11 @@ EsciSenzaFirma:
                                 End If
                                 If UCase(Trim(NomeFileMod)) = UCase(Trim(NomeFileDaPercorso(FilePathFirmatoFile, False))) Then
                                     ScartatoFile = True
-                                    If File.Exists(FilePathFirmatoFile) Then : File.Delete(FilePathFirmatoFile)
+                                    If UCase(Path.GetFullPath(dlgOpen.FileNames(q))) <> UCase(Path.GetFullPath(FilePathFirmatoFile)) Then
+                                        If File.Exists(FilePathFirmatoFile) Then : File.Delete(FilePathFirmatoFile)
+                                        End If
+                                        File.Copy(dlgOpen.FileNames(q), FilePathFirmatoFile)
                                     End If
-                                    File.Copy(dlgOpen.FileNames(q), FilePathFirmatoFile)
                                     Exit For
 
                                 End If

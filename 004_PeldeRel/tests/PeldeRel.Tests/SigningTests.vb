@@ -175,6 +175,20 @@ Public Class SigningTests
             Assert.Equal(Id, Firma.ListFileDoc.Items.Cast(Of System.Windows.Forms.ListViewItem)().Select(Function(x) x.SubItems(3).Text).ToArray())
             Assert.Equal("200\" & Id(1) & "\Delibera.doc", Firma.ListFileDoc.Items(1).SubItems(8).Text)
             Assert.Equal("testo della delibera", File.ReadAllText(Path.Combine(Cartella, "FirmaMassivaTmp", "Delibera.doc")))
+
+            ' Closing without Conferma, and No to leaving: the window keeps its downloaded documents.
+            Dim Visti As New HashSet(Of System.Windows.Forms.Form)
+            Dim Orologio As New System.Windows.Forms.Timer With {.Interval = 200}
+            AddHandler Orologio.Tick, Sub()
+                                          For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
+                                              ' From the tick after the one that first sees it, as in the remote-signing test.
+                                              If f.GetType().Name = "MessageBoxForm" AndAlso Not Visti.Add(f) Then f.DialogResult = System.Windows.Forms.DialogResult.No
+                                          Next
+                                      End Sub
+            Orologio.Start()
+            Firma.Close()
+            Orologio.Stop()
+            Assert.True(File.Exists(Path.Combine(Cartella, "FirmaMassivaTmp", "Delibera.doc")))
             Firma.Hide()
         End Using
     End Sub
