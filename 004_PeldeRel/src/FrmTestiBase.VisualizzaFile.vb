@@ -95,7 +95,7 @@ Partial Public Class FrmTestiBase
                             Case Else : SWRO = False
                         End Select
                         MessaggioErr = "Documento Excel: Apertura Documento Excel"
-                        Result = ClsOffice.xls_OpenDocument(PathFileAperto, False, False, True, True, 0, False)
+                        Result = ClsOffice.xls_OpenDocument(PathFileAperto, SWRO, False, True, True, 0, False)
                         If Result <> 0 Then
                             ScriviLogErrori("Error " & Result & ":" & Err.Description, Err.Number, MessaggioErr, False, 0)
                             MsgBox("Error " & Result & ":" & vbCrLf & Err.Description, vbExclamation, ProcPerMsg)
