@@ -177,18 +177,28 @@ Public Class SigningTests
             Assert.Equal("testo della delibera", File.ReadAllText(Path.Combine(Cartella, "FirmaMassivaTmp", "Delibera.doc")))
 
             ' Closing without Conferma, and No to leaving: the window keeps its downloaded documents.
+            ' Then a .p7m chosen in the import dialog where it is expected already stays there.
+            Dim Firmato As String = Path.Combine(Cartella, "FirmaMassivaTmp", "Delibera.doc.p7m")
             Dim Visti As New HashSet(Of System.Windows.Forms.Form)
             Dim Orologio As New System.Windows.Forms.Timer With {.Interval = 200}
             AddHandler Orologio.Tick, Sub()
                                           For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
                                               ' From the tick after the one that first sees it, as in the remote-signing test.
                                               If f.GetType().Name = "MessageBoxForm" AndAlso Not Visti.Add(f) Then f.DialogResult = System.Windows.Forms.DialogResult.No
+                                              ' Mono's file dialog: the file's full path typed as its name, then Open.
+                                              If f.GetType().Name = "DialogForm" AndAlso Not Visti.Add(f) Then
+                                                  f.Controls.OfType(Of System.Windows.Forms.ComboBox)().First(Function(c) c.Text = "").Text = Firmato
+                                                  f.Controls.OfType(Of System.Windows.Forms.Button)().First(Function(b) b.Text = "Open").PerformClick()
+                                              End If
                                           Next
                                       End Sub
             Orologio.Start()
             Firma.Close()
-            Orologio.Stop()
             Assert.True(File.Exists(Path.Combine(Cartella, "FirmaMassivaTmp", "Delibera.doc")))
+            File.WriteAllText(Firmato, "firmato esternamente")
+            Firma.CmdImportaP7M.PerformClick()
+            Orologio.Stop()
+            Assert.Equal("firmato esternamente", File.ReadAllText(Firmato))
             Firma.Hide()
         End Using
     End Sub
