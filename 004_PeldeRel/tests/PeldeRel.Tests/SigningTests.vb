@@ -185,9 +185,11 @@ Public Class SigningTests
                                           For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
                                               ' From the tick after the one that first sees it, as in the remote-signing test.
                                               If f.GetType().Name = "MessageBoxForm" AndAlso Not Visti.Add(f) Then f.DialogResult = System.Windows.Forms.DialogResult.No
-                                              ' Mono's file dialog: the file's full path typed as its name, then Open.
+                                              ' Mono's file dialog: the file's folder typed as its name and opened, as it may start in a
+                                              ' folder since deleted where Open refuses every name; then the file's full path, and Open.
                                               If f.GetType().Name = "DialogForm" AndAlso Not Visti.Add(f) Then
-                                                  f.Controls.OfType(Of System.Windows.Forms.ComboBox)().First(Function(c) c.Text = "").Text = Firmato
+                                                  f.Controls.OfType(Of System.Windows.Forms.ComboBox)().First(Function(c) c.Text = "").Text = If(f.Tag Is Nothing, Path.GetDirectoryName(Firmato), Firmato)
+                                                  f.Tag = "cartella"
                                                   f.Controls.OfType(Of System.Windows.Forms.Button)().First(Function(b) b.Text = "Open").PerformClick()
                                               End If
                                           Next
